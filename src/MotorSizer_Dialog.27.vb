@@ -1,0 +1,804 @@
+Imports System.Math
+Imports System.Drawing
+Imports System.Drawing.Bitmap
+Imports System.Drawing.Graphics
+Imports System.Drawing.Drawing2D
+Imports ZedGraph
+Imports iTextSharp.text
+Imports iTextSharp.text.pdf
+
+Partial Public Class MotorSizer_Dialog
+    Inherits System.Windows.Forms.Form
+
+    Private Sub LanguageToolStripBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LanguageToolStripBtn.Click
+        ' The button text names the language to switch to. While it reads "English Version", the
+        ' form is in Chinese.
+        If LanguageToolStripBtn.Text = "English Version" Then
+
+            InitializeComponent_EN()
+            ' The prompt is flipped based on its own current text, not on the button. This means
+            ' it always alternates between the two wordings, whichever layout is loaded.
+            If prompt.Text.StartsWith("请输入下列三个条件中的任意两项") Then
+                prompt.Text = "Please Enter any two of the following three." & vbCrLf & _
+                "1. Velocity" & vbCrLf & "2. Travel Distance" & vbCrLf & "3. Travel Time"
+            Else
+                prompt.Text = "请输入下列三个条件中的任意两项" & vbCrLf & "1. 速度" & vbCrLf & "2. 运动距离" & vbCrLf & "3. 运动时间" '用\r\n进行换行
+
+            End If
+        Else
+            InitializeComponent_CN()
+            If prompt.Text.StartsWith("请输入下列三个条件中的任意两项") Then
+                prompt.Text = "Please Enter any two of the following three." & vbCrLf & _
+                "1. Velocity" & vbCrLf & "2. Travel Distance" & vbCrLf & "3. Travel Time"
+            Else
+                prompt.Text = "请输入下列三个条件中的任意两项" & vbCrLf & "1. 速度" & vbCrLf & "2. 运动距离" & vbCrLf & "3. 运动时间" '用\r\n进行换行
+
+            End If
+        End If
+
+    End Sub
+
+    Private Sub delete_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles delete_Button.Click
+        If saveInfoLength > 0 Then
+            ' Both lists are removed at the same index to keep them aligned. The guard above keeps
+            ' the last remaining profile, so the list is never left empty.
+            saveInfoArr.RemoveAt(currProf)
+            saveStateArr.RemoveAt(currProf)
+            saveInfoLength = saveInfoLength - 1
+            ' Stepping back keeps currProf inside the shortened list. When the first profile is
+            ' deleted, the entry that moves into index 0 is shown instead.
+            If currProf > 0 Then
+                currProf = currProf - 1
+            End If
+            updateProfileStatus()
+            openParam(saveInfoArr.Item(currProf))
+        Else
+        End If
+    End Sub
+    Private Sub btnRepeAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRepeAdd.Click
+        ' Empty, negative or non-numeric text makes Convert.ToUInt32 throw. A value above
+        ' Int32.MaxValue passes that step but then overflows in CInt. A count of 0 skips the loop,
+        ' and the current slot is still stored below.
+        Dim itemCount As Integer = CInt(Convert.ToUInt32(RepeCount_TextBox.Text)) '获取用户输入的要输入的次数, 根据该次数输入到表格中
+        Dim temp As String
+        Dim i As Integer
+        Dim latestProf As String
+
+        ' Each pass stores the form into the current slot as saved, then inserts a copy right
+        ' after it as unsaved and moves onto the copy. Insert is used rather than Add so that
+        ' profiles after the current one keep their order behind the copies. Example: with one
+        ' profile, currProf 0 and a count of 2, the list ends with three identical entries,
+        ' currProf 2 and saveInfoLength 2.
+        For i = 0 To itemCount - 1
+            latestProf = ""
+            saveParam(latestProf)
+
+            saveInfoArr.Item(currProf) = latestProf '先把第一个items加入进去
+            saveStateArr.Item(currProf) = True
+            currProf = currProf + 1
+            saveInfoArr.Insert(currProf, "") '从第二个item加入item, 先加了一个""占位
+            saveStateArr.Insert(currProf, False) '然后并修改save状态
+            saveInfoLength = saveInfoLength + 1
+
+            latestProf = ""
+            saveParam(latestProf)
+            saveInfoArr.Item(currProf) = latestProf
+            saveStateArr.Item(currProf) = False '然后并修改save状态
+
+            updateProfileStatus()
+
+        Next
+
+        ' This re-stores the last copy and marks it saved, so the profile left on screen does not
+        ' show as unsaved.
+        temp = ""
+        saveParam(temp) '保存最后加入进去的值
+        saveInfoArr.Item(currProf) = temp
+        saveStateArr.Item(currProf) = True
+
+    End Sub
+
+    Private Sub Mass_TextBox_AcceptsTabChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mass_TextBox.AcceptsTabChanged
+
+    End Sub
+
+    Private Sub btnDeleAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleAll.Click
+        Dim gr1, gr2 As Graphics
+        Dim bgColor As System.Drawing.Color
+
+        ' This removes entries until only one profile is left, which keeps the one-entry minimum.
+        ' Each pass removes at currProf, which moves down toward 0, so the remaining entry ends up
+        ' at index 0.
+        While saveInfoLength > 0 '将所有数据移除
+            saveInfoArr.RemoveAt(currProf)
+            saveStateArr.RemoveAt(currProf)
+            saveInfoLength = saveInfoLength - 1
+            If currProf > 0 Then
+                currProf = currProf - 1
+            End If
+            updateProfileStatus()
+        End While
+
+        '将所有数据清空
+        SetAllTextBoxToZero()
+        clrTBColor()
+        ' Graphics.FromImage throws if PictureBox1.Image or PictureBox2.Image is Nothing, so both
+        ' images must already be set.
+        gr1 = Graphics.FromImage(PictureBox1.Image)
+        gr2 = Graphics.FromImage(PictureBox2.Image)
+
+        bgColor = PictureBox1.BackColor
+        gr1.Clear(bgColor)
+        gr2.Clear(bgColor)
+        ' The zero arguments redraw the profile chart empty after the clear above.
+        DrawPic(0, 0, 0, 0, 0)
+
+        Draw_ForceDefault()
+        gr1.Dispose()
+        gr2.Dispose()
+
+        ' Drawing into the Image through a Graphics object does not repaint the boxes on its own,
+        ' so this forces the new content to show.
+        Me.Refresh()
+
+
+    End Sub
+
+    Private Sub btnRotaryInertia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRotaryInertia.Click
+        MsgBox("Functional maturating.... ")
+
+    End Sub
+
+    Private Sub CheckBox15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub cbIronless_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbIronless.CheckedChanged
+        If cbIronless.Checked = True Then
+            TabControl2.SelectedIndex = 0
+        End If
+
+        ' The Else branch makes the event from the button being unchecked a no-op. Only the newly
+        ' checked button reloads and recalculates.
+        If cbIronless.Checked Then
+            ListBox_Recommend.Items.Clear()
+            ComboBox1.Text = ""
+            ' This is compared and copied before Motor_Type_ComboBox.Text is overwritten below. It
+            ' carries the previous single-profile type into the overall combo box, not the new
+            ' one.
+            If MotorTypeAll_ComboBox.SelectedIndex <> Motor_Type_ComboBox.SelectedIndex Then
+                MotorTypeAll_ComboBox.Text = Motor_Type_ComboBox.Text
+            End If
+            Motor_Type_ComboBox.Text = "IRONLESS"
+            ComboBox_initialization()
+            calcSingle()
+            ' A family change alters the results for this profile, so it is marked unsaved until
+            ' it is stored again.
+            saveStateArr.Item(currProf) = False
+            updateProfileStatus()
+
+        Else
+
+        End If
+    End Sub
+
+    Private Sub cbVoice_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVoice.CheckedChanged
+        If cbIron.Checked = True Then
+            TabControl2.SelectedIndex = 0
+        End If
+
+        ' This reads the other buttons too, and each later test overrides the earlier ones. When
+        ' cbVoice is checked, index 3 always wins.
+        If cbIronless.Checked = True Then
+            TabControl2.SelectedIndex = 2
+        End If
+
+        ' CheckedChanged fires here both when cbVoice is checked and when it is unchecked. On
+        ' uncheck, the tab follows whichever button is now checked.
+        If cbVoice.Checked = True Then
+            TabControl2.SelectedIndex = 3
+        End If
+
+        If cbVoice.Checked Then
+            ListBox_Recommend.Items.Clear()
+            ComboBox1.Text = ""
+            If MotorTypeAll_ComboBox.SelectedIndex <> Motor_Type_ComboBox.SelectedIndex Then
+                MotorTypeAll_ComboBox.Text = Motor_Type_ComboBox.Text
+            End If
+            Motor_Type_ComboBox.Text = "VOICE"
+            ComboBox_initialization()
+            calcSingle()
+            saveStateArr.Item(currProf) = False
+            updateProfileStatus()
+        Else
+
+        End If
+    End Sub
+
+    Private Sub cbIron_all_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbIron_all.CheckedChanged
+        If cbIron_all.Checked Then
+            TabControl5.SelectedIndex = 2
+        End If
+        If cbIron_all.Checked Then
+            ListBox_Recommend.Items.Clear()
+
+            MotorTypeAll_ComboBox.Text = "IRON"
+            ' Comparing SelectedIndex values only works if both combo boxes list the motor types
+            ' in the same order.
+            If MotorTypeAll_ComboBox.SelectedIndex <> Motor_Type_ComboBox.SelectedIndex Then
+                ' The previous value is restored rather than set to True, so a nested call keeps
+                ' whatever state its caller had.
+                Dim oldNewcommand2 = notcommand2 ' 避免造成死循环
+                notcommand2 = False
+                Motor_Type_ComboBox.SelectedIndex = MotorTypeAll_ComboBox.SelectedIndex '这应该是触发了Motor_Type_ComboBox的事件
+                notcommand2 = oldNewcommand2 ' 避免造成死循环
+            End If
+            ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
+            ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
+            Clear_Text_Box_All()
+            ' The flag is cleared first, so the saved motor selection is shown again only if
+            ' something sets the flag back before the check after calcAll.
+            selectedMotor_bool = False
+            Dim currProfInfoArrList(saveInfoLength) As ArrayList
+            ToolStripButton8.Enabled = True
+            ' The bound is inclusive because saveInfoLength is the last index, not the count. The
+            ' array declared above also has saveInfoLength + 1 slots, so every stored profile,
+            ' including the one being edited, goes into the overall calculation.
+            For i As Integer = 0 To saveInfoLength
+                ' In the overall view there is no single current profile, so previous and next
+                ' navigation stay off.
+                prev_pic.Enabled = False
+                next_pic.Enabled = False
+                ' While the button reads "English Version" the form is in Chinese, so the Chinese
+                ' label is chosen.
+                If LanguageToolStripBtn.Text = "English Version" Then
+                    profileno_Label.Text = "综合轨迹"
+                Else
+                    profileno_Label.Text = "Overall Profile"
+                End If
+                Dim singleProfInfoStr() As String = Nothing
+                ' Each saved profile is one string split on ';' and must have at least 21 fields.
+                ' Fields 8, 9, 12 and 13 must parse as Int16 and fields 10, 11 and 16 to 18 as
+                ' Boolean, or Convert throws. Field 19 is skipped, so the list built here has 20
+                ' items and field 20 lands at position 19, which is where calcAll reads it.
+                singleProfInfoStr = saveInfoArr.Item(i).Split(";"c)
+                currProfInfoArrList(i) = New ArrayList
+
+                currProfInfoArrList(i).Add(singleProfInfoStr(0))
+                currProfInfoArrList(i).Add(singleProfInfoStr(1))
+                currProfInfoArrList(i).Add(singleProfInfoStr(2))
+                currProfInfoArrList(i).Add(singleProfInfoStr(3))
+                currProfInfoArrList(i).Add(singleProfInfoStr(4))
+                currProfInfoArrList(i).Add(singleProfInfoStr(5))
+                currProfInfoArrList(i).Add(singleProfInfoStr(6))
+                currProfInfoArrList(i).Add(singleProfInfoStr(7))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(8)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(9)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(10)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(11)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(12)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(13)))
+                currProfInfoArrList(i).Add(singleProfInfoStr(14))
+                currProfInfoArrList(i).Add(singleProfInfoStr(15))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(16)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(17)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(18)))
+                currProfInfoArrList(i).Add(singleProfInfoStr(20))
+
+
+            Next
+
+            calcAll(currProfInfoArrList)
+            If selectedMotor_bool Then
+                ' selectedMotorAll must have at least 23 elements when the flag is set, because
+                ' index 22 is read here.
+                ShowSelectedMotorAll(selectedMotorAll(22))
+            End If
+
+        End If
+    End Sub
+
+    Private Sub cbIronless_all_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbIronless_all.CheckedChanged
+        If cbIronless_all.Checked = True Then
+            TabControl5.SelectedIndex = 0
+        End If
+        If cbIronless_all.Checked Then
+            ListBox_Recommend.Items.Clear()
+
+            MotorTypeAll_ComboBox.Text = "IRONLESS"
+            If MotorTypeAll_ComboBox.SelectedIndex <> Motor_Type_ComboBox.SelectedIndex Then
+                Dim oldNewcommand2 = notcommand2 ' 避免造成死循环
+                notcommand2 = False
+                Motor_Type_ComboBox.SelectedIndex = MotorTypeAll_ComboBox.SelectedIndex '这应该是触发了Motor_Type_ComboBox的事件
+                notcommand2 = oldNewcommand2 ' 避免造成死循环
+            End If
+            ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
+            ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
+            Clear_Text_Box_All()
+            selectedMotor_bool = False
+            Dim currProfInfoArrList(saveInfoLength) As ArrayList
+            ToolStripButton8.Enabled = True
+
+            For i As Integer = 0 To saveInfoLength
+                prev_pic.Enabled = False
+                next_pic.Enabled = False
+                If LanguageToolStripBtn.Text = "English Version" Then
+                    profileno_Label.Text = "综合轨迹"
+                Else
+                    profileno_Label.Text = "Overall Profile"
+                End If
+                Dim singleProfInfoStr() As String = Nothing
+                singleProfInfoStr = saveInfoArr.Item(i).Split(";"c)
+                currProfInfoArrList(i) = New ArrayList
+
+                currProfInfoArrList(i).Add(singleProfInfoStr(0))
+                currProfInfoArrList(i).Add(singleProfInfoStr(1))
+                currProfInfoArrList(i).Add(singleProfInfoStr(2))
+                currProfInfoArrList(i).Add(singleProfInfoStr(3))
+                currProfInfoArrList(i).Add(singleProfInfoStr(4))
+                currProfInfoArrList(i).Add(singleProfInfoStr(5))
+                currProfInfoArrList(i).Add(singleProfInfoStr(6))
+                currProfInfoArrList(i).Add(singleProfInfoStr(7))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(8)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(9)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(10)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(11)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(12)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(13)))
+                currProfInfoArrList(i).Add(singleProfInfoStr(14))
+                currProfInfoArrList(i).Add(singleProfInfoStr(15))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(16)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(17)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(18)))
+                currProfInfoArrList(i).Add(singleProfInfoStr(20))
+
+
+            Next
+
+            calcAll(currProfInfoArrList)
+            If selectedMotor_bool Then
+                ShowSelectedMotorAll(selectedMotorAll(22))
+            End If
+
+        End If
+    End Sub
+
+    Private Sub cbVoice_all_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVoice_all.CheckedChanged
+        ' These tests run in order and the last true one sets the tab. Checking cbVoice_all always
+        ' ends on index 3.
+        If cbIron_all.Checked = True Then
+            TabControl5.SelectedIndex = 0
+        End If
+
+        If cbIronless_all.Checked = True Then
+            TabControl5.SelectedIndex = 2
+        End If
+
+        If cbVoice_all.Checked = True Then
+            TabControl5.SelectedIndex = 3
+        End If
+
+        If cbVoice_all.Checked Then
+            ' This clears ListBox_RecommendAll, while the other overall handlers clear
+            ' ListBox_Recommend.
+            ListBox_RecommendAll.Items.Clear()
+
+            MotorTypeAll_ComboBox.Text = "VOICE"
+            If MotorTypeAll_ComboBox.SelectedIndex <> Motor_Type_ComboBox.SelectedIndex Then
+                Dim oldNewcommand2 = notcommand2 ' 避免造成死循环
+                notcommand2 = False
+                Motor_Type_ComboBox.SelectedIndex = MotorTypeAll_ComboBox.SelectedIndex '这应该是触发了Motor_Type_ComboBox的事件
+                notcommand2 = oldNewcommand2 ' 避免造成死循环
+            End If
+            ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
+            ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
+            Clear_Text_Box_All()
+            selectedMotor_bool = False
+            Dim currProfInfoArrList(saveInfoLength) As ArrayList
+            ToolStripButton8.Enabled = True
+
+            For i As Integer = 0 To saveInfoLength
+                prev_pic.Enabled = False
+                next_pic.Enabled = False
+                If LanguageToolStripBtn.Text = "English Version" Then
+                    profileno_Label.Text = "综合轨迹"
+                Else
+                    profileno_Label.Text = "Overall Profile"
+                End If
+                Dim singleProfInfoStr() As String = Nothing
+                singleProfInfoStr = saveInfoArr.Item(i).Split(";"c)
+                currProfInfoArrList(i) = New ArrayList
+
+                currProfInfoArrList(i).Add(singleProfInfoStr(0))
+                currProfInfoArrList(i).Add(singleProfInfoStr(1))
+                currProfInfoArrList(i).Add(singleProfInfoStr(2))
+                currProfInfoArrList(i).Add(singleProfInfoStr(3))
+                currProfInfoArrList(i).Add(singleProfInfoStr(4))
+                currProfInfoArrList(i).Add(singleProfInfoStr(5))
+                currProfInfoArrList(i).Add(singleProfInfoStr(6))
+                currProfInfoArrList(i).Add(singleProfInfoStr(7))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(8)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(9)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(10)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(11)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(12)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(13)))
+                currProfInfoArrList(i).Add(singleProfInfoStr(14))
+                currProfInfoArrList(i).Add(singleProfInfoStr(15))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(16)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(17)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(18)))
+                currProfInfoArrList(i).Add(singleProfInfoStr(20))
+
+
+            Next
+
+            calcAll(currProfInfoArrList)
+            If selectedMotor_bool Then
+                ShowSelectedMotorAll(selectedMotorAll(22))
+            End If
+
+        End If
+    End Sub
+
+    Private Sub cbIron_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbIron.CheckedChanged
+        If cbIron.Checked = True Then
+            TabControl2.SelectedIndex = 2
+        End If
+
+        If cbIron.Checked Then
+            ListBox_Recommend.Items.Clear()
+            ComboBox1.Text = ""
+            If MotorTypeAll_ComboBox.SelectedIndex <> Motor_Type_ComboBox.SelectedIndex Then
+                MotorTypeAll_ComboBox.Text = Motor_Type_ComboBox.Text
+            End If
+            Motor_Type_ComboBox.Text = "IRON"
+            ComboBox_initialization()
+            calcSingle()
+            saveStateArr.Item(currProf) = False
+            updateProfileStatus()
+        Else
+
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' One handler serves all three cooling options, so it runs for every change of any of them,
+    ''' including unchecks.
+    ''' </summary>
+    Private Sub cbConmomCool_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAirCool.CheckedChanged, cbWaterCool.CheckedChanged, cbConmomCool.CheckedChanged
+
+        ' Recalculation runs only when the parameters pass. The S-curve or trapezoid path is
+        ' chosen from cbSCurve, so both paths must stay in step with the cooling choice.
+        If calcParameters() = 0 Then '0 mean true, no violate, characteristic in the graph.
+            If cbSCurve.Checked Then
+                calcSingle_S_Curve()
+            Else
+                calcSingle()
+            End If
+            ' The handler is called directly with Nothing for sender and e to refresh the selected
+            ' motor after recalculation, so it must not use either argument.
+            ComboBox1_SelectedIndexChanged(Nothing, Nothing)
+            clrTBColor()
+
+        Else
+            ' On failure, travel time is highlighted only when _textbox() reports it. No results
+            ' are recalculated and the previous charts stay.
+            If _textbox() Then
+                TravelTime_TextBox.BackColor = System.Drawing.Color.Yellow
+            End If
+
+        End If
+    End Sub
+
+    Private Sub cbAHM_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAHM.CheckedChanged
+
+        ' As a CheckBox, unchecking does nothing here. The current family stays in effect until
+        ' another box is checked.
+        If cbAHM.Checked Then
+            ListBox_Recommend.Items.Clear()
+            ComboBox1.Text = ""
+            If MotorTypeAll_ComboBox.SelectedIndex <> Motor_Type_ComboBox.SelectedIndex Then
+                MotorTypeAll_ComboBox.Text = Motor_Type_ComboBox.Text
+            End If
+            Motor_Type_ComboBox.Text = "AHM"
+            ComboBox_initialization()
+            calcSingle()
+            saveStateArr.Item(currProf) = False
+            updateProfileStatus()
+        Else
+
+        End If
+
+
+    End Sub
+
+    Private Sub cbAWM_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAWM.CheckedChanged
+        If cbAWM.Checked Then
+            ListBox_Recommend.Items.Clear()
+            ComboBox1.Text = ""
+            If MotorTypeAll_ComboBox.SelectedIndex <> Motor_Type_ComboBox.SelectedIndex Then
+                MotorTypeAll_ComboBox.Text = Motor_Type_ComboBox.Text
+            End If
+            Motor_Type_ComboBox.Text = "AWM"
+            ComboBox_initialization()
+            calcSingle()
+            saveStateArr.Item(currProf) = False
+            updateProfileStatus()
+        Else
+
+        End If
+    End Sub
+
+    Private Sub cbAUM_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAUM.CheckedChanged
+        If cbAUM.Checked Then
+            ListBox_Recommend.Items.Clear()
+            ComboBox1.Text = ""
+            If MotorTypeAll_ComboBox.SelectedIndex <> Motor_Type_ComboBox.SelectedIndex Then
+                MotorTypeAll_ComboBox.Text = Motor_Type_ComboBox.Text
+            End If
+            Motor_Type_ComboBox.Text = "AUM"
+            ComboBox_initialization()
+            calcSingle()
+            saveStateArr.Item(currProf) = False
+            updateProfileStatus()
+        Else
+
+        End If
+    End Sub
+
+    Private Sub cbACM_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbACM.CheckedChanged
+        If cbACM.Checked Then
+            ListBox_Recommend.Items.Clear()
+            ComboBox1.Text = ""
+            ' Unlike the other families, this does not copy the single type into
+            ' MotorTypeAll_ComboBox first.
+            Motor_Type_ComboBox.Text = "ACM"
+            ComboBox_initialization()
+            calcSingle()
+            saveStateArr.Item(currProf) = False
+            updateProfileStatus()
+        Else
+
+        End If
+        ' This runs whether the box was checked or unchecked.
+        TabControl6.SelectedIndex = 0
+    End Sub
+
+    Private Sub cbAKM_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAKM.CheckedChanged
+        If cbAKM.Checked Then
+            ListBox_Recommend.Items.Clear()
+            ComboBox1.Text = ""
+            Motor_Type_ComboBox.Text = "AKM"
+            ComboBox_initialization()
+            calcSingle()
+            saveStateArr.Item(currProf) = False
+            updateProfileStatus()
+        Else
+
+        End If
+        TabControl6.SelectedIndex = 0
+    End Sub
+
+    Private Sub cbAJM_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAJM.CheckedChanged
+        If cbAJM.Checked Then
+            ListBox_Recommend.Items.Clear()
+            ComboBox1.Text = ""
+            Motor_Type_ComboBox.Text = "AJM"
+            ComboBox_initialization()
+            calcSingle()
+            saveStateArr.Item(currProf) = False
+            updateProfileStatus()
+        Else
+
+        End If
+        TabControl6.SelectedIndex = 0
+    End Sub
+
+    Private Sub cbAQM_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAQM.CheckedChanged
+        If cbAQM.Checked Then
+            ListBox_Recommend.Items.Clear()
+            ComboBox1.Text = ""
+            Motor_Type_ComboBox.Text = "AQM"
+            ComboBox_initialization()
+            calcSingle()
+            saveStateArr.Item(currProf) = False
+            updateProfileStatus()
+        Else
+
+        End If
+        TabControl6.SelectedIndex = 0
+    End Sub
+
+    Private Sub cbAHM_all_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAHM_all.CheckedChanged
+
+        If cbAHM_all.Checked Then
+            ListBox_Recommend.Items.Clear()
+            MotorTypeAll_ComboBox.Text = "AHM"
+            If MotorTypeAll_ComboBox.SelectedIndex <> Motor_Type_ComboBox.SelectedIndex Then
+                Dim oldNewcommand2 = notcommand2 ' 避免造成死循环
+                notcommand2 = False
+                ' Setting SelectedIndex raises the single combo box's event while notcommand2 is
+                ' False. The old value is restored afterward, even when nested.
+                Motor_Type_ComboBox.SelectedIndex = MotorTypeAll_ComboBox.SelectedIndex '这应该是触发了Motor_Type_ComboBox的事件
+                notcommand2 = oldNewcommand2 ' 避免造成死循环
+            End If
+            ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
+            ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
+            Clear_Text_Box_All()
+            selectedMotor_bool = False
+            ' This has saveInfoLength + 1 slots, one for each stored profile, filled in the loop
+            ' below.
+            Dim currProfInfoArrList(saveInfoLength) As ArrayList
+            ToolStripButton8.Enabled = True
+
+            For i As Integer = 0 To saveInfoLength
+                prev_pic.Enabled = False
+                next_pic.Enabled = False
+                If LanguageToolStripBtn.Text = "English Version" Then
+                    profileno_Label.Text = "综合轨迹"
+                Else
+                    profileno_Label.Text = "Overall Profile"
+                End If
+                Dim singleProfInfoStr() As String = Nothing
+                singleProfInfoStr = saveInfoArr.Item(i).Split(";"c)
+                currProfInfoArrList(i) = New ArrayList
+
+                currProfInfoArrList(i).Add(singleProfInfoStr(0))
+                currProfInfoArrList(i).Add(singleProfInfoStr(1))
+                currProfInfoArrList(i).Add(singleProfInfoStr(2))
+                currProfInfoArrList(i).Add(singleProfInfoStr(3))
+                currProfInfoArrList(i).Add(singleProfInfoStr(4))
+                currProfInfoArrList(i).Add(singleProfInfoStr(5))
+                currProfInfoArrList(i).Add(singleProfInfoStr(6))
+                currProfInfoArrList(i).Add(singleProfInfoStr(7))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(8)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(9)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(10)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(11)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(12)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(13)))
+                currProfInfoArrList(i).Add(singleProfInfoStr(14))
+                currProfInfoArrList(i).Add(singleProfInfoStr(15))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(16)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(17)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(18)))
+                currProfInfoArrList(i).Add(singleProfInfoStr(20))
+
+
+            Next
+
+            calcAll(currProfInfoArrList)
+            If selectedMotor_bool Then
+                ShowSelectedMotorAll(selectedMotorAll(22))
+            End If
+
+        End If
+
+
+    End Sub
+
+    Private Sub cbAWM_all_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAWM_all.CheckedChanged
+        If cbAWM_all.Checked Then
+            ListBox_Recommend.Items.Clear()
+            MotorTypeAll_ComboBox.Text = "AWM"
+            If MotorTypeAll_ComboBox.SelectedIndex <> Motor_Type_ComboBox.SelectedIndex Then
+                Dim oldNewcommand2 = notcommand2 ' 避免造成死循环
+                notcommand2 = False
+                Motor_Type_ComboBox.SelectedIndex = MotorTypeAll_ComboBox.SelectedIndex '这应该是触发了Motor_Type_ComboBox的事件
+                notcommand2 = oldNewcommand2 ' 避免造成死循环
+            End If
+            ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
+            ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
+            Clear_Text_Box_All()
+            selectedMotor_bool = False
+            Dim currProfInfoArrList(saveInfoLength) As ArrayList
+            ToolStripButton8.Enabled = True
+
+            For i As Integer = 0 To saveInfoLength
+                prev_pic.Enabled = False
+                next_pic.Enabled = False
+                If LanguageToolStripBtn.Text = "English Version" Then
+                    profileno_Label.Text = "综合轨迹"
+                Else
+                    profileno_Label.Text = "Overall Profile"
+                End If
+                Dim singleProfInfoStr() As String = Nothing
+                singleProfInfoStr = saveInfoArr.Item(i).Split(";"c)
+                currProfInfoArrList(i) = New ArrayList
+
+                currProfInfoArrList(i).Add(singleProfInfoStr(0))
+                currProfInfoArrList(i).Add(singleProfInfoStr(1))
+                currProfInfoArrList(i).Add(singleProfInfoStr(2))
+                currProfInfoArrList(i).Add(singleProfInfoStr(3))
+                currProfInfoArrList(i).Add(singleProfInfoStr(4))
+                currProfInfoArrList(i).Add(singleProfInfoStr(5))
+                currProfInfoArrList(i).Add(singleProfInfoStr(6))
+                currProfInfoArrList(i).Add(singleProfInfoStr(7))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(8)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(9)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(10)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(11)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(12)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(13)))
+                currProfInfoArrList(i).Add(singleProfInfoStr(14))
+                currProfInfoArrList(i).Add(singleProfInfoStr(15))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(16)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(17)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(18)))
+                currProfInfoArrList(i).Add(singleProfInfoStr(20))
+
+
+            Next
+
+            calcAll(currProfInfoArrList)
+            If selectedMotor_bool Then
+                ShowSelectedMotorAll(selectedMotorAll(22))
+            End If
+
+        End If
+    End Sub
+
+    Private Sub cbAUM_all_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAUM_all.CheckedChanged
+        If cbAUM_all.Checked Then
+            ListBox_Recommend.Items.Clear()
+            MotorTypeAll_ComboBox.Text = "AUM"
+            If MotorTypeAll_ComboBox.SelectedIndex <> Motor_Type_ComboBox.SelectedIndex Then
+                Dim oldNewcommand2 = notcommand2 ' 避免造成死循环
+                notcommand2 = False
+                Motor_Type_ComboBox.SelectedIndex = MotorTypeAll_ComboBox.SelectedIndex '这应该是触发了Motor_Type_ComboBox的事件
+                notcommand2 = oldNewcommand2 ' 避免造成死循环
+            End If
+            ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
+            ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
+            Clear_Text_Box_All()
+            selectedMotor_bool = False
+            Dim currProfInfoArrList(saveInfoLength) As ArrayList
+            ToolStripButton8.Enabled = True
+
+            For i As Integer = 0 To saveInfoLength
+                prev_pic.Enabled = False
+                next_pic.Enabled = False
+                If LanguageToolStripBtn.Text = "English Version" Then
+                    profileno_Label.Text = "综合轨迹"
+                Else
+                    profileno_Label.Text = "Overall Profile"
+                End If
+                Dim singleProfInfoStr() As String = Nothing
+                singleProfInfoStr = saveInfoArr.Item(i).Split(";"c)
+                currProfInfoArrList(i) = New ArrayList
+
+                currProfInfoArrList(i).Add(singleProfInfoStr(0))
+                currProfInfoArrList(i).Add(singleProfInfoStr(1))
+                currProfInfoArrList(i).Add(singleProfInfoStr(2))
+                currProfInfoArrList(i).Add(singleProfInfoStr(3))
+                currProfInfoArrList(i).Add(singleProfInfoStr(4))
+                currProfInfoArrList(i).Add(singleProfInfoStr(5))
+                currProfInfoArrList(i).Add(singleProfInfoStr(6))
+                currProfInfoArrList(i).Add(singleProfInfoStr(7))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(8)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(9)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(10)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(11)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(12)))
+                currProfInfoArrList(i).Add(Convert.ToInt16(singleProfInfoStr(13)))
+                currProfInfoArrList(i).Add(singleProfInfoStr(14))
+                currProfInfoArrList(i).Add(singleProfInfoStr(15))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(16)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(17)))
+                currProfInfoArrList(i).Add(Convert.ToBoolean(singleProfInfoStr(18)))
+                currProfInfoArrList(i).Add(singleProfInfoStr(20))
+
+
+            Next
+
+            calcAll(currProfInfoArrList)
+            If selectedMotor_bool Then
+                ShowSelectedMotorAll(selectedMotorAll(22))
+            End If
+
+        End If
+    End Sub
+
+
+End Class
