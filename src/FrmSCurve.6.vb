@@ -28,7 +28,7 @@ Partial Public Class FrmSCurve
         document.Add(New Chunk(" "))
 
         ' A small grey marker placed before the header image on the first page.
-        Dim revision As New Chunk(" 1.0.", FontFactory.GetFont("Helvetica", 5, Font.NORMAL, BaseColor.GRAY))
+        Dim revision As New Chunk(" 1.0.", FontFactory.GetFont("Helvetica", 5, iTextSharp.text.Font.NORMAL, BaseColor.GRAY))
         document.Add(revision)
 
         template_header(document)
@@ -155,7 +155,7 @@ Partial Public Class FrmSCurve
         subThanksCell1.BorderWidth = 0
         subThanksCell1.BackgroundColor = BaseColor.WHITE
 
-        Dim campkEyBlue As New Font(ChineseFont, 35, Font.NORMAL, BaseColor.RED)
+        Dim campkEyBlue As New Font(ChineseFont, 35, iTextSharp.text.Font.NORMAL, BaseColor.RED)
         ' The newline inside the chunk splits the text into two lines within the centered cell.
         subThanksCell3 = New Chunk("            Thank You" & ControlChars.NewLine & "Look Forward to Cooperating With You！", campkEyBlue)
         subThanksCell.AddElement(subThanksCell3)
@@ -169,7 +169,7 @@ Partial Public Class FrmSCurve
         subThankTable.SetWidths(New Integer() {12, 400, 12})
         Dim revision0 As New Chunk
         ' A 3 pt white space chunk adds a thin gap above and below the table without visible text.
-        revision0 = New Chunk(" ", New Font(ChineseFont, 3, Font.NORMAL, BaseColor.WHITE))
+        revision0 = New Chunk(" ", New Font(ChineseFont, 3, iTextSharp.text.Font.NORMAL, BaseColor.WHITE))
 
         document.Add(revision0)
         document.Add(subThankTable)
@@ -194,7 +194,7 @@ Partial Public Class FrmSCurve
         subThanksCell5.BorderWidth = 0
         subThanksCell5.BackgroundColor = BaseColor.WHITE
 
-        Dim campkEyBlue1 As New Font(ChineseFont, 20, Font.NORMAL, BaseColor.BLACK)
+        Dim campkEyBlue1 As New Font(ChineseFont, 20, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
         subThanksCell7 = New Chunk("Contact Us", campkEyBlue1)
         subThanksCell4.AddElement(subThanksCell7)
 
@@ -205,7 +205,7 @@ Partial Public Class FrmSCurve
         subThankTable1.SetWidths(New Integer() {12, 400, 12})
         Dim revision2 As New Chunk
 
-        revision2 = New Chunk(" ", New Font(ChineseFont, 3, Font.NORMAL, BaseColor.BLACK))
+        revision2 = New Chunk(" ", New Font(ChineseFont, 3, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
 
         document.Add(revision2)
         document.Add(subThankTable1)
@@ -255,34 +255,34 @@ Partial Public Class FrmSCurve
 
         Dim CompanyP As New iTextSharp.text.Paragraph
 
-        Dim Company_Ct As New iTextSharp.text.Chunk("Company Name : ", New iTextSharp.text.Font(ChineseFont, 12, Font.BOLD, BaseColor.BLACK))
-        Dim Company_CN As New iTextSharp.text.Chunk(CompanyName_TextBox.Text & ControlChars.NewLine, New iTextSharp.text.Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK))
+        Dim Company_Ct As New iTextSharp.text.Chunk("Company Name : ", New iTextSharp.text.Font(ChineseFont, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK))
+        Dim Company_CN As New iTextSharp.text.Chunk(CompanyName_TextBox.Text & ControlChars.NewLine, New iTextSharp.text.Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         CompanyP.Add(Company_Ct)
         CompanyP.Add(Company_CN)
-        Dim CountryName_Ct As New iTextSharp.text.Chunk("Country : ", New iTextSharp.text.Font(ChineseFont, 12, Font.BOLD, BaseColor.BLACK))
-        Dim CountryName_CN As New iTextSharp.text.Chunk(CompanyCountry_ComboBox.Text & ControlChars.NewLine, New iTextSharp.text.Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK))
+        Dim CountryName_Ct As New iTextSharp.text.Chunk("Country : ", New iTextSharp.text.Font(ChineseFont, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK))
+        Dim CountryName_CN As New iTextSharp.text.Chunk(CompanyCountry_ComboBox.Text & ControlChars.NewLine, New iTextSharp.text.Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         CompanyP.Add(CountryName_Ct)
         CompanyP.Add(CountryName_CN)
 
-        Dim EngineerName_Ct As New iTextSharp.text.Chunk("Engineer Name : ", New iTextSharp.text.Font(ChineseFont, 12, Font.BOLD, BaseColor.BLACK))
-        Dim EngineerName_CN As New iTextSharp.text.Chunk(CustName_TextBox.Text & ControlChars.NewLine, New iTextSharp.text.Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK))
+        Dim EngineerName_Ct As New iTextSharp.text.Chunk("Engineer Name : ", New iTextSharp.text.Font(ChineseFont, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK))
+        Dim EngineerName_CN As New iTextSharp.text.Chunk(CustName_TextBox.Text & ControlChars.NewLine, New iTextSharp.text.Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         CompanyP.Add(EngineerName_Ct)
         CompanyP.Add(EngineerName_CN)
 
-        Dim Title_Ct As New iTextSharp.text.Chunk("Title : ", New iTextSharp.text.Font(ChineseFont, 12, Font.BOLD, BaseColor.BLACK))
-        Dim Title_CN As New iTextSharp.text.Chunk(CustTitle_TextBox.Text & ControlChars.NewLine, New iTextSharp.text.Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK))
+        Dim Title_Ct As New iTextSharp.text.Chunk("Title : ", New iTextSharp.text.Font(ChineseFont, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK))
+        Dim Title_CN As New iTextSharp.text.Chunk(CustTitle_TextBox.Text & ControlChars.NewLine, New iTextSharp.text.Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         CompanyP.Add(Title_Ct)
         CompanyP.Add(Title_CN)
 
-        Dim ContactNo_Ct As New iTextSharp.text.Chunk("Contact NO. : ", New iTextSharp.text.Font(ChineseFont, 12, Font.BOLD, BaseColor.BLACK))
+        Dim ContactNo_Ct As New iTextSharp.text.Chunk("Contact NO. : ", New iTextSharp.text.Font(ChineseFont, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK))
         ' Area code and number are joined as "(+code) number". For example, area code 1 and number
         ' 5550100 print "(+1) 5550100".
-        Dim ContactNo_CN As New iTextSharp.text.Chunk("(+" & CustAreaCode_TextBox.Text & ") " & CustContact_TextBox.Text & ControlChars.NewLine, New iTextSharp.text.Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK))
+        Dim ContactNo_CN As New iTextSharp.text.Chunk("(+" & CustAreaCode_TextBox.Text & ") " & CustContact_TextBox.Text & ControlChars.NewLine, New iTextSharp.text.Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         CompanyP.Add(ContactNo_Ct)
         CompanyP.Add(ContactNo_CN)
 
-        Dim EmailAddress_Ct As New iTextSharp.text.Chunk("Email Address : ", New iTextSharp.text.Font(ChineseFont, 12, Font.BOLD, BaseColor.BLACK))
-        Dim EmailAddress_CN As New iTextSharp.text.Chunk(CustEmail_TextBox.Text & ControlChars.NewLine, New iTextSharp.text.Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK))
+        Dim EmailAddress_Ct As New iTextSharp.text.Chunk("Email Address : ", New iTextSharp.text.Font(ChineseFont, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK))
+        Dim EmailAddress_CN As New iTextSharp.text.Chunk(CustEmail_TextBox.Text & ControlChars.NewLine, New iTextSharp.text.Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         CompanyP.Add(EmailAddress_Ct)
         CompanyP.Add(EmailAddress_CN)
 
@@ -366,7 +366,7 @@ Partial Public Class FrmSCurve
         MainTableLeftMID.BorderWidth = 0
         MainTableLeftMID.VerticalAlignment = Element.ALIGN_TOP
         MainTableLeftMID.BackgroundColor = BaseColor.WHITE
-        Dim RemarksHeader As New Paragraph(New Chunk(OtherDescriptions, New Font(ChineseFont, 15, Font.NORMAL, BaseColor.BLACK)))
+        Dim RemarksHeader As New Paragraph(New Chunk(OtherDescriptions, New Font(ChineseFont, 15, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)))
         RemarksHeader.Alignment = Element.ALIGN_TOP
 
         MainTableLeftMID.AddElement(RemarksHeader)
@@ -402,7 +402,7 @@ Partial Public Class FrmSCurve
         subCenterCell.BorderWidth = 0
         subCenterCell.BorderWidth = 0
         subCenterCell.BackgroundColor = BaseColor.WHITE
-        Dim campkBlack As New Font(ChineseFont, 30, Font.NORMAL, BaseColor.BLACK)
+        Dim campkBlack As New Font(ChineseFont, 30, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
         subLeftCell.AddElement(New Chunk(subheader, campkBlack)) 'subject
 
         main_table.AddCell(subCenterCell)  ' Free Cell
@@ -413,7 +413,7 @@ Partial Public Class FrmSCurve
 
         Dim revision0 As New Chunk
         ' A 3 pt space chunk acts as a thin spacer around the heading table.
-        revision0 = New Chunk(" ", New Font(ChineseFont, 3, Font.NORMAL, BaseColor.BLACK))
+        revision0 = New Chunk(" ", New Font(ChineseFont, 3, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
 
         document.Add(revision0)
         document.Add(main_table)
@@ -428,10 +428,10 @@ Partial Public Class FrmSCurve
         emptySpace.BorderWidth = 0
         emptySpace.BackgroundColor = BaseColor.WHITE
 
-        Dim jpgVelocity = Image.GetInstance(VelocityPlot, Imaging.ImageFormat.Bmp)
+        Dim jpgVelocity = Image.GetInstance(ImageBytes(VelocityPlot, Imaging.ImageFormat.Bmp))
         jpgVelocity.ScaleToFit(450, height)
         jpgVelocity.SetAbsolutePosition(0, 0)
-        Dim jpgForce As Image = Image.GetInstance(ForcePlot, Imaging.ImageFormat.Bmp)
+        Dim jpgForce As Image = Image.GetInstance(ImageBytes(ForcePlot, Imaging.ImageFormat.Bmp))
         ' ScaleToFit keeps the aspect ratio inside a 450 by height box. With height 1600, width is
         ' usually the limit: a 900 x 600 capture becomes 450 x 300.
         jpgForce.ScaleToFit(450, height)
@@ -459,7 +459,7 @@ Partial Public Class FrmSCurve
         subTubeTitleCell1.MinimumHeight = 15
         subTubeTitleCell1.VerticalAlignment = Element.ALIGN_MIDDLE
         subTubeTitleCell1.HorizontalAlignment = Element.ALIGN_CENTER
-        Dim Title1Paragraph As New Paragraph(New Chunk("Graph Of Force", New Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK)))
+        Dim Title1Paragraph As New Paragraph(New Chunk("Graph Of Force", New Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)))
         ' Alignment 1 is Element.ALIGN_CENTER.
         Title1Paragraph.Alignment = 1
         subTubeTitleCell1.AddElement(Title1Paragraph)
@@ -469,14 +469,14 @@ Partial Public Class FrmSCurve
         subTubeTitleCell5.MinimumHeight = 15
         subTubeTitleCell5.VerticalAlignment = Element.ALIGN_MIDDLE
         subTubeTitleCell5.HorizontalAlignment = Element.ALIGN_CENTER
-        Dim Title2Paragraph As New Paragraph(New Chunk("Graph Of Velocity", New Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK)))
+        Dim Title2Paragraph As New Paragraph(New Chunk("Graph Of Velocity", New Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)))
         Title2Paragraph.Alignment = 1
         subTubeTitleCell5.AddElement(Title2Paragraph)
 
         Dim subTubeTitleCell2 As New PdfPCell
         subTubeTitleCell2.HasBorder(0)
         subTubeTitleCell2.BorderWidth = 0
-        subTubeTitleCell2.AddElement(New Paragraph(New Chunk(specs & ControlChars.NewLine, New Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK))))
+        subTubeTitleCell2.AddElement(New Paragraph(New Chunk(specs & ControlChars.NewLine, New Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))))
 
         subTubeTitleCell2.BackgroundColor = New BaseColor(237, 237, 237)
 

@@ -96,28 +96,28 @@ Partial Public Class FrmSCurve
 
         ' ChineseFont must already be loaded, because the warning text and specs use it for the
         ' Chinese characters.
-        Dim tagline As New Chunk("Motor Specifications" & Environment.NewLine, New Font(ChineseFont, 15, Font.NORMAL, BaseColor.BLACK))
+        Dim tagline As New Chunk("Motor Specifications" & Environment.NewLine, New Font(ChineseFont, 15, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
 
 
         pcellLeft = New PdfPCell()
         pcellLeft.HasBorder(0)
         pcellLeft.BorderWidth = 0
         pcellLeft.BackgroundColor = New iTextSharp.text.BaseColor(237, 237, 237)
-        Dim line1 As New Chunk(spec1, New Font(ChineseFont, 10, Font.NORMAL, BaseColor.BLACK))
+        Dim line1 As New Chunk(spec1, New Font(ChineseFont, 10, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         pcellLeft.AddElement(New Paragraph(tagline))
         pcellLeft.AddElement(New Paragraph(line1))
 
 
         ' The leading NewLine leaves a blank line between the first value block and this heading.
-        Dim tagline2 As New Chunk(Environment.NewLine & "Motor Actual Application Values" & Environment.NewLine, New Font(ChineseFont, 15, Font.NORMAL, BaseColor.BLACK))
+        Dim tagline2 As New Chunk(Environment.NewLine & "Motor Actual Application Values" & Environment.NewLine, New Font(ChineseFont, 15, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
 
 
         pcellRight = New PdfPCell()
         pcellRight.HasBorder(0)
         pcellRight.BorderWidth = 0
         pcellRight.BackgroundColor = New iTextSharp.text.BaseColor(237, 237, 237)
-        Dim line2 As New Chunk(spec2, New Font(ChineseFont, 10, Font.NORMAL, BaseColor.BLACK))
-        Dim line2b As New Chunk(spec2b, New Font(ChineseFont, 10, Font.NORMAL, BaseColor.BLACK))
+        Dim line2 As New Chunk(spec2, New Font(ChineseFont, 10, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
+        Dim line2b As New Chunk(spec2b, New Font(ChineseFont, 10, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         ' The first block of application values sits above the "Motor Actual Application Values"
         ' heading, and spec2b follows it.
         pcellRight.AddElement(New Paragraph(line2))
@@ -130,7 +130,7 @@ Partial Public Class FrmSCurve
         pcellGap.HasBorder(0)
         pcellGap.BorderWidth = 0
         pcellGap.BackgroundColor = BaseColor.WHITE
-        pcellGap.AddElement(New Chunk(" ", New Font(ChineseFont, 8, Font.NORMAL, BaseColor.BLACK)))
+        pcellGap.AddElement(New Chunk(" ", New Font(ChineseFont, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)))
 
         myTable.AddCell(pcell)
 
@@ -174,7 +174,7 @@ Partial Public Class FrmSCurve
 
         Dim chk As Chunk
         ' The white text is only readable against the gray cell background.
-        chk = New Chunk(subheader, New Font(ChineseFont, 15, Font.NORMAL, BaseColor.WHITE))
+        chk = New Chunk(subheader, New Font(ChineseFont, 15, iTextSharp.text.Font.NORMAL, BaseColor.WHITE))
         pcell.AddElement(chk)
 
         ' The first row is white margin, gray heading, white margin. The remaining white cells
@@ -204,7 +204,7 @@ Partial Public Class FrmSCurve
         chk2 = New Chunk()
 
         ' The blank chunks before and after the table add vertical spacing around the heading.
-        chk2 = New Chunk(" ", New Font(ChineseFont, 15, Font.NORMAL, BaseColor.WHITE))
+        chk2 = New Chunk(" ", New Font(ChineseFont, 15, iTextSharp.text.Font.NORMAL, BaseColor.WHITE))
         document.Add(chk2)
         document.Add(myTable)
         document.Add(chk2)

@@ -305,6 +305,23 @@ Partial Public Class MotorSizer_Dialog
     End Function
 
     ''' <summary>
+    ''' Shows the panel of each product ticked for the quotation and hides the others, and sets
+    ''' the pictures the report takes. Called at Load with Nothing, so it ignores its arguments.
+    ''' </summary>
+    Private Sub RFQrefresh_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Panel6.Visible = RFQEncoder_CheckBox.Checked
+        Panel10.Visible = RFQEncoder_CheckBox.Checked
+        Panel9.Visible = RFQServodrive_CheckBox.Checked
+        Panel8.Visible = RFQMC_CheckBox.Checked
+        RFQres2_TextBox.Enabled = RFQres2_RadioButton.Checked
+        TextBox1.Text = If(RFQMotor_CheckBox.Checked, If(ComboBox2.Text <> "", ComboBox2.Text, ComboBox1.Text), "")
+        Re_Motor_PictureBox.Image = If(RFQMotor_CheckBox.Checked, Pre_Motor_PictureBox.Image, Nothing)
+        Drive_PictureBox.Image = System.Drawing.Image.FromFile(picPath & If(RFQServodrive_CheckBox.Checked, "\Control.png", "\null.png"))
+        Encoder_PictureBox.Image = System.Drawing.Image.FromFile(picPath & If(RFQEncoder_CheckBox.Checked, "\encoder.png", "\null.png"))
+        Controler_PictureBox.Image = System.Drawing.Image.FromFile(picPath & If(RFQMC_CheckBox.Checked, "\CI.png", "\null.png"))
+    End Sub
+
+    ''' <summary>
     ''' Puts a drive picture into the cell when the request checkbox is ticked, or the placeholder
     ''' image otherwise, so the layout is the same either way. Always returns True.
     ''' </summary>
@@ -323,7 +340,7 @@ Partial Public Class MotorSizer_Dialog
 
 
         ' The System.Drawing image is re-encoded as BMP before iTextSharp embeds it.
-        image = iTextSharp.text.Image.GetInstance(Drive_PictureBox.Image, System.Drawing.Imaging.ImageFormat.Bmp)
+        image = iTextSharp.text.Image.GetInstance(ImageBytes(Drive_PictureBox.Image, System.Drawing.Imaging.ImageFormat.Bmp))
 
         ' ScaleToFit keeps the aspect ratio within 540 x 305 points. For example, a 1080 x 400
         ' picture scales by 0.5 to 540 x 200.
@@ -351,7 +368,7 @@ Partial Public Class MotorSizer_Dialog
             Encoder_PictureBox.Image = System.Drawing.Image.FromFile(picPath & "\null.png")
         End If
 
-        image = iTextSharp.text.Image.GetInstance(Encoder_PictureBox.Image, System.Drawing.Imaging.ImageFormat.Bmp)
+        image = iTextSharp.text.Image.GetInstance(ImageBytes(Encoder_PictureBox.Image, System.Drawing.Imaging.ImageFormat.Bmp))
 
         image.ScaleToFit(540, 305)
 
@@ -376,7 +393,7 @@ Partial Public Class MotorSizer_Dialog
             Controler_PictureBox.Image = System.Drawing.Image.FromFile(picPath & "\null.png")
         End If
 
-        image = iTextSharp.text.Image.GetInstance(Controler_PictureBox.Image, System.Drawing.Imaging.ImageFormat.Bmp)
+        image = iTextSharp.text.Image.GetInstance(ImageBytes(Controler_PictureBox.Image, System.Drawing.Imaging.ImageFormat.Bmp))
 
         image.ScaleToFit(540, 305)
 

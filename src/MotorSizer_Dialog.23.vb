@@ -36,7 +36,7 @@ Partial Public Class MotorSizer_Dialog
 
         ' ChineseFont must be loaded before any of these templates run, because the text fonts are
         ' built from it.
-        Dim chunk As New Chunk(subheader, New Font(ChineseFont, 30, Font.NORMAL, BaseColor.BLACK))
+        Dim chunk As New Chunk(subheader, New Font(ChineseFont, 30, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         headerCell.AddElement(chunk)
         Table.AddCell(nospacecell)
         Table.AddCell(headerCell)
@@ -50,7 +50,7 @@ Partial Public Class MotorSizer_Dialog
         Dim Emptychunk As New Chunk
 
         ' A 3-point space before and after the table gives a small vertical gap.
-        Emptychunk = New Chunk(" ", New Font(ChineseFont, 3, Font.NORMAL, BaseColor.BLACK))
+        Emptychunk = New Chunk(" ", New Font(ChineseFont, 3, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         document.Add(Emptychunk)
         document.Add(Table)
         document.Add(Emptychunk)
@@ -75,7 +75,7 @@ Partial Public Class MotorSizer_Dialog
         nospacecell.BorderWidth = 0
         nospacecell.BackgroundColor = BaseColor.WHITE
 
-        Dim chunk As New Chunk(subheader, New Font(ChineseFont, 15, Font.NORMAL, BaseColor.WHITE))
+        Dim chunk As New Chunk(subheader, New Font(ChineseFont, 15, iTextSharp.text.Font.NORMAL, BaseColor.WHITE))
         headerCell.AddElement(chunk)
         Table.AddCell(nospacecell)
         Table.AddCell(headerCell)
@@ -100,7 +100,7 @@ Partial Public Class MotorSizer_Dialog
         Dim Emptychunk As New Chunk
 
         ' The spacer is white 15-point text, so it adds a gap without leaving a visible mark.
-        Emptychunk = New Chunk(" ", New Font(ChineseFont, 15, Font.NORMAL, BaseColor.WHITE))
+        Emptychunk = New Chunk(" ", New Font(ChineseFont, 15, iTextSharp.text.Font.NORMAL, BaseColor.WHITE))
         document.Add(Emptychunk)
         document.Add(Table)
         document.Add(Emptychunk)
@@ -119,10 +119,10 @@ Partial Public Class MotorSizer_Dialog
 
             'this is for individual velocity graph
             Dim imageP1 As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance( _
-                SingleVelocityImage(c), System.Drawing.Imaging.ImageFormat.Bmp)
+                ImageBytes(SingleVelocityImage(c), System.Drawing.Imaging.ImageFormat.Bmp))
             '                                                            ^ add bmp image into jpg image
             Dim imageP2 As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance( _
-                SingleForceImage(c), System.Drawing.Imaging.ImageFormat.Bmp)
+                ImageBytes(SingleForceImage(c), System.Drawing.Imaging.ImageFormat.Bmp))
             ' ScaleAbsolute sets both sides, so every graph is drawn at 200 x 100 points whatever
             ' its own aspect ratio.
             imageP1.ScaleAbsoluteWidth(200)
@@ -182,9 +182,9 @@ Partial Public Class MotorSizer_Dialog
             leftspecscell.HasBorder(0)
             leftspecscell.BorderWidth = 0
             leftspecscell.BackgroundColor = New BaseColor(237, 237, 237)
-            Dim leftchunk As New Chunk(leftspecs, New Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK))
+            Dim leftchunk As New Chunk(leftspecs, New Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
             ' Profiles are labelled from 0, the same as the array index.
-            leftspecscell.AddElement(New Paragraph(New Chunk("Profile  " & c.ToString & Environment.NewLine & Environment.NewLine, iTextSharp.text.FontFactory.GetFont("Helvetica", 8, Font.UNDERLINE, BaseColor.BLACK))))
+            leftspecscell.AddElement(New Paragraph(New Chunk("Profile  " & c.ToString & Environment.NewLine & Environment.NewLine, iTextSharp.text.FontFactory.GetFont("Helvetica", 8, iTextSharp.text.Font.UNDERLINE, BaseColor.BLACK))))
 
             leftspecscell.AddElement(New Paragraph(leftchunk))
             leftspecscell.VerticalAlignment = Element.ALIGN_TOP
@@ -193,7 +193,7 @@ Partial Public Class MotorSizer_Dialog
             rightspecscell.HasBorder(0)
             rightspecscell.BorderWidth = 0
             rightspecscell.BackgroundColor = New BaseColor(237, 237, 237)
-            Dim rightchunk As New Chunk(rightspecs, New Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK))
+            Dim rightchunk As New Chunk(rightspecs, New Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
             rightspecscell.AddElement(New Paragraph(rightchunk))
             rightspecscell.VerticalAlignment = Element.ALIGN_TOP
 
@@ -210,7 +210,7 @@ Partial Public Class MotorSizer_Dialog
             tabley1.SetWidths(widths1)
 
             Dim emptychunk As New Chunk
-            emptychunk = New Chunk(" ", New Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK))
+            emptychunk = New Chunk(" ", New Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
 
             document.Add(emptychunk)
             document.Add(tabley1)
@@ -289,23 +289,23 @@ Partial Public Class MotorSizer_Dialog
         ' When the button reads "English Version" the headings are written in Chinese, and in
         ' English otherwise. The same test picks the graph titles in template_AllProfile.
         If (LanguageToolStripBtn.Text = "English Version") Then
-            schunk = New Chunk("电机参数" & Environment.NewLine, New Font(ChineseFont, 15, Font.NORMAL, BaseColor.BLACK))
+            schunk = New Chunk("电机参数" & Environment.NewLine, New Font(ChineseFont, 15, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         Else
-            schunk = New Chunk("Motor Specifications" & Environment.NewLine, New Font(ChineseFont, 15, Font.NORMAL, BaseColor.BLACK))
+            schunk = New Chunk("Motor Specifications" & Environment.NewLine, New Font(ChineseFont, 15, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         End If
         'specification area of the motor
         Dim spec_mcell As New PdfPCell()
         spec_mcell.HasBorder(0)
         spec_mcell.BorderWidth = 0
         spec_mcell.BackgroundColor = New BaseColor(237, 237, 237)
-        Dim achunk As New Chunk(spec1, New Font(ChineseFont, 10, Font.NORMAL, BaseColor.BLACK))
+        Dim achunk As New Chunk(spec1, New Font(ChineseFont, 10, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         spec_mcell.AddElement(New Paragraph(schunk))
         spec_mcell.AddElement(New Paragraph(achunk))
 
         If (LanguageToolStripBtn.Text = "English Version") Then
-            bchunk = New Chunk(Environment.NewLine & "电机实际应用值" & Environment.NewLine, New Font(ChineseFont, 15, Font.NORMAL, BaseColor.BLACK))
+            bchunk = New Chunk(Environment.NewLine & "电机实际应用值" & Environment.NewLine, New Font(ChineseFont, 15, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         Else
-            bchunk = New Chunk(Environment.NewLine & "Motor Actual Application Values" & Environment.NewLine, New Font(ChineseFont, 15, Font.NORMAL, BaseColor.BLACK))
+            bchunk = New Chunk(Environment.NewLine & "Motor Actual Application Values" & Environment.NewLine, New Font(ChineseFont, 15, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         End If
 
         'motor information
@@ -313,8 +313,8 @@ Partial Public Class MotorSizer_Dialog
         motor.HasBorder(0)
         motor.BorderWidth = 0
         motor.BackgroundColor = New BaseColor(237, 237, 237)
-        Dim bichunk As New Chunk(spec2, New Font(ChineseFont, 10, Font.NORMAL, BaseColor.BLACK))
-        Dim b2ichunk As New Chunk(spec2b, New Font(ChineseFont, 10, Font.NORMAL, BaseColor.BLACK))
+        Dim bichunk As New Chunk(spec2, New Font(ChineseFont, 10, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
+        Dim b2ichunk As New Chunk(spec2b, New Font(ChineseFont, 10, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))
         ' The actual-values heading sits between spec2 and spec2b, so spec2 is printed above it.
         motor.AddElement(New Paragraph(bichunk))
         motor.AddElement(New Paragraph(bchunk))
@@ -324,7 +324,7 @@ Partial Public Class MotorSizer_Dialog
         emptycell.HasBorder(0)
         emptycell.BorderWidth = 0
         emptycell.BackgroundColor = BaseColor.WHITE
-        emptycell.AddElement(New Chunk(" ", New Font(ChineseFont, 8, Font.NORMAL, BaseColor.BLACK)))
+        emptycell.AddElement(New Chunk(" ", New Font(ChineseFont, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)))
 
         headert.AddCell(mainheadercell)
         headert.AddCell(spec_mcell)
@@ -361,7 +361,7 @@ Partial Public Class MotorSizer_Dialog
         SidesCell.BorderWidth = 0
         SidesCell.VerticalAlignment = Element.ALIGN_TOP
         SidesCell.BackgroundColor = BaseColor.WHITE
-        Dim par = New Paragraph(New Chunk(OtherDescriptions, New Font(ChineseFont, 15, Font.NORMAL, BaseColor.BLACK)))
+        Dim par = New Paragraph(New Chunk(OtherDescriptions, New Font(ChineseFont, 15, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)))
         par.Alignment = Element.ALIGN_TOP
         SidesCell.AddElement(par)
         SidesCell.VerticalAlignment = Element.ALIGN_TOP
@@ -456,7 +456,7 @@ Partial Public Class MotorSizer_Dialog
 
         Dim Emptychunk As New Chunk
 
-        Emptychunk = New Chunk(" ", FontFactory.GetFont("Helvetica", 3, Font.NORMAL, BaseColor.WHITE))
+        Emptychunk = New Chunk(" ", FontFactory.GetFont("Helvetica", 3, iTextSharp.text.Font.NORMAL, BaseColor.WHITE))
         document.Add(Table)
 
     End Sub
@@ -483,7 +483,7 @@ Partial Public Class MotorSizer_Dialog
 
         Dim Emptychunk As New Chunk
 
-        Emptychunk = New Chunk(" ", FontFactory.GetFont("Helvetica", 3, Font.NORMAL, BaseColor.WHITE))
+        Emptychunk = New Chunk(" ", FontFactory.GetFont("Helvetica", 3, iTextSharp.text.Font.NORMAL, BaseColor.WHITE))
         document.Add(Table)
 
     End Sub
@@ -498,13 +498,13 @@ Partial Public Class MotorSizer_Dialog
         emptycell.BorderWidth = 0
         emptycell.BackgroundColor = BaseColor.WHITE
 
-        Dim image1 As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(VelocityPlot, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim image1 As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(ImageBytes(VelocityPlot, System.Drawing.Imaging.ImageFormat.Bmp))
         '                                                            ^ add bmp image into jpg image
         image1.ScaleToFit(200, height)
         image1.SetAbsolutePosition(0, 0)
 
 
-        Dim image2 As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(ForcePlot, System.Drawing.Imaging.ImageFormat.Bmp)
+        Dim image2 As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(ImageBytes(ForcePlot, System.Drawing.Imaging.ImageFormat.Bmp))
         image2.ScaleToFit(200, height)
         image2.SetAbsolutePosition(0, 0)
 
@@ -537,9 +537,9 @@ Partial Public Class MotorSizer_Dialog
         celltext1.HorizontalAlignment = 1
         Dim par1 As Paragraph
         If (LanguageToolStripBtn.Text = "English Version") Then
-            par1 = New Paragraph(New Chunk("推力图", New Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK)))
+            par1 = New Paragraph(New Chunk("推力图", New Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)))
         Else
-            par1 = New Paragraph(New Chunk("Graph Of Force", New Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK)))
+            par1 = New Paragraph(New Chunk("Graph Of Force", New Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)))
         End If
         par1.Alignment = 1
         celltext1.AddElement(par1)
@@ -552,9 +552,9 @@ Partial Public Class MotorSizer_Dialog
         celltext2.HorizontalAlignment = 1
         Dim par2 As Paragraph
         If (LanguageToolStripBtn.Text = "English Version") Then
-            par2 = New Paragraph(New Chunk("速度图", New Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK)))
+            par2 = New Paragraph(New Chunk("速度图", New Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)))
         Else
-            par2 = New Paragraph(New Chunk("Graph Of Velo", New Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK)))
+            par2 = New Paragraph(New Chunk("Graph Of Velo", New Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)))
         End If
         par2.Alignment = Element.ALIGN_CENTER
 
@@ -563,7 +563,7 @@ Partial Public Class MotorSizer_Dialog
         Dim celldescription As New PdfPCell
         celldescription.HasBorder(0)
         celldescription.BorderWidth = 0
-        celldescription.AddElement(New Paragraph(New Chunk(specs & Environment.NewLine, New Font(ChineseFont, 12, Font.NORMAL, BaseColor.BLACK))))
+        celldescription.AddElement(New Paragraph(New Chunk(specs & Environment.NewLine, New Font(ChineseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK))))
         celldescription.BackgroundColor = New BaseColor(237, 237, 237)
 
 

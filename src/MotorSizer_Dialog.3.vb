@@ -28,6 +28,14 @@ Partial Public Class MotorSizer_Dialog
     Public selectedMotor_bool As Boolean
     Private picPath As String
     Private curMotor As Integer
+    ' The program's version, as MainMenu shows it: the title shows versionNumber, and the .akb
+    ' file stores currVersion.
+    Private Const versionNumber As String = "V2.2"
+    Private Const currVersion As String = "2.2"
+    ' The created date in en-US order without "/", since it goes into the .akb file name.
+    Public DateParam As String
+    Public selectedMotorAll_index As Integer = -1
+    Private driveDB() As driveParam
 
     Public Sub TransferDataToLoadTypeRotary(ByRef Mass As Double, ByRef type As Integer, ByRef R As Double, ByRef smallr As Double, ByRef L As Double)
         Mass = LoadTypeMass
