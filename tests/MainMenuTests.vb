@@ -1,17 +1,5 @@
 Imports GarbeNor.My
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
-Public Module FormTestHelp
-    ''' <summary>Closes the form as soon as it is shown, so that a ShowDialog returns.</summary>
-    Public Sub CloseWhenShown(ByVal form As Form, ByVal shown As List(Of String))
-        AddHandler form.Shown, Sub(s, e)
-                                   shown.Add(form.GetType().Name)
-                                   form.BeginInvoke(New MethodInvoker(AddressOf form.Close))
-                               End Sub
-    End Sub
-End Module
-
 Public Class MainMenuTests
     <Fact>
     Public Sub EachButtonOpensItsWindow()
@@ -21,9 +9,12 @@ Public Class MainMenuTests
         CloseWhenShown(MyProject.Forms.Catalogue, shown)
         CloseWhenShown(MyProject.Forms.MotorSizer_Dialog, shown)
         CloseWhenShown(MyProject.Forms.Rotary_Catalog, shown)
-        menu.Catalog.PerformClick()
-        menu.MotorSizer_Button.PerformClick()
-        menu.RotaryCatalog_Button.PerformClick()
+        Dim messages = DismissDialogs(Sub()
+                                          menu.Catalog.PerformClick()
+                                          menu.MotorSizer_Button.PerformClick()
+                                          menu.RotaryCatalog_Button.PerformClick()
+                                      End Sub)
+        Assert.Empty(messages)
         menu.Close()
         Assert.Equal({"Catalogue", "MotorSizer_Dialog", "Rotary_Catalog"}, shown.ToArray())
     End Sub
