@@ -4,10 +4,10 @@ Imports System.Drawing.Drawing2D
 Partial Public Class MotorSizer_Dialog
     Inherits System.Windows.Forms.Form
 
-    ' The top left corner of the plotting region.
+    ' The bottom left corner of the plotting region: the origin, with the zero line at its Y.
     Private start_boundary As Point
 
-    ' The bottom right corner of the plotting region.
+    ' The top right corner of the plotting region.
     Private end_boundary As Point
 
     ' Draw the velocity profile of a move.

@@ -1,7 +1,7 @@
 Partial Public Class MotorSizer_Dialog
     Inherits System.Windows.Forms.Form
 
-    Public selectedMotorAll() As String
+    Public selectedMotorAll(22) As String
 
     Friend WithEvents Label95 As System.Windows.Forms.Label
 

@@ -454,7 +454,9 @@ Partial Public Class MotorSizer_Dialog
         Me.ToolTip1.ToolTipTitle = "Moving Mass Inclue:"
         Me.ToolTip1.IsBalloon = False
         Me.ToolTip1.UseFading = True
-        Me.ToolTip1.Show("Coil Mass+ Slide Block+Load Mass", Mass_TextBox)
+        ' Under Mono, Show throws while the box is not yet on the form (InitializeComponent sets
+        ' the texts before the controls are added).
+        If Mass_TextBox.TopLevelControl IsNot Nothing Then Me.ToolTip1.Show("Coil Mass+ Slide Block+Load Mass", Mass_TextBox)
 
         ' A zero from calcParameters leads to recalculation. Any other value leaves the results as
         ' they are, and if _textbox() returns True, the travel time box turns yellow.

@@ -21,7 +21,7 @@ Partial Public Class MotorSizer_Dialog
     Public MachineName As String
     Public LoadTypeL As Double
 
-    Public saveInfoArr As ArrayList
+    Public saveInfoArr As New ArrayList
 
     Public saveInfoLength As Integer
     Public notcommand3 As Boolean
@@ -52,7 +52,7 @@ Partial Public Class MotorSizer_Dialog
         LoadTypeL = L
     End Sub
 
-    Private Sub MotorSizer_Dialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MotorSizer_Dialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Label3.Items.Clear()
         Label3.Items.Add("m/s")
         Label3.Items.Add("mm/s")
@@ -173,6 +173,10 @@ Partial Public Class MotorSizer_Dialog
         ' The bitmaps take each box's current size. A box resized later keeps the old bitmap size.
         PictureBox1.Image = New Bitmap(PictureBox1.Size.Width, PictureBox1.Size.Height)
         PictureBox2.Image = New Bitmap(PictureBox2.Size.Width, PictureBox2.Size.Height)
+        ' The plot corners leave room for the axis captions: 70 px left of the axes, the time
+        ' caption 30 px below the zero line and the time axis 80 px past the right corner.
+        start_boundary = New Point(80, PictureBox1.Height - 50)
+        end_boundary = New Point(PictureBox1.Width - 90, 20)
         ClearData_Button_Click(sender, e)
         Trapezoid_RadioButton.Checked = True
     End Sub

@@ -9,9 +9,9 @@ Partial Public Class MotorSizer_Dialog
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
 
-    Private PI As Double
+    Private PI As Double = Math.PI
     Public Version As String
-    Public saveStateArr As ArrayList
+    Public saveStateArr As New ArrayList
     Public currProf As Integer
     Public notcommand As Boolean
     Public notcommand2 As Boolean
