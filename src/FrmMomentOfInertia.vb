@@ -41,6 +41,8 @@ Public Class FrmMomentOfInertia
 
     Private Sub FrmMomentOfInertia_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         FRM_SIZER = New MotorSizer_Dialog
+        ' btnAdd writes 14 values a row: index, shape, then label/value pairs.
+        DataGridView1.ColumnCount = 14
 
         Me.TabControl1.SizeMode = TabSizeMode.Fixed
         ' Fixed 1x1 tab headers hide the tabs, so the tree is the only way to switch shape pages.
@@ -152,9 +154,13 @@ Public Class FrmMomentOfInertia
 
 
         ' The totals are written to the default instance of MotorSizer_Dialog, not to FRM_SIZER.
-        ' The labels hold what the row handlers last computed.
-        MotorSizer_Dialog.Mass_TextBox.Text = lblMassSum.Text
-        MotorSizer_Dialog.TextBox5.Text = lblJSum.Text
+        ' The labels hold what the row handlers last computed. In DDR mode the mass box is the
+        ' load inertia plus the rotor inertia kept in TextBox5, which the next DDR pick subtracts.
+        If MotorSizer_Dialog.Motor_Type_ComboBox.Text = "DDR" Then
+            MotorSizer_Dialog.Mass_TextBox.Text = CDbl(lblJSum.Text) + CDbl(MotorSizer_Dialog.TextBox5.Text)
+        Else
+            MotorSizer_Dialog.Mass_TextBox.Text = lblMassSum.Text
+        End If
         Me.Close()
     End Sub
 
@@ -283,6 +289,8 @@ Public Class FrmMomentOfInertia
                                       "d=", m_Perpendicular.ExDiameter.ToString() + "/" + m_Perpendicular.InDiameter.ToString, "L=", m_Perpendicular.Length.ToString)
 
         End If
+        ' RowsAdded may run before the new row's values are stored, so the totals are summed again.
+        DataGridView1_RowsAdded(Nothing, Nothing)
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
@@ -345,7 +353,8 @@ Public Class FrmMomentOfInertia
         Dim rowNo As Integer
 
         ' This uses the same cell 3 and cell 5 layout as the RowsAdded handler, so the totals are
-        ' rebuilt after each delete.
+        ' rebuilt after each delete. The grid has no rows yet while its columns are being added.
+        If DataGridView1.RowCount = 0 Then Exit Sub
         If DataGridView1.Rows(rowNo).Cells(3).Value <> 0 Then
             For rowNo = 0 To DataGridView1.RowCount() - 1
                 Mass += DataGridView1.Rows(rowNo).Cells(3).Value

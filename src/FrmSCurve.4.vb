@@ -8,14 +8,14 @@ Partial Public Class FrmSCurve
     ''' <summary>
     ''' This handler serves both grids. Inputs come only from column 1 of the first grid, and
     ''' results go to column 2 of both grids. Setting a cell value below raises CellValueChanged
-    ''' again, so this handler re-enters while it is writing.
+    ''' again (Mono raises it even for an unchanged value), so only an input cell recalculates.
     ''' </summary>
     Private Sub dgvVelocityProfile1_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvVelocityProfile1.CellValueChanged, dgvVelocityProfile2.CellValueChanged
         Dim timeCal, totalDistanc, cycleTimeCal, distance, velocity, accel_time, decel_time, dwellTime, enteredDwellTime, accel_distance, dwell_distance, acceleration, deceleration, APPAngle, load_mass As Double
         Dim case1 As New Integer
         Dim No_of_Variables_entered As Integer
         Dim Solve_Eq_A, Solve_Eq_B, Solve_Eq_C, Solution_X1, Solution_X2, Soln As Double
-
+        If Not (sender Is dgvVelocityProfile1 AndAlso e.ColumnIndex = 1) Then Exit Sub
 
         ' Index 0 reads six input rows, including accel and decel time. Every other index reads
         ' four. The row-count guards keep the indexing inside grids that are not filled yet.

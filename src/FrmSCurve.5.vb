@@ -382,6 +382,8 @@ Partial Public Class FrmSCurve
 
         Dim iMotortyre As Integer
         Dim strMotorType As String
+        ' The empty new row, or a row whose values are not stored yet, names no motor.
+        If dgvMotorList.CurrentRow Is Nothing OrElse CStr(dgvMotorList.CurrentRow.Cells.Item(2).Value) = "" Then Exit Sub
         Dim strMotorName As String = dgvMotorList.CurrentRow.Cells.Item(2).Value
         Me.lblSelectedMotor.Text = strMotorName
         sTemp = strMotorName

@@ -145,7 +145,7 @@ Partial Public Class MotorSizer_Dialog
     End Sub
 
     Private Sub btnRotaryInertia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRotaryInertia.Click
-        MsgBox("Functional maturating.... ")
+        FrmMomentOfInertia.Show()
 
     End Sub
 

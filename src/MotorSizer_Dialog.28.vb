@@ -432,8 +432,8 @@ Partial Public Class MotorSizer_Dialog
     ''' opens.
     ''' </summary>
     Private Sub cbSCurve_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbSCurve.CheckedChanged
-        Dim dlg As FrmSCurve = New FrmSCurve()
         If cbSCurve.Checked = True Then
+            Dim dlg As FrmSCurve = New FrmSCurve()
             dlg.ShowDialog()
             Me.cbSCurve.Checked = False
         End If

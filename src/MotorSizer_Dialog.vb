@@ -119,7 +119,7 @@ Partial Public Class MotorSizer_Dialog
         Me.btnRotaryInertia.TabIndex = 43
         Me.btnRotaryInertia.Text = "Moment of Inertia"
         Me.btnRotaryInertia.UseVisualStyleBackColor = True
-        Me.btnRotaryInertia.Visible = False
+        Me.btnRotaryInertia.Visible = True
         'btnDeleAll
         Me.btnDeleAll.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.btnDeleAll.Location = New System.Drawing.Point(2, 704)
