@@ -32,7 +32,7 @@ Public Class FrmMomentOfInertia
         Public j As Double
     End Structure
 
-    Dim picPath As String = Application.StartupPath + "\Images\ "
+    Dim picPath As String = Application.StartupPath + "\Images"
     Dim FRM_SIZER As MotorSizer_Dialog
     Dim rowNo As Integer = 0
 
@@ -45,15 +45,15 @@ Public Class FrmMomentOfInertia
         Me.TabControl1.SizeMode = TabSizeMode.Fixed
         ' Fixed 1x1 tab headers hide the tabs, so the tree is the only way to switch shape pages.
         Me.TabControl1.ItemSize = New System.Drawing.Size(1, 1)
-        picShow.Image = Image.FromFile(picPath + "\1-inertia.png")
+        picShow.Image = Image.FromFile((picPath + "\1-inertia.png").Replace("\", "/"))
         Me.TabControl1.SelectedIndex = 0
 
         ' The banner image is chosen by the form title. With the title set in the designer, the
         ' "-en" image is loaded.
         If Me.Text = "计算转动惯量" Then
-            Me.PictureBox1.Image = Image.FromFile(picPath + "\112.png")
+            Me.PictureBox1.Image = Image.FromFile((picPath + "\112.png").Replace("\", "/"))
         Else
-            PictureBox1.Image = Image.FromFile(picPath + "\112-en.png")
+            PictureBox1.Image = Image.FromFile((picPath + "\112-en.png").Replace("\", "/"))
 
         End If
 
@@ -134,7 +134,7 @@ Public Class FrmMomentOfInertia
     End Sub
 
     Private Sub btnRotary_Click(sender As System.Object, e As System.EventArgs)
-        picShow.Image = Image.FromFile(picPath + "\1-inertia.png")
+        picShow.Image = Image.FromFile((picPath + "\1-inertia.png").Replace("\", "/"))
         Me.TabControl1.SelectedIndex = 0
     End Sub
 
@@ -303,13 +303,13 @@ Public Class FrmMomentOfInertia
         ' its tab and picture.
         If str = "Rotary" Then
             Me.TabControl1.SelectedIndex = 0
-            picShow.Image = Image.FromFile(picPath + "\1-inertia.png")
+            picShow.Image = Image.FromFile((picPath + "\1-inertia.png").Replace("\", "/"))
 
         ElseIf str = "Square" Then
-            picShow.Image = Image.FromFile(picPath + "\2-inertia.png")
+            picShow.Image = Image.FromFile((picPath + "\2-inertia.png").Replace("\", "/"))
             Me.TabControl1.SelectedIndex = 1
         ElseIf str = "Perpendicular" Then
-            picShow.Image = Image.FromFile(picPath + "\3-inertia.png")
+            picShow.Image = Image.FromFile((picPath + "\3-inertia.png").Replace("\", "/"))
             Me.TabControl1.SelectedIndex = 2
         ElseIf str = "Report Generator" Then
             Me.TabControl1.SelectedIndex = 3

@@ -18,7 +18,7 @@ Partial Public Class FrmSCurve
     Private Sub FrmSCurve_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' FromFile keeps the image file locked until the image is disposed. A missing file throws
         ' and skips the setup below. picPath must not end in a backslash, since one is added here.
-        PictureBox1.Image = System.Drawing.Image.FromFile(picPath & "\112-en.png")
+        PictureBox1.Image = System.Drawing.Image.FromFile((picPath & "\112-en.png").Replace("\", "/"))
         TreeView1.ExpandAll()
         ' ItemSize width only takes effect in Fixed mode, so this must stay Fixed for the 1x1 size
         ' below to shrink the tab headers.

@@ -108,7 +108,7 @@ Partial Public Class FrmSCurve
     ''' This is also built from the executable's folder when the instance is created. Each form
     ''' instance computes its own copy.
     ''' </summary>
-    Dim picPath As String = Application.StartupPath + "\Images\" + " "
+    Dim picPath As String = Application.StartupPath + "\Images"
     ''' <summary>
     ''' This is the executable's folder, not Environment.CurrentDirectory. A launch from another
     ''' working directory still finds the Fonts folder, despite the field name.

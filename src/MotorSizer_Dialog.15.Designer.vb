@@ -344,15 +344,15 @@ Partial Class MotorSizer_Dialog
 
         Me.LanguageToolStripBtn.Text = "English Version"
 
-        Me.Panel11.BackgroundImage = Image.FromFile((picPath & "\112" & ".png"))
+        Me.Panel11.BackgroundImage = Image.FromFile((picPath & "\112" & ".png").Replace("\", "/"))
 
-        Me.TableLayoutPanel2.BackgroundImage = Image.FromFile((picPath & "\3.1.1" & ".jpg"))
+        Me.TableLayoutPanel2.BackgroundImage = Image.FromFile((picPath & "\3.1.1" & ".jpg").Replace("\", "/"))
         Me.Prof_tab.SelectedIndex = 0
 
         If curMotor = 1 Then
-            Me.TableLayoutPanel4.BackgroundImage = Image.FromFile((picPath & "\2.1.png"))
+            Me.TableLayoutPanel4.BackgroundImage = Image.FromFile((picPath & "\2.1.png").Replace("\", "/"))
         ElseIf curMotor = 2 Then
-            Me.TableLayoutPanel4.BackgroundImage = Image.FromFile((picPath & "\2.2.png"))
+            Me.TableLayoutPanel4.BackgroundImage = Image.FromFile((picPath & "\2.2.png").Replace("\", "/"))
         End If
 
         Dim f_cn As New Font("宋体", 9)

@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Partial Public Class MotorSizer_Dialog
     Inherits System.Windows.Forms.Form
 
-    Private CurrentDirectory As String
+    Private CurrentDirectory As String = Application.StartupPath
 
     Private Sub Draw_ForceDefault()
         ' Graphics.FromImage throws if PictureBox2.Image is Nothing, so the image must be assigned

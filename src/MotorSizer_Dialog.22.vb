@@ -316,9 +316,9 @@ Partial Public Class MotorSizer_Dialog
         RFQres2_TextBox.Enabled = RFQres2_RadioButton.Checked
         TextBox1.Text = If(RFQMotor_CheckBox.Checked, If(ComboBox2.Text <> "", ComboBox2.Text, ComboBox1.Text), "")
         Re_Motor_PictureBox.Image = If(RFQMotor_CheckBox.Checked, Pre_Motor_PictureBox.Image, Nothing)
-        Drive_PictureBox.Image = System.Drawing.Image.FromFile(picPath & If(RFQServodrive_CheckBox.Checked, "\Control.png", "\null.png"))
-        Encoder_PictureBox.Image = System.Drawing.Image.FromFile(picPath & If(RFQEncoder_CheckBox.Checked, "\encoder.png", "\null.png"))
-        Controler_PictureBox.Image = System.Drawing.Image.FromFile(picPath & If(RFQMC_CheckBox.Checked, "\CI.png", "\null.png"))
+        Drive_PictureBox.Image = System.Drawing.Image.FromFile((picPath & If(RFQServodrive_CheckBox.Checked, "\Control.png", "\null.png")).Replace("\", "/"))
+        Encoder_PictureBox.Image = System.Drawing.Image.FromFile((picPath & If(RFQEncoder_CheckBox.Checked, "\encoder.png", "\null.png")).Replace("\", "/"))
+        Controler_PictureBox.Image = System.Drawing.Image.FromFile((picPath & If(RFQMC_CheckBox.Checked, "\CI.png", "\null.png")).Replace("\", "/"))
     End Sub
 
     ''' <summary>
@@ -333,9 +333,9 @@ Partial Public Class MotorSizer_Dialog
             ' Image.FromFile throws if the file is missing under picPath, and that exception is
             ' not caught here. The loaded image also replaces what the PictureBox shows on the
             ' form.
-            Drive_PictureBox.Image = System.Drawing.Image.FromFile(picPath & "\Control.png")
+            Drive_PictureBox.Image = System.Drawing.Image.FromFile((picPath & "\Control.png").Replace("\", "/"))
         Else
-            Drive_PictureBox.Image = System.Drawing.Image.FromFile(picPath & "\null.png")
+            Drive_PictureBox.Image = System.Drawing.Image.FromFile((picPath & "\null.png").Replace("\", "/"))
         End If
 
 
@@ -363,9 +363,9 @@ Partial Public Class MotorSizer_Dialog
         Dim image As iTextSharp.text.Image = Nothing
 
         If RFQEncoder_CheckBox.Checked = True Then
-            Encoder_PictureBox.Image = System.Drawing.Image.FromFile(picPath & "\encoder.png")
+            Encoder_PictureBox.Image = System.Drawing.Image.FromFile((picPath & "\encoder.png").Replace("\", "/"))
         Else
-            Encoder_PictureBox.Image = System.Drawing.Image.FromFile(picPath & "\null.png")
+            Encoder_PictureBox.Image = System.Drawing.Image.FromFile((picPath & "\null.png").Replace("\", "/"))
         End If
 
         image = iTextSharp.text.Image.GetInstance(ImageBytes(Encoder_PictureBox.Image, System.Drawing.Imaging.ImageFormat.Bmp))
@@ -388,9 +388,9 @@ Partial Public Class MotorSizer_Dialog
         Dim image As iTextSharp.text.Image = Nothing
 
         If RFQMC_CheckBox.Checked = True Then
-            Controler_PictureBox.Image = System.Drawing.Image.FromFile(picPath & "\CI.png")
+            Controler_PictureBox.Image = System.Drawing.Image.FromFile((picPath & "\CI.png").Replace("\", "/"))
         Else
-            Controler_PictureBox.Image = System.Drawing.Image.FromFile(picPath & "\null.png")
+            Controler_PictureBox.Image = System.Drawing.Image.FromFile((picPath & "\null.png").Replace("\", "/"))
         End If
 
         image = iTextSharp.text.Image.GetInstance(ImageBytes(Controler_PictureBox.Image, System.Drawing.Imaging.ImageFormat.Bmp))

@@ -302,13 +302,13 @@ Partial Public Class MotorSizer_Dialog
         Me.cbConmomCool_all.Text = "Natural Cool"
         Me.cbWaterCool_all.Text = "Water Cool"
         Me.cbAirCool_all.Text = "Air Cool"
-        Me.Panel11.BackgroundImage = System.Drawing.Bitmap.FromFile(picPath + "\112-en.png")
-        Me.TableLayoutPanel2.BackgroundImage = System.Drawing.Bitmap.FromFile(picPath + "\3.1.1-en.png")
+        Me.Panel11.BackgroundImage = System.Drawing.Bitmap.FromFile((picPath + "\112-en.png").Replace("\", "/"))
+        Me.TableLayoutPanel2.BackgroundImage = System.Drawing.Bitmap.FromFile((picPath + "\3.1.1-en.png").Replace("\", "/"))
         Me.Prof_tab.SelectedIndex = 0
         If curMotor = 1 Then
-            Me.TableLayoutPanel4.BackgroundImage = System.Drawing.Bitmap.FromFile(picPath + "\2.1-en.png")
+            Me.TableLayoutPanel4.BackgroundImage = System.Drawing.Bitmap.FromFile((picPath + "\2.1-en.png").Replace("\", "/"))
         ElseIf curMotor = 2 Then
-            Me.TableLayoutPanel4.BackgroundImage = System.Drawing.Bitmap.FromFile(picPath + "\2.2-en.png")
+            Me.TableLayoutPanel4.BackgroundImage = System.Drawing.Bitmap.FromFile((picPath + "\2.2-en.png").Replace("\", "/"))
         End If
         Dim myFont As New Font("Times New Roman", 9)
         LanguageToolStripBtn.Font = myFont

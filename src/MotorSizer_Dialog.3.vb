@@ -26,7 +26,7 @@ Partial Public Class MotorSizer_Dialog
     Public saveInfoLength As Integer
     Public notcommand3 As Boolean
     Public selectedMotor_bool As Boolean
-    Private picPath As String
+    Private picPath As String = Application.StartupPath & "\Images"
     Private curMotor As Integer
     ' The program's version, as MainMenu shows it: the title shows versionNumber, and the .akb
     ' file stores currVersion.
@@ -149,7 +149,7 @@ Partial Public Class MotorSizer_Dialog
 
         ' This throws if ALL.jpg is not under picPath. The file name matches the "ALL" motor type
         ' set above.
-        Pre_Motor_PictureBox.Image = Image.FromFile(picPath & "/" + "ALL.jpg")
+        Pre_Motor_PictureBox.Image = Image.FromFile((picPath & "/" + "ALL.jpg").Replace("\", "/"))
         TabControl1.SelectedIndex = 1
         curMotor = 1
         InitializeComponent_EN()
