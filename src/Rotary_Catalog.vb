@@ -187,7 +187,7 @@ Public Class Rotary_Catalog
         Disable_Text_Box()
 
         CurrentLibrary = ComboBox1.SelectedItem
-        Dim FilePath As String = CurrentDirectory + "\Motors\" + CurrentLibrary + ".txt"
+        Dim FilePath As String = CurrentDirectory + "\Moters\" + CurrentLibrary + ".txt"
 
 
         If My.Computer.FileSystem.FileExists(FilePath) Then
@@ -322,10 +322,10 @@ Public Class Rotary_Catalog
 
                 filename = OpenFileDialog1.FileName
 
-                ' The file name is the text after the last backslash or space. Example:
+                ' The file name is the text after the last folder separator or space. Example:
                 ' "C:\data\R1234567.txt" gives "R1234567.txt". A name with a space keeps only its
                 ' last word.
-                filename = Replace(filename, "\", " ")
+                filename = Replace(Path.GetFileName(filename), "\", " ")
                 Dim s As String = filename
                 Dim folderNames As String() = s.Split(New [Char]() {" "c})
                 Dim n As Integer = folderNames.Length
@@ -333,7 +333,7 @@ Public Class Rotary_Catalog
                 ' words(0) is the text before the first dot, and it becomes the list entry.
                 Dim words = filename.Split(New [Char]() {"."c})
 
-                filename = CurrentDirectory + "/lib/" + filename
+                filename = CurrentDirectory + "/Moters/" + filename
 
                 ' Loading is switched off while Combolist_Update changes the selection, so the
                 ' imported values on screen are not replaced by a file read.
@@ -490,7 +490,7 @@ Public Class Rotary_Catalog
         Dim str As String = ""
 
         FilePath = CurrentDirectory + "/RMotorList.txt"
-        SavePath = CurrentDirectory + "/lib/"
+        SavePath = CurrentDirectory + "/Moters/"
         Motorstr = CurrentDirectory + "\RMotorTorqueList.txt"
 
         If My.Computer.FileSystem.FileExists(FilePath) Then
@@ -590,7 +590,7 @@ Public Class Rotary_Catalog
             If response = 6 Then
 
                 tempname = filename + " library"
-                filename = CurrentDirectory + "\Motors\" + filename + ".txt"
+                filename = CurrentDirectory + "\Moters\" + filename + ".txt"
                 ' The entry is removed and the list saved before the file is checked, so the list
                 ' changes even when no file exists.
                 ComboBox1.Items.RemoveAt(Library_index)

@@ -38,7 +38,7 @@ Public Class Catalogue
 
             DataLen = 0
             LibName = ComboBox1.SelectedItem
-            LIBFileName = CurrentDirectory & "\Motors\" & LibName & ".txt"
+            LIBFileName = CurrentDirectory & "\lib\" & LibName & ".txt"
             If My.Computer.FileSystem.FileExists(LIBFileName) Then
                 FileRead(LIBFileName, DataStr, DataLen)
                 If DataLen > 15 Then
@@ -248,9 +248,9 @@ Public Class Catalogue
                 CoilLengthB.Text = DataStr(13)
                 CoilWeightA.Text = DataStr(14)
                 CoilLengthA.Text = DataStr(15)
-                ' The file name is taken as the text after the last backslash or space. For
-                ' example, "C:\data\AB12 x.txt" gives "x.txt".
-                LibName = OpenFileDialog1.FileName
+                ' The file name is taken as the text after the last folder separator or space.
+                ' For example, "C:\data\AB12 x.txt" gives "x.txt".
+                LibName = Path.GetFileName(OpenFileDialog1.FileName)
                 LibName = Replace(LibName, "\", " ")
 
                 Dim words As String() = LibName.Split(New Char() {" "})
@@ -307,14 +307,13 @@ Public Class Catalogue
         Dim ComboFileName As String
         Dim n As Integer
         ' Expected format: the first line is a count n, followed by n names, one per line.
-        ComboListName = CurrentDirectory & "/Combolist/Combolist_ALL.txt"
+        ComboListName = CurrentDirectory & "/Combolist_EX.txt"
 
         If My.Computer.FileSystem.FileExists(ComboListName) Then
             ComboFileName = My.Computer.FileSystem.ReadAllText(ComboListName)
-            ' Line breaks become "-", so a name containing "-" is split into two entries.
-            ComboFileName = Replace(ComboFileName, vbNewLine, "-")
+            ComboFileName = Replace(ComboFileName, vbNewLine, "*")
 
-            Dim words As String() = ComboFileName.Split(New Char() {"-"})
+            Dim words As String() = ComboFileName.Split(New Char() {"*"})
 
             ' The first line is converted to an Integer. A non-numeric count throws, and a count
             ' larger than the number of names present indexes past the end.
@@ -412,16 +411,17 @@ Public Class Catalogue
         If My.Computer.FileSystem.FileExists(ComboListName) Then
             Dim ComboFileName As String
             ComboFileName = My.Computer.FileSystem.ReadAllText(ComboListName)
-            ComboFileName = Replace(ComboFileName, vbNewLine, "-")
-            Dim words As String() = ComboFileName.Split(New Char() {"-"})
+            ComboFileName = Replace(ComboFileName, vbNewLine, "*")
+            Dim words As String() = ComboFileName.Split(New Char() {"*"})
             n = words(0)
             For i = 1 To n
                 LIBFileName = MotorName & words(i) & ".txt"
-                ' There is no existence check, so a listed name with no file in lib makes
-                ' ReadAllText throw. DataStr is reused, so slots a short file does not fill keep
-                ' the previous motor's values.
-                FileRead(LIBFileName, DataStr, NN)
-                LIST_TEXT = LIST_TEXT & words(i) & " " & DataStr(1) & " " & DataStr(2) & vbNewLine
+                ' A listed name with no file in lib is left out. DataStr is reused, so slots a
+                ' short file does not fill keep the previous motor's values.
+                If My.Computer.FileSystem.FileExists(LIBFileName) Then
+                    FileRead(LIBFileName, DataStr, NN)
+                    LIST_TEXT = LIST_TEXT & words(i) & " " & DataStr(1) & " " & DataStr(2) & vbNewLine
+                End If
             Next
             My.Computer.FileSystem.WriteAllText(MotorForceListNae, LIST_TEXT, False)
         Else
@@ -556,9 +556,9 @@ Public Class Catalogue
 
         If My.Computer.FileSystem.FileExists(ComboListName) Then
             ComboFileName = My.Computer.FileSystem.ReadAllText(ComboListName)
-            ComboFileName = Replace(ComboFileName, vbNewLine, "-")
+            ComboFileName = Replace(ComboFileName, vbNewLine, "*")
 
-            Dim words As String() = ComboFileName.Split(New Char() {"-"})
+            Dim words As String() = ComboFileName.Split(New Char() {"*"})
 
             n = words(0)
             For i = 1 To n
