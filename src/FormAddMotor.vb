@@ -69,8 +69,9 @@ Public Class FormAddMotor
         LIB_TEXT = LIB_TEXT & "Attraction Force = " & TextBox16.Text & vbNewLine
 
         My.Computer.FileSystem.WriteAllText(CurrentDirectory & "\Motors\" & Model & ".txt", LIB_TEXT, False)
-        ' The linear catalogue reads its working copy from lib for every model of its list.
+        ' The linear catalogue lists the models of Combolist_EX.txt and reads their copies in lib.
         My.Computer.FileSystem.WriteAllText(CurrentDirectory & "\lib\" & Model & ".txt", LIB_TEXT, False)
+        UpdateList(CurrentDirectory & "\Combolist_EX.txt", Model, Model, True)
         UpdateLists(LinearFamilies(Model), Model, Model & " " & PeakForce.Text & " " & ContinuousForce.Text)
     End Sub
 
@@ -80,6 +81,7 @@ Public Class FormAddMotor
         If My.Computer.FileSystem.FileExists(CurrentDirectory & "\lib\" & Model & ".txt") Then
             My.Computer.FileSystem.DeleteFile(CurrentDirectory & "\lib\" & Model & ".txt")
         End If
+        UpdateList(CurrentDirectory & "\Combolist_EX.txt", Model, Nothing, True)
         UpdateLists(LinearFamilies(Model), Model, Nothing)
     End Sub
 

@@ -501,6 +501,10 @@ Partial Public Class MotorSizer_Dialog
         If (password <> "2020") Then Exit Sub
         Dim formAdd As FormAddMotor = New FormAddMotor
         formAdd.ShowDialog()
+        ' The model list is loaded once per family: reload it and the recommendations, so that an
+        ' added motor can be picked.
+        ComboBox_initialization()
+        calcSingle()
     End Sub 'tolBtnAddMotor_Click
 
     ''' <summary>
