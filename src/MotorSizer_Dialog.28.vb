@@ -432,8 +432,8 @@ Partial Public Class MotorSizer_Dialog
     ''' opens.
     ''' </summary>
     Private Sub cbSCurve_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbSCurve.CheckedChanged
-        Dim dlg As FrmSCurve = New FrmSCurve()
         If cbSCurve.Checked = True Then
+            Dim dlg As FrmSCurve = New FrmSCurve()
             dlg.ShowDialog()
             Me.cbSCurve.Checked = False
         End If
@@ -503,6 +503,10 @@ Partial Public Class MotorSizer_Dialog
         If (password <> "2020") Then Exit Sub
         Dim formAdd As FormAddMotor = New FormAddMotor
         formAdd.ShowDialog()
+        ' The model list is loaded once per family: reload it and the recommendations, so that an
+        ' added motor can be picked.
+        ComboBox_initialization()
+        calcSingle()
     End Sub 'tolBtnAddMotor_Click
 
     ''' <summary>
