@@ -35,9 +35,8 @@ Partial Public Class MotorSizer_Dialog
             str = ComboBox1.Text
             arySvr = str.Split(New Char() {" "c})
             str = arySvr(0)
-            ' A zero RMS force is rejected only when written as "0" or "0.000"; other spellings of
-            ' zero pass through.
-            If ComboBox1.SelectedIndex < 0 Or CalRMSForce_TextBox.Text = "0" Or CalRMSForce_TextBox.Text = "0.000" Then
+            ' A zero RMS force is "0" after a reset and "0.00000" after a calculation.
+            If ComboBox1.SelectedIndex < 0 Or CalRMSForce_TextBox.Text = "0" Or CalRMSForce_TextBox.Text = "0.00000" Then
                 ' The Chinese message is shown while the button reads "English Version".
                 If LanguageToolStripBtn.Text = "English Version" Then
                     MsgBox("请填入所有数据，然后选择一个电机 ")
@@ -96,6 +95,8 @@ Partial Public Class MotorSizer_Dialog
                     ' Lp is reused here and holds the phase inductance from now on, no longer the
                     ' over-current factor.
                     Lp = PhaseInductance.Text
+                    ' eletricCyc is the pole pitch; 0 means none is known for the series, and the
+                    ' inductive term is then left out.
                     pn = eletricCyc
                     R = PhaseResistance.Text
 
@@ -106,9 +107,7 @@ Partial Public Class MotorSizer_Dialog
                     Rr = R * (234.5 + dT) / (234.5 + Trw)
 
                     Vd = BEMF * W_e / Sqrt(6) + I_Norm * Rr / 2
-                    ' An eletricCyc of zero divides by zero here and gives an infinite or NaN
-                    ' voltage, not an exception.
-                    Vq = PI * I_Norm * Lp * W_e / pn
+                    If pn <> 0 Then Vq = PI * I_Norm * Lp * W_e / pn
 
                     Vsum = Vd * Vd + Vq * Vq
 
@@ -118,7 +117,7 @@ Partial Public Class MotorSizer_Dialog
 
                     Vbus_Norm = Sqrt(2) * Vsum_3ph
                     VBus_TextBox.Text = Vbus_Norm.ToString("0.00")
-                ElseIf rdbtnVOICE.Checked = True Then ' 音圈电机 Voice Coil
+                ElseIf cbVoice.Checked = True Then ' 音圈电机 Voice Coil
                     Kt = ForceConstant.Text
                     W_e = CalVelocity_TextBox.Text
                     I_Norm = CalPeakForce_TextBox.Text / ForceConstant.Text
@@ -150,7 +149,7 @@ Partial Public Class MotorSizer_Dialog
                     Rr = R * (234.5 + dT) / (234.5 + Trw)
 
                     Vd = BEMF * W_e / Sqrt(6) + I_Norm * Rr / 2
-                    Vq = PI * I_Norm * Lp * W_e / pn
+                    If pn <> 0 Then Vq = PI * I_Norm * Lp * W_e / pn
 
                     Vsum = Vd * Vd + Vq * Vq
 
@@ -226,8 +225,7 @@ Partial Public Class MotorSizer_Dialog
         End If
     End Sub
     ''' <summary>
-    ''' Same sizing as the overload above, but it is driven by a selection in ListBox_Recommend and
-    ''' uses the *_all radio buttons for the iron types.
+    ''' Same sizing as the overload above, but it is driven by a selection in ListBox_Recommend.
     ''' </summary>
     Private Sub Cal_Motor_Appl(ByVal eletricCyc As Integer)
         Dim str As String
@@ -245,7 +243,7 @@ Partial Public Class MotorSizer_Dialog
             str = arySvr(0)
             ' This still checks ComboBox1, not the list, so a list pick with an empty ComboBox1 is
             ' rejected.
-            If ComboBox1.SelectedIndex < 0 Or CalRMSForce_TextBox.Text = "0" Then
+            If ComboBox1.SelectedIndex < 0 Or CalRMSForce_TextBox.Text = "0" Or CalRMSForce_TextBox.Text = "0.00000" Then
                 MsgBox("Please fill in all the data then choose a motor. ")
             Else
 
@@ -285,7 +283,7 @@ Partial Public Class MotorSizer_Dialog
 
 
                 '计算VBus
-                If cbIron_all.Checked = True Or cbIronless_all.Checked = True Then ' 铁心 SPMSM
+                If cbIron.Checked = True Or cbIronless.Checked = True Then ' 铁心 SPMSM
                     BEMF = BackEMFConstant.Text
                     W_e = CalVelocity_TextBox.Text
                     I_Norm = CalPeakForce_TextBox.Text / ForceConstant.Text
@@ -307,7 +305,7 @@ Partial Public Class MotorSizer_Dialog
 
                     Vbus_Norm = Sqrt(2) * Vsum_3ph
                     VBus_TextBox.Text = Vbus_Norm.ToString("0.00")
-                ElseIf rdbtnVOICE.Checked = True Then ' 音圈电机 Voice Coil
+                ElseIf cbVoice.Checked = True Then ' 音圈电机 Voice Coil
                     Kt = ForceConstant.Text
                     W_e = CalVelocity_TextBox.Text
                     I_Norm = CalPeakForce_TextBox.Text / ForceConstant.Text

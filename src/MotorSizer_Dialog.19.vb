@@ -130,7 +130,7 @@ Partial Public Class MotorSizer_Dialog
                     coilTemp = 75 * currentRatioSq + ambientTemp
                     CoilTempAll_TextBox.Text = coilTemp.ToString("0.00")
 
-                    If rdbtnAUM_ALL.Checked Or rdbtnACM_ALL.Checked Then
+                    If cbIron_all.Checked Or cbIronless_all.Checked Then
                         Dim backEMF As Double = CDbl(BackEMFConstantAll.Text)
                         Dim maxVel As Double = CDbl(MaxVelAll_TextBox.Text)
                         Dim peakCur As Double = CDbl(PeakForceAll_TextBox.Text) / CDbl(ForceConstantAll.Text)
@@ -151,7 +151,7 @@ Partial Public Class MotorSizer_Dialog
                         Dim vRms As Double = Math.Sqrt(3) * Math.Sqrt(vSquared)
                         Dim vPeak As Double = Math.Sqrt(2) * vRms
                         VBusAll_TextBox.Text = vPeak.ToString("0.00")
-                    ElseIf rdbtnVOICE_ALL.Checked Then
+                    ElseIf cbVoice_all.Checked Then
                         Dim forceConstVc As Double = CDbl(ForceConstantAll.Text)
                         Dim maxVel As Double = CDbl(MaxVelAll_TextBox.Text)
                         Dim peakCur As Double = CDbl(PeakForceAll_TextBox.Text) / CDbl(ForceConstantAll.Text)

@@ -243,8 +243,8 @@ Partial Public Class MotorSizer_Dialog
                         TextBox12.Text = ""
                         TextBox15.Text = ""
 
-                        ' The VOICE path passes no bus voltage.
-                        Call Cal_Motor_Appl(-1)
+                        ' The VOICE path passes no pole pitch.
+                        Call Cal_Motor_Appl(1, -1)
                     Else
                         MsgBox("ERROR ComboboxFILENAME!!!")
 
@@ -291,6 +291,14 @@ Partial Public Class MotorSizer_Dialog
         Label_Window.Text = System.Convert.ToString(TrackBar_Window.Value) + " %"
 
 
+    End Sub
+
+    ''' <summary>
+    ''' "Add upper limit" turns the upper window on or off and rebuilds the list.
+    ''' </summary>
+    Private Sub CheckBox16_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox16.CheckedChanged
+        TrackBar_Window.Enabled = CheckBox16.Checked
+        Call Recommend_Motor_L()
     End Sub
 
 

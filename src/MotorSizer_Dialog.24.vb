@@ -521,18 +521,23 @@ Partial Public Class MotorSizer_Dialog
 
     Sub new_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles new_Button.Click
         Dim saveInfoStr As String
-        ' An unsaved profile blocks creating a new one. The user only gets an OK notice, and the
-        ' Save button turns red.
+        Dim dlgResult As DialogResult = DialogResult.Yes
+        ' On an unsaved profile the user is asked first: Yes reverts it to its stored values and
+        ' goes on, No keeps it and turns the Save button red.
         If Not saveStateArr(currProf) Then
-            Dim dlgResult As DialogResult = MessageBox.Show("Current profile hasn't been saved. It will revert to previous values. Proceed?", _
+            dlgResult = MessageBox.Show("Current profile hasn't been saved. It will revert to previous values. Proceed?", _
             "Warning!", _
-            MessageBoxButtons.OK, _
+            MessageBoxButtons.YesNo, _
             MessageBoxIcon.Question, _
             MessageBoxDefaultButton.Button1)
 
-            save_Button.BackColor = System.Drawing.Color.Red
-
-        Else ' protect from pressing lots of new ---> next ---> new sequence
+            If dlgResult = DialogResult.Yes Then
+                revert_Button_Click(Nothing, Nothing)
+            Else
+                save_Button.BackColor = System.Drawing.Color.Red
+            End If
+        End If
+        If dlgResult = DialogResult.Yes Then ' protect from pressing lots of new ---> next ---> new sequence
             ' The new profile is inserted right after the current one, not at the end. Both lists
             ' get the insertion so they stay the same length.
             currProf = currProf + 1

@@ -70,6 +70,18 @@ Partial Public Class MotorSizer_Dialog
             End If
         End If
     End Sub
+    ''' <summary>
+    ''' The reactive force, the stroke and the two unit lists recalculate like the other inputs.
+    ''' </summary>
+    Private Sub Opposing_TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Opposing_TextBox.TextChanged, Stroke_TextBox.TextChanged, Label3.SelectedIndexChanged, Label5.SelectedIndexChanged
+        If (calcParameters() = 0) Then
+            calcSingle()
+            ComboBox1_SelectedIndexChanged(Nothing, Nothing)
+            clrTBColor()
+        ElseIf (_textbox()) And TypeOf sender Is TextBox Then
+            CType(sender, TextBox).BackColor = Color.Yellow
+        End If
+    End Sub
     Private Sub SFactor_ComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SFactor_ComboBox.SelectedIndexChanged
         If (calcParameters() = 0) Then
             calcSingle()
@@ -216,7 +228,7 @@ Partial Public Class MotorSizer_Dialog
     ''' pass. Only typed keys are filtered; pasted or code-assigned text reaches CDbl unchecked.
     ''' </summary>
     Private Sub TextBox8_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox8.KeyPress
-        Dim validInput As String = "0123456789.,"
+        Dim validInput As String = "0123456789."
         Dim c As String
         If (TextBox8.Text.Contains(".")) Then
             validInput = "0123456789"
@@ -264,7 +276,7 @@ Partial Public Class MotorSizer_Dialog
         DrawArrow(Arrow_PictureBox, "0" & MountingAngle_TextBox.Text, 15)
     End Sub
     Private Sub MountingAngle_TextBox_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MountingAngle_TextBox.KeyPress
-        Dim validInput As String = "0123456789.,"
+        Dim validInput As String = "0123456789."
         Dim c As String
         If (MountingAngle_TextBox.Text.Contains(".")) Then
             validInput = "0123456789"

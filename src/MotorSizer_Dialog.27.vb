@@ -463,10 +463,10 @@ Partial Public Class MotorSizer_Dialog
     End Sub
 
     ''' <summary>
-    ''' One handler serves all three cooling options, so it runs for every change of any of them,
-    ''' including unchecks.
+    ''' One handler serves all three cooling options and the three voice coil shapes, so it runs
+    ''' for every change of any of them, including unchecks.
     ''' </summary>
-    Private Sub cbConmomCool_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAirCool.CheckedChanged, cbWaterCool.CheckedChanged, cbConmomCool.CheckedChanged
+    Private Sub cbConmomCool_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAirCool.CheckedChanged, cbWaterCool.CheckedChanged, cbConmomCool.CheckedChanged, cbARCVoice.CheckedChanged, cbSquareVoice.CheckedChanged, cbCircleVoice.CheckedChanged
 
         ' Recalculation runs only when the parameters pass. The S-curve or trapezoid path is
         ' chosen from cbSCurve, so both paths must stay in step with the cooling choice.

@@ -239,10 +239,10 @@ Partial Public Class MotorSizer_Dialog
     Private Sub Velocity_TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Velocity_TextBox.KeyPress
 
 
-        Dim tCharacter As String = "0123456789.,,"
+        Dim tCharacter As String = "0123456789."
         Dim Ascci As String
 
-        ' Digits, "." and "," are accepted until the text holds a ".". From then on only digits
+        ' Digits and "." are accepted until the text holds a ".". From then on only digits
         ' are accepted, so a second decimal point cannot be typed.
         If Velocity_TextBox.Text.Contains(".") Then
             tCharacter = "0123456789"
@@ -260,10 +260,10 @@ Partial Public Class MotorSizer_Dialog
     Private Sub TravelTime_TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TravelTime_TextBox.KeyPress, Mass_TextBox.KeyPress
 
 
-        Dim tCharacter As String = "0123456789.,"
+        Dim tCharacter As String = "0123456789."
         Dim Ascci As String
 
-        If TravelTime_TextBox.Text.Contains(".") Then
+        If CType(sender, TextBox).Text.Contains(".") Then
             tCharacter = "0123456789"
         End If
 
@@ -278,7 +278,7 @@ Partial Public Class MotorSizer_Dialog
     Private Sub Distance_TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Distance_TextBox.KeyPress
 
 
-        Dim tCharacter As String = "0123456789.,"
+        Dim tCharacter As String = "0123456789."
         Dim Ascci As String
 
         If Distance_TextBox.Text.Contains(".") Then
@@ -295,7 +295,7 @@ Partial Public Class MotorSizer_Dialog
     Private Sub Acceleration_TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Acceleration_TextBox.KeyPress
 
 
-        Dim tCharacter As String = "0123456789.,"
+        Dim tCharacter As String = "0123456789."
         Dim Ascci As String
 
         If Acceleration_TextBox.Text.Contains(".") Then
@@ -311,7 +311,7 @@ Partial Public Class MotorSizer_Dialog
     End Sub
     Private Sub Deceleration_TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
 
-        Dim tCharacter As String = "0123456789.,"
+        Dim tCharacter As String = "0123456789."
 
         Dim Ascci As String
 
@@ -327,7 +327,7 @@ Partial Public Class MotorSizer_Dialog
     Private Sub DwellTime_TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DwellTime_TextBox.KeyPress
 
 
-        Dim tCharacter As String = "0123456789.,"
+        Dim tCharacter As String = "0123456789."
         Dim Ascci As String
 
         If DwellTime_TextBox.Text.Contains(".") Then
@@ -344,7 +344,7 @@ Partial Public Class MotorSizer_Dialog
     Private Sub Mass_TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox5.KeyPress
 
 
-        Dim tCharacter As String = "0123456789.,"
+        Dim tCharacter As String = "0123456789."
         Dim Ascci As String
         TextBox5.Text = "0"
 
@@ -362,7 +362,7 @@ Partial Public Class MotorSizer_Dialog
 
     Private Sub Friction_TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Friction_TextBox.KeyPress
 
-        Dim tCharacter As String = "0123456789.,"
+        Dim tCharacter As String = "0123456789."
         Dim Ascci As String
 
         If Friction_TextBox.Text.Contains(".") Then
@@ -379,7 +379,7 @@ Partial Public Class MotorSizer_Dialog
 
     Private Sub Ambient_TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Ambient_TextBox.KeyPress
 
-        Dim tCharacter As String = "0123456789.,"
+        Dim tCharacter As String = "0123456789."
         Dim Ascci As String
 
         If Ambient_TextBox.Text.Contains(".") Then
@@ -471,13 +471,15 @@ Partial Public Class MotorSizer_Dialog
         If Label3.Text = "RPM" Then
             ' Converts RPM to rad/s: 60 RPM gives 2π ≈ 6.283.
             Velocity = PI * 2 * Velocity / 60
+        ElseIf Label3.Text = "mm/s" Then
+            Velocity = Velocity / 1000
         End If
 
         If Motor_Type_ComboBox.Text = "DDR" Then
             ' DDR distances are entered in degrees and converted to radians: 180 gives π.
             Distance = ("0" & Distance_TextBox.Text) / 180 * PI
         ElseIf Label5.Text = "mm" Then
-            Distance = ("0" & Distance_TextBox.Text) * 0.01
+            Distance = ("0" & Distance_TextBox.Text) * 0.001
         Else
             Distance = "0" & Distance_TextBox.Text
         End If
