@@ -809,7 +809,7 @@ Partial Public Class MotorSizer_Dialog
             DwellTime_sum = DwellTime_sum + DwellTime_Arr(i)
             TravelDist_sum = TravelDist_sum + Distance_Arr(i)
 
-            If Velocity_Arr(i) > MaxVel_var Or Velocity_Arr(i) = MaxVel_var And PeakForce_Arr(lineNum_var) Then
+            If Velocity_Arr(i) > MaxVel_var Or Velocity_Arr(i) = MaxVel_var And PeakForce_Arr(i) > PeakForce_Arr(lineNum_var) Then
                 MaxVel_var = Velocity_Arr(i)
                 lineNum_var = i
             End If

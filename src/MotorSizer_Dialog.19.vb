@@ -78,6 +78,9 @@ Partial Public Class MotorSizer_Dialog
                     Dim margin As Integer = CInt((Math.Min(Convert.ToDouble(ContinuousForceAll.Text) / Convert.ToDouble(ContForceAll_TextBox.Text), Convert.ToDouble(PeakForceAll.Text) / Convert.ToDouble(PeakForceAll_TextBox.Text)) - 1) * 100)
 
                     TextBox15.Text = Convert.ToString(margin)
+                    ' Load factors in percent, as for the single profile.
+                    txtRMSLF_ALL.Text = (ContForceAll_TextBox.Text / ContinuousForceAll.Text * 100).ToString("0.000")
+                    txtPEALLF_ALL.Text = (PeakForceAll_TextBox.Text / PeakForceAll.Text * 100).ToString("0.000")
                     CoilTempAll_TextBox.Text = coilTemp.ToString("0.00")
                     IcAll_TextBox.Text = (CDbl(ContForceAll_TextBox.Text) / CDbl(ForceConstantAll.Text)).ToString("0.00")
                     IpAll_TextBox.Text = (CDbl(PeakForceAll_TextBox.Text) / CDbl(ForceConstantAll.Text)).ToString("0.00")
@@ -120,15 +123,15 @@ Partial Public Class MotorSizer_Dialog
                         VBusAll_TextBox.Text = "<Warning> " & (CDbl(PeakForceAll_TextBox.Text) / CDbl(ForceConstantAll.Text) * CDbl(PhaseResistanceAll.Text) + CDbl(BackEMFConstantAll.Text) * CDbl(MaxVelAll_TextBox.Text)).ToString("0.00")
                     End If
 
-                    Dim contCurrentReq As Double = CDbl(IcAll_TextBox.Text)
+                    Dim contCurrentReq As Double = CDbl(ContForceAll_TextBox.Text) / CDbl(ForceConstantAll.Text)
                     Dim motorContCurrent As Double = CDbl(ContinuousCurrentAll.Text)
                     Dim currentRatioSq As Double = contCurrentReq * contCurrentReq / (motorContCurrent * motorContCurrent)
-                    ' Overwrites the earlier estimate and any "<undersized>" marker in the coil
-                    ' temperature box. The rise is 75 at rated continuous current and scales with
+                    ' Overwrites the earlier estimate but keeps its "<undersized>" marker, which
+                    ' SizeDrive reads. The rise is 75 at rated continuous current and scales with
                     ' the current ratio squared. Example: 2 A needed on a 4 A motor gives
                     ' 75*0.25+25 = 43.75.
                     coilTemp = 75 * currentRatioSq + ambientTemp
-                    CoilTempAll_TextBox.Text = coilTemp.ToString("0.00")
+                    CoilTempAll_TextBox.Text = If(CoilTempAll_TextBox.Text.StartsWith("<undersized>"), "<undersized> ", "") & coilTemp.ToString("0.00")
 
                     If rdbtnAUM_ALL.Checked Or rdbtnACM_ALL.Checked Then
                         Dim backEMF As Double = CDbl(BackEMFConstantAll.Text)
@@ -197,10 +200,9 @@ Partial Public Class MotorSizer_Dialog
                             Dim resistance As Double = CDbl(PhaseResistanceAll.Text)
                             ' Inductance is entered in mH; 0.001 converts it to H.
                             Dim inductanceH As Double = CDbl(PhaseInductanceAll.Text) * 0.001
-                            ' Reads the temperature written just above, so this must run after
-                            ' that line. 259.5 is 234.5+25, the same reference as the other
-                            ' branches.
-                            Dim coilTempNow As Double = CDbl(CoilTempAll_TextBox.Text)
+                            ' Takes the temperature worked out just above. 259.5 is 234.5+25,
+                            ' the same reference as the other branches.
+                            Dim coilTempNow As Double = coilTemp
                             Dim hotResistance As Double = resistance * (234.5 + coilTempNow) / 259.5
                             Dim vResistive As Double = backEMFRad * speedRpm / Math.Sqrt(6) + peakCur * hotResistance / 2
                             Dim vInductive As Double = PI * polePairs * speedRpm * inductanceH * peakCur / 60
@@ -219,7 +221,7 @@ Partial Public Class MotorSizer_Dialog
             End If
 
             dcBusVoltage = CDbl(VBusAll_TextBox.Text)
-            coilTemperature = CDbl(CoilTempAll_TextBox.Text)
+            coilTemperature = CDbl(CoilTempAll_TextBox.Text.Replace("<undersized>", ""))
 
             ' The combined case must be tested first, or only one of the two messages would show.
             If dcBusVoltage > 600 And coilTemperature > 80 Then
@@ -280,6 +282,7 @@ Partial Public Class MotorSizer_Dialog
             Dim stservo As String
             Dim count As Integer = 3
             SelectedDrive_ComboBox.Items.Clear() ' Cleares all items in the multiselect combobox
+            driveList.Clear() ' Clears the records of the listed drives
             Drive_URLManual_LinkLabel.Text = "" ' Drive manual
             Drive_URLQSG_LinkLabel.Text = "" ' Drive QSG
             Drive_Supply.Text = "" ' Clears input voltage
@@ -322,6 +325,7 @@ Partial Public Class MotorSizer_Dialog
                             'Compares servo capabilities with desired motor needs
                             If drive.ContCurrent > 1.2 * IcAll_TextBox.Text And drive.PeakCurrent > 1.2 * IpAll_TextBox.Text And drive.DCBus > 1.2 * VBusAll_TextBox.Text And derivetype = drive.Type Then
                                 SelectedDrive_ComboBox.Items.Add(drive.Name) 'Adds the drive to the combobox
+                                driveList.Add(drive) ' Keeps its record at the same index
                                 foundflag = True
                                 ' Leaves only the line loop. Each file contributes at most its
                                 ' first matching line, so line order in a file decides which drive
@@ -346,7 +350,7 @@ Partial Public Class MotorSizer_Dialog
 
                     If SelectedDrive_ComboBox.Items.Count > 0 Then
                         ' Selecting an entry here fills the drive details through the combo box's
-                        ' own handler, if one is wired.
+                        ' own handler.
                         SelectedDrive_ComboBox.SelectedIndex = 0 ' Set the selected index to the first one in the combo-box
                     End If
 
@@ -355,6 +359,20 @@ Partial Public Class MotorSizer_Dialog
         Catch ex As Exception
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Shows the record kept by SizeDrive for the drive picked: supply, currents, links and picture.
+    ''' </summary>
+    Private Sub SelectedDrive_ComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectedDrive_ComboBox.SelectedIndexChanged
+        If SelectedDrive_ComboBox.SelectedIndex < 0 Then Return
+        Dim drive As drive = driveList(SelectedDrive_ComboBox.SelectedIndex)
+        Drive_Supply.Text = drive.Supply
+        Drive_PeakCurrent.Text = drive.PeakCurrent
+        Drive_ContCurrent.Text = drive.ContCurrent
+        Drive_URLManual_LinkLabel.Text = drive.URLManual
+        Drive_URLQSG_LinkLabel.Text = drive.URLQSG
+        Drive_PictureBox.Image = Image.FromFile((picPath & "\" & drive.imageLocation).Replace("\", "/"))
     End Sub
     
 #End Region

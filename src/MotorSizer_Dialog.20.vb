@@ -133,61 +133,7 @@ Partial Public Class MotorSizer_Dialog
                         TextBox12.Text = ""
                         TextBox15.Text = ""
 
-                        ' Bus_V stays 0 when no prefix below matches. The checks run in order, so
-                        ' the first matching prefix in this chain wins.
-                        Dim Bus_V As Integer = 0
-                        Dim Series As String = TEMP_FILENAME
-                        If Series.StartsWith("AUM1") Then
-                            Bus_V = 21
-                        ElseIf Series.StartsWith("AUM2") Then
-                            Bus_V = 30
-                        ElseIf Series.StartsWith("AJM") Then
-                            Bus_V = 20
-                        ElseIf Series.StartsWith("AQM") Then
-                            Bus_V = 30
-                        ElseIf Series.StartsWith("AKM") Then
-                            Bus_V = 42
-                        ElseIf Series.StartsWith("AUM3") Or Series.StartsWith("AUM4") Then
-                            Bus_V = 60
-                        ElseIf Series.StartsWith("AUM5") Then
-                            Bus_V = 84
-                        ElseIf Series.StartsWith("AUM6") Then
-                            Bus_V = 84
-                        ElseIf Series.StartsWith("ACM1") Then
-                            Bus_V = 20
-                        ElseIf Series.StartsWith("ACM2") Or Series.StartsWith("ACM3") Or _
-                           Series.StartsWith("ACM4") Or Series.StartsWith("ACM5") Or _
-                           Series.StartsWith("ACM6") Then
-                            Bus_V = 42
-                        ElseIf Series.StartsWith("AHM") Then
-                            Bus_V = 30
-                        ElseIf Series.StartsWith("AWM1") Then
-                            Bus_V = 21
-                        ElseIf Series.StartsWith("AWM2") Or Series.StartsWith("AWM3") Or Series.StartsWith("AWM4") Then
-                            Bus_V = 30
-                        ElseIf Series.StartsWith("AWM5") Then
-                            Bus_V = 84
-                        End If
-
-                        ' This second chain runs after the first, so a match here replaces any
-                        ' voltage already chosen.
-                        If Series.StartsWith("ADR110") Or Series.StartsWith("ADR135") Or Series.StartsWith("ADR175") Then
-                            Bus_V = 16
-                        ElseIf Series.StartsWith("ADR220") Then
-                            Bus_V = 24
-                        ElseIf Series.StartsWith("ADR360") Then
-                            Bus_V = 32
-                        ElseIf Series.StartsWith("ACD62") Then
-                            Bus_V = 32
-                        ElseIf Series.StartsWith("ACD62") Then
-                            Bus_V = 8
-                        ElseIf Series.StartsWith("ACD120") Then
-                            Bus_V = 12
-                        ElseIf Series.StartsWith("ACW") Or Series.StartsWith("ATR") Then
-                            Bus_V = 16
-                        ElseIf Series.StartsWith("AXD") Then
-                            Bus_V = 0
-                        End If
+                        Dim Bus_V As Integer = PolePitch(TEMP_FILENAME)
 
 
                         Call Cal_Motor_Appl(1, Bus_V)
@@ -274,6 +220,67 @@ Partial Public Class MotorSizer_Dialog
         TabControl6.SelectedIndex = 1
 
     End Sub
+
+    ''' <summary>
+    ''' The value the motor check takes for a motor series (the single and the overall one).
+    ''' </summary>
+    Private Function PolePitch(ByVal Series As String) As Integer
+        ' Bus_V stays 0 when no prefix below matches. The checks run in order, so
+        ' the first matching prefix in this chain wins.
+        Dim Bus_V As Integer = 0
+        If Series.StartsWith("AUM1") Then
+            Bus_V = 21
+        ElseIf Series.StartsWith("AUM2") Then
+            Bus_V = 30
+        ElseIf Series.StartsWith("AJM") Then
+            Bus_V = 20
+        ElseIf Series.StartsWith("AQM") Then
+            Bus_V = 30
+        ElseIf Series.StartsWith("AKM") Then
+            Bus_V = 42
+        ElseIf Series.StartsWith("AUM3") Or Series.StartsWith("AUM4") Then
+            Bus_V = 60
+        ElseIf Series.StartsWith("AUM5") Then
+            Bus_V = 84
+        ElseIf Series.StartsWith("AUM6") Then
+            Bus_V = 84
+        ElseIf Series.StartsWith("ACM1") Then
+            Bus_V = 20
+        ElseIf Series.StartsWith("ACM2") Or Series.StartsWith("ACM3") Or _
+           Series.StartsWith("ACM4") Or Series.StartsWith("ACM5") Or _
+           Series.StartsWith("ACM6") Then
+            Bus_V = 42
+        ElseIf Series.StartsWith("AHM") Then
+            Bus_V = 30
+        ElseIf Series.StartsWith("AWM1") Then
+            Bus_V = 21
+        ElseIf Series.StartsWith("AWM2") Or Series.StartsWith("AWM3") Or Series.StartsWith("AWM4") Then
+            Bus_V = 30
+        ElseIf Series.StartsWith("AWM5") Then
+            Bus_V = 84
+        End If
+
+        ' This second chain runs after the first, so a match here replaces any
+        ' voltage already chosen.
+        If Series.StartsWith("ADR110") Or Series.StartsWith("ADR135") Or Series.StartsWith("ADR175") Then
+            Bus_V = 16
+        ElseIf Series.StartsWith("ADR220") Then
+            Bus_V = 24
+        ElseIf Series.StartsWith("ADR360") Then
+            Bus_V = 32
+        ElseIf Series.StartsWith("ACD62") Then
+            Bus_V = 32
+        ElseIf Series.StartsWith("ACD62") Then
+            Bus_V = 8
+        ElseIf Series.StartsWith("ACD120") Then
+            Bus_V = 12
+        ElseIf Series.StartsWith("ACW") Or Series.StartsWith("ATR") Then
+            Bus_V = 16
+        ElseIf Series.StartsWith("AXD") Then
+            Bus_V = 0
+        End If
+        Return Bus_V
+    End Function
 
     Private Sub GroupBox2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox2.Enter
 

@@ -348,14 +348,14 @@ Partial Public Class MotorSizer_Dialog
 
     End Sub
 
-    Private Sub PictureBox7_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox7.MouseEnter
-        PictureBox7.BorderStyle = BorderStyle.FixedSingle
-        PictureBox7.Refresh()
+    Private Sub PictureBox7_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox7.MouseEnter, next_pic.MouseEnter, prev_pic.MouseEnter
+        sender.BorderStyle = BorderStyle.FixedSingle
+        sender.Refresh()
     End Sub
 
-    Private Sub PictureBox7_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox7.MouseLeave
-        PictureBox7.BorderStyle = BorderStyle.None
-        PictureBox7.Refresh()
+    Private Sub PictureBox7_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox7.MouseLeave, next_pic.MouseLeave, prev_pic.MouseLeave
+        sender.BorderStyle = BorderStyle.None
+        sender.Refresh()
     End Sub
 
     Private Sub PictureBox7_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox7.MouseUp
@@ -370,10 +370,20 @@ Partial Public Class MotorSizer_Dialog
     End Sub
 
     Private Sub WindowAll_ComboBox_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WindowAll_ComboBox.Scroll
-        ' Runs on every scroll step, and CDbl throws if any of the four result boxes is empty or
-        ' non-numeric.
-        Recommend_Motor_L(CDbl(PeakForceAll_TextBox.Text), CDbl(ContForceAll_TextBox.Text), CDbl(MaxVelAll_TextBox.Text), CDbl(FpMaxVel_TextBox.Text))
+        ' Runs on every scroll step. As in calcAll, nothing is recommended before an overall
+        ' calculation has given a continuous force.
+        If Val(ContForceAll_TextBox.Text) <> 0 Then
+            Recommend_Motor_L(CDbl(PeakForceAll_TextBox.Text), CDbl(ContForceAll_TextBox.Text), CDbl(MaxVelAll_TextBox.Text), CDbl(FpMaxVel_TextBox.Text))
+        End If
         Label144.Text = Convert.ToString(WindowAll_ComboBox.Value) & " %"
+    End Sub
+
+    ''' <summary>
+    ''' "Add upper limit" of the overall page: enables the window and recommends again.
+    ''' </summary>
+    Private Sub CheckBox17_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox17.CheckedChanged
+        WindowAll_ComboBox.Enabled = CheckBox17.Checked
+        WindowAll_ComboBox_Scroll(Nothing, Nothing)
     End Sub
     ''' <summary>
     ''' Loads Motors\&lt;name&gt;.txt under CurrentDirectory, shows its values, copies them into
@@ -385,7 +395,6 @@ Partial Public Class MotorSizer_Dialog
         Dim numberOfColumnAll = 100
         ' Declares 101 elements, indices 0 to 100.
         Dim selectedMotorAll1(numberOfColumnAll) As String
-        Dim result As Double
         Dim ColumnAll = 0
         Dim line_contentall As String
         line_contentall = selectedMotor
@@ -495,15 +504,15 @@ Partial Public Class MotorSizer_Dialog
         End If
         ' Each percentage maps to 1 + p/100, for example "30%" gives 1.3.
         If (SFactorAll_ComboBox.Text = "5%") Then
-            result = 1.05
+            Safety_Factor_var = 1.05
         ElseIf (SFactorAll_ComboBox.Text = "10%") Then
-            result = 1.1
+            Safety_Factor_var = 1.1
         ElseIf (SFactorAll_ComboBox.Text = "20%") Then
-            result = 1.2
+            Safety_Factor_var = 1.2
         ElseIf (SFactorAll_ComboBox.Text = "30%") Then
-            result = 1.3
+            Safety_Factor_var = 1.3
         ElseIf (SFactorAll_ComboBox.Text = "40%") Then
-            result = 1.4
+            Safety_Factor_var = 1.4
         ElseIf (SFactorAll_ComboBox.Text = "40%") Then
             Safety_Factor_var = 1.4
         ElseIf (SFactorAll_ComboBox.Text = "50%") Then
@@ -518,24 +527,44 @@ Partial Public Class MotorSizer_Dialog
             Safety_Factor_var = 1.9
         ElseIf (SFactorAll_ComboBox.Text = "100%") Then
             Safety_Factor_var = 2.0
-        Else : result = 1.5
+        Else : Safety_Factor_var = 1.5
         End If
+        ' The motor is checked against the totals of all profiles with that factor.
+        Cal_Motor_Appl(True, Safety_Factor_var, PolePitch(selectedMotor), selectedMotor)
         ' Slots 18 to 21 come from the current drive and temperature boxes, not from the file.
         ' They are written even when no file was loaded.
         selectedMotorAll(18) = IcAll_TextBox.Text
         selectedMotorAll(19) = IpAll_TextBox.Text
         selectedMotorAll(20) = VBusAll_TextBox.Text
         selectedMotorAll(21) = CoilTempAll_TextBox.Text
+        selectedMotorAll(22) = selectedMotor
+        selectedMotor_bool = True
         ' ComboBox2 is rebuilt for the motor type before the search. The first item matching the
         ' name is selected, which raises its SelectedIndexChanged if the index changes. If nothing
-        ' matches, the selection is left as rebuilt.
+        ' matches, the selection is left as rebuilt. The drive is sized for the motor in ComboBox2.
         ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
         For i = 0 To ComboBox2.Items.Count - 1
             If (ComboBox2.Items(i).ToString = selectedMotor) Then
                 ComboBox2.SelectedIndex = i
-                Return
+                Exit For
             End If
         Next
+        SizeDrive()
+    End Sub
+
+    ''' <summary>
+    ''' Shows and checks the overall motor picked in ListBox_RecommendAll, whose entries start with
+    ''' the motor name, or in ComboBox2. ShowSelectedMotorAll selects the same name in ComboBox2,
+    ''' which ends here at once.
+    ''' </summary>
+    Private Sub ListBox_RecommendAll_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox_RecommendAll.SelectedIndexChanged, ComboBox2.SelectedIndexChanged
+        If sender.SelectedIndex < 0 Then Return
+        If sender Is ListBox_RecommendAll Then
+            selectedMotorAll_index = ListBox_RecommendAll.SelectedIndex
+            ShowSelectedMotorAll(ListBox_RecommendAll.SelectedItem.ToString.Split(" "c)(0))
+        ElseIf ComboBox2.SelectedItem.ToString <> selectedMotorAll(22) Then
+            ShowSelectedMotorAll(ComboBox2.SelectedItem.ToString)
+        End If
     End Sub
 
 

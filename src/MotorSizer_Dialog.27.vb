@@ -236,9 +236,7 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
-            ' The flag is cleared first, so the saved motor selection is shown again only if
-            ' something sets the flag back before the check after calcAll.
-            selectedMotor_bool = False
+            ' A motor picked before (selectedMotor_bool) is shown and checked again after calcAll.
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
             ' The bound is inclusive because saveInfoLength is the last index, not the count. The
@@ -315,7 +313,6 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
-            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
 
@@ -393,7 +390,6 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
-            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
 
@@ -626,7 +622,6 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
-            selectedMotor_bool = False
             ' This has saveInfoLength + 1 slots, one for each stored profile, filled in the loop
             ' below.
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
@@ -691,7 +686,6 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
-            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
 
@@ -752,7 +746,6 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
-            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
 
@@ -800,5 +793,94 @@ Partial Public Class MotorSizer_Dialog
         End If
     End Sub
 
+    ''' <summary>
+    ''' The page navigation over the left image: the profile, overall and RFQ pages of Prof_tab.
+    ''' Back on the profile page, the status and arrows are those of the current profile again.
+    ''' </summary>
+    Private Sub Label79_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label79.Click, Label143.Click, Label146.Click
+        Prof_tab.SelectedIndex = Array.IndexOf(New Control() {Label79, Label143, Label146}, sender)
+        If Prof_tab.SelectedIndex = 0 Then updateProfileStatus()
+    End Sub
+
+    ''' <summary>
+    ''' The linear/rotary switch over the banner. Rotary (curMotor 2) takes the DDR family and its
+    ''' pages; linear (curMotor 1) the linear motors as at Load.
+    ''' </summary>
+    Private Sub Linear_Label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Linear_Label.Click, Rorary_Label.Click
+        curMotor = If(sender Is Rorary_Label, 2, 1)
+        Motor_Type_ComboBox.Text = If(curMotor = 2, "DDR", "ALL")
+        MotorTypeAll_ComboBox.Text = Motor_Type_ComboBox.Text
+        TabControl2.SelectedIndex = If(curMotor = 2, 4, 0)
+        TabControl5.SelectedIndex = TabControl2.SelectedIndex
+        TableLayoutPanel4.BackgroundImage = System.Drawing.Image.FromFile((picPath & "\2." & curMotor & If(LanguageToolStripBtn.Text = "Chinese Version", "-en", "") & ".png").Replace("\", "/"))
+        If curMotor = 1 Then Setup_Linear(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Goes to the profile whose number is typed in profileNo, if there is one.
+    ''' </summary>
+    Private Sub btnEditProfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditProfile.Click
+        Dim profile As Integer = Val(profileNo.Text) - 1
+        If profile >= 0 And profile <= saveInfoLength Then
+            currProf = profile
+            openParam(saveInfoArr(currProf))
+            updateProfileStatus()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Whole numbers only: digits and backspace (code 8).
+    ''' </summary>
+    Private Sub profileNo_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles profileNo.KeyPress, CustAreaCode_TextBox.KeyPress, CustContact_TextBox.KeyPress
+        If "0123456789".IndexOf(e.KeyChar) = -1 And Asc(e.KeyChar) <> 8 Then
+            e.Handled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The machine and axis names are kept in MachineName and AxisName, the created date in
+    ''' DateParam (en-US, without "/", as the .akb file name takes it). The boxes of the overall
+    ''' page and those of the profile page follow each other.
+    ''' </summary>
+    Private Sub MachineName_TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MachineName_TextBox.TextChanged, TextBox14.TextChanged
+        MachineName = sender.Text
+        MachineName_TextBox.Text = MachineName
+        TextBox14.Text = MachineName
+    End Sub
+
+    Private Sub AxisName_TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AxisName_TextBox.TextChanged, TextBox13.TextChanged
+        AxisName = sender.Text
+        AxisName_TextBox.Text = AxisName
+        TextBox13.Text = AxisName
+    End Sub
+
+    Private Sub CreatedDate_DateTimePicker_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreatedDate_DateTimePicker.ValueChanged, CreatedDateMirror_DateTimePicker.ValueChanged
+        CreatedDate_DateTimePicker.Value = sender.Value
+        CreatedDateMirror_DateTimePicker.Value = sender.Value
+        DateParam = CreatedDate_DateTimePicker.Value.ToString("MM-dd-yyyy", New System.Globalization.CultureInfo("en-US"))
+    End Sub
+
+    ''' <summary>
+    ''' As in FrmSCurve, an empty customer field turns yellow as soon as it is cleared.
+    ''' </summary>
+    Private Sub CompanyName_TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompanyName_TextBox.TextChanged, CustName_TextBox.TextChanged, CustTitle_TextBox.TextChanged, CustEmail_TextBox.TextChanged, CustAreaCode_TextBox.TextChanged, CustContact_TextBox.TextChanged
+        sender.BackColor = If(sender.Text.Length <= 0, Drawing.Color.Yellow, Drawing.Color.White)
+    End Sub
+
+    Private Sub CompanyCountry_ComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompanyCountry_ComboBox.SelectedIndexChanged
+        ' SelectedIndex is -1 when nothing is selected, and the first entry counts as unset too.
+        CompanyCountry_ComboBox.BackColor = If(CompanyCountry_ComboBox.SelectedIndex <= 0, Drawing.Color.Yellow, Drawing.Color.White)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the link a label shows; that needs a program registered for it.
+    ''' </summary>
+    Private Sub Drive_URLManual_LinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Drive_URLManual_LinkLabel.LinkClicked, Drive_URLQSG_LinkLabel.LinkClicked, ServoDriveURL_TextBox.LinkClicked, EncoderURL_TextBox.LinkClicked, LinkLabel1.LinkClicked, LinkLabelDriver.LinkClicked, singStage_LinkLabel.LinkClicked, mutiStage_LinkLabel.LinkClicked
+        Try
+            Process.Start(sender.Text)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
 
 End Class

@@ -24,8 +24,6 @@ Partial Public Class MotorSizer_Dialog
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.Clear_Text_Box_All()
-            ' This is reset before calcAll, so the test after it reflects only this recalculation.
-            selectedMotor_bool = False
             ' saveInfoLength is the last index, not a count. A value of 2 makes three slots and
             ' reads saveInfoArr(0) to saveInfoArr(2), so saveInfoArr needs at least saveInfoLength
             ' + 1 entries.
@@ -102,7 +100,6 @@ Partial Public Class MotorSizer_Dialog
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.Clear_Text_Box_All()
-            selectedMotor_bool = False
             Dim saveInfoArr_all(0 To saveInfoLength) As ArrayList
             Me.ToolStripButton8.Enabled = True
             For replot As Integer = 0 To saveInfoLength
@@ -161,7 +158,6 @@ Partial Public Class MotorSizer_Dialog
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.Clear_Text_Box_All()
-            selectedMotor_bool = False
             Dim saveInfoArr_all(0 To saveInfoLength) As ArrayList
             Me.ToolStripButton8.Enabled = True
             For replot As Integer = 0 To saveInfoLength
@@ -220,7 +216,6 @@ Partial Public Class MotorSizer_Dialog
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.Clear_Text_Box_All()
-            selectedMotor_bool = False
             Dim saveInfoArr_all(0 To saveInfoLength) As ArrayList
             Me.ToolStripButton8.Enabled = True
             For replot As Integer = 0 To saveInfoLength
@@ -262,7 +257,7 @@ Partial Public Class MotorSizer_Dialog
         End If
     End Sub
 
-    Private Sub cbConmomCool_all_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbConmomCool_all.CheckedChanged
+    Private Sub cbConmomCool_all_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbConmomCool_all.CheckedChanged, cbARCVoice_all.CheckedChanged, cbSquareVoice_all.CheckedChanged, cbCircleVoice_all.CheckedChanged
         ' Unlike the series boxes, the cooling filters recalculate on both checking and
         ' unchecking. The parse and field layout are the same as in cbACM_all_CheckedChanged.
         Me.ListBox_Recommend.Items.Clear()
@@ -275,7 +270,6 @@ Partial Public Class MotorSizer_Dialog
         Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
         Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
         Me.Clear_Text_Box_All()
-        selectedMotor_bool = False
         Dim saveInfoArr_all(0 To saveInfoLength) As ArrayList
         Me.ToolStripButton8.Enabled = True
         For replot As Integer = 0 To saveInfoLength
@@ -317,6 +311,13 @@ Partial Public Class MotorSizer_Dialog
     End Sub
 
     ''' <summary>
+    ''' A new overall safety factor reruns the overall calculation while its page is shown.
+    ''' </summary>
+    Private Sub SFactorAll_ComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SFactorAll_ComboBox.SelectedIndexChanged
+        If Prof_tab.SelectedIndex = 1 Then cbConmomCool_all_CheckedChanged(sender, e)
+    End Sub
+
+    ''' <summary>
     ''' Same steps as cbConmomCool_all_CheckedChanged, acting on both checking and unchecking.
     ''' </summary>
     Private Sub cbWaterCool_all_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbWaterCool_all.CheckedChanged
@@ -330,7 +331,6 @@ Partial Public Class MotorSizer_Dialog
         Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
         Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
         Me.Clear_Text_Box_All()
-        selectedMotor_bool = False
         Dim saveInfoArr_all(0 To saveInfoLength) As ArrayList
         Me.ToolStripButton8.Enabled = True
         For replot As Integer = 0 To saveInfoLength
@@ -385,7 +385,6 @@ Partial Public Class MotorSizer_Dialog
         Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
         Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
         Me.Clear_Text_Box_All()
-        selectedMotor_bool = False
         Dim saveInfoArr_all(0 To saveInfoLength) As ArrayList
         Me.ToolStripButton8.Enabled = True
         For replot As Integer = 0 To saveInfoLength
@@ -539,7 +538,6 @@ Partial Public Class MotorSizer_Dialog
         Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
         Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
         Me.Clear_Text_Box_All()
-        selectedMotor_bool = False
         Dim saveInfoArr_all(0 To saveInfoLength) As ArrayList
         Me.ToolStripButton8.Enabled = True
         For replot As Integer = 0 To saveInfoLength

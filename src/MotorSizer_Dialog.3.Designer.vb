@@ -109,7 +109,7 @@ Partial Class MotorSizer_Dialog
         '
         Me.MotorTypeAll_ComboBox.Font = New System.Drawing.Font("宋体", 7.8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.MotorTypeAll_ComboBox.FormattingEnabled = True
-        Me.MotorTypeAll_ComboBox.Items.AddRange(New Object() {"ALL", "AUM", "ACM", "VOICE", "DDR", "AJK", "AQM", "AKM", "AHM", "AWM", "IRON", "IRONLESS"})
+        Me.MotorTypeAll_ComboBox.Items.AddRange(New Object() {"ALL", "AUM", "ACM", "VOICE", "DDR", "AQM", "AKM", "AJM", "AHM", "AWM", "IRON", "IRONLESS"})
         Me.MotorTypeAll_ComboBox.Location = New System.Drawing.Point(181, 14)
         Me.MotorTypeAll_ComboBox.Margin = New System.Windows.Forms.Padding(2)
         Me.MotorTypeAll_ComboBox.Name = "MotorTypeAll_ComboBox"

@@ -36,6 +36,8 @@ Partial Public Class MotorSizer_Dialog
     Public DateParam As String
     Public selectedMotorAll_index As Integer = -1
     Private driveDB() As driveParam
+    ' The drives SizeDrive lists, in the order of SelectedDrive_ComboBox.
+    Private driveList As New List(Of drive)
 
     Public Sub TransferDataToLoadTypeRotary(ByRef Mass As Double, ByRef type As Integer, ByRef R As Double, ByRef smallr As Double, ByRef L As Double)
         Mass = LoadTypeMass

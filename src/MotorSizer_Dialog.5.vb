@@ -528,7 +528,8 @@ Partial Public Class MotorSizer_Dialog
         Direction = param(16)
         Custom = param(17)
         Ptp = param(18)
-        Opposing = param(19)
+        ' An empty opposing force counts as 0.
+        Opposing = Val(param(19))
 
 
     End Sub
