@@ -848,6 +848,9 @@ Partial Public Class MotorSizer_Dialog
         'For Ambient Temperature	
         MaxAmbient_TextBox.Text = Ambient_Arr.Max
 
+        'For the stroke, which all profiles share
+        StrokeAll_TextBox.Text = Stroke_TextBox.Text
+
         If ContForce_var <> 0 Then
             ' No recommendation is made when the continuous force is zero, as when every step
             ' was rejected. The peak force of the fastest step, lineNum_var, is passed as

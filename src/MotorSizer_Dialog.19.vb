@@ -306,7 +306,7 @@ Partial Public Class MotorSizer_Dialog
                     For i As Integer = 0 To 2
                         ' A missing spec file throws, and the Catch abandons the remaining files.
                         stservo = My.Computer.FileSystem.ReadAllText(drives(i)) ' Reads drive database .txt files
-                        Dim Servos() As String = stservo.Split(vbCrLf) ' Splits files into individual drives
+                        Dim Servos() As String = Split(stservo, vbCrLf) ' Splits files into individual drives
                         For j As Integer = 0 To Servos.Length - 1 ' Loops for all drives in the .txt file
                             ' Line format is name, continuous current, peak current, DC bus and
                             ' type separated by single spaces. Four {}-delimited fields follow:

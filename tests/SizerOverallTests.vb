@@ -1,0 +1,225 @@
+Imports GarbeNor.My
+
+''' <summary>
+''' The sizer's pages beyond the single profile: going to a profile, the overall sizing of the
+''' saved profiles, the overall motor and its drive, the RFQ panel, the page switches and the
+''' axis and customer details.
+''' </summary>
+Public Class SizerOverallTests
+    ' Two saved profiles, trapezoidal 1:3: 5 kg over 0.2 m in 0.5 s with 0.2 s dwell (0.6 m/s,
+    ' 3.6 m/s², 18 N), then 10 kg over 0.3 m in 0.6 s (0.75 m/s, 3.75 m/s², 37.5 N).
+    Private Function TwoProfiles(ByVal messages As List(Of String), Optional ByVal mass2 As String = "10") As MotorSizer_Dialog
+        Dim f As New MotorSizer_Dialog()
+        messages.AddRange(DismissDialogs(Sub()
+                                             f.Show()
+                                             Application.DoEvents()
+                                             Profile(f, "5", "0.2", "0.5", "0.2")
+                                             f.new_Button.PerformClick()
+                                             Profile(f, mass2, "0.3", "0.6", "0")
+                                         End Sub))
+        Return f
+    End Function
+
+    Private Sub Profile(ByVal f As MotorSizer_Dialog, ByVal mass As String, ByVal distance As String, ByVal time As String, ByVal dwell As String)
+        f.Mass_TextBox.Text = mass
+        f.Distance_TextBox.Text = distance
+        f.TravelTime_TextBox.Text = time
+        f.DwellTime_TextBox.Text = dwell
+        f.save_Button.PerformClick()
+    End Sub
+
+    ' A click on a label, which has no PerformClick, as the mouse gives it.
+    Private Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ' The overall page with the iron motors sized for all saved profiles.
+    Private Function Overall(ByVal f As MotorSizer_Dialog, ByVal messages As List(Of String)) As MotorSizer_Dialog
+        messages.AddRange(DismissDialogs(Sub()
+                                             Click(f.Label143)
+                                             f.cbIron_all.Checked = True
+                                         End Sub))
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub ReviewProfileGoesToTheProfileNumbered()
+        Dim messages As New List(Of String)
+        Dim f = TwoProfiles(messages)
+        Dim key As New KeyPressEventArgs("x"c)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.profileNo, {key})
+        Assert.True(key.Handled)
+        f.profileNo.Text = "1"
+        f.btnEditProfile.PerformClick()
+        Assert.Equal(5.0, CDbl(f.Mass_TextBox.Text))
+        Assert.Equal("1 / 2", f.profileno_Label.Text)
+        ' A number without a profile leaves the current one.
+        f.profileNo.Text = "3"
+        f.btnEditProfile.PerformClick()
+        Assert.Equal(0, f.currProf)
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OverallSizingTotalsTheSavedProfiles()
+        Dim messages As New List(Of String)
+        Dim f = Overall(TwoProfiles(messages), messages)
+        Assert.Equal(1, f.Prof_tab.SelectedIndex)
+        ' RMS = √((18²·1/3 + 37.5²·0.4) / (0.7 + 0.6)) = 22.711 N.
+        Assert.Equal("22.711", f.ContForceAll_TextBox.Text)
+        Assert.Equal("37.500", f.PeakForceAll_TextBox.Text)
+        Assert.Equal("0.200", f.DwellTime_All.Text)
+        Assert.Equal("0.500", f.TravelDistAll_TextBox.Text)
+        Assert.Equal("0.750", f.MaxVelAll_TextBox.Text)
+        Assert.Equal("ACM2SN100 (Safety: 781%)", f.ListBox_RecommendAll.Items(0))
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OverallSizingTakesAnEmptyOpposingForceAsZeroAndWaitsForUnsavedProfiles()
+        Dim messages As New List(Of String)
+        Dim f = TwoProfiles(messages)
+        f.Opposing_TextBox.Text = ""
+        f.save_Button.PerformClick()
+        Overall(f, messages)
+        Assert.Equal("22.711", f.ContForceAll_TextBox.Text)
+        ' A new profile not saved yet: the overall figures are not worked out again.
+        Click(f.Label79)
+        f.new_Button.PerformClick()
+        Assert.Equal("3 / 3", f.profileno_Label.Text)
+        Click(f.Label143)
+        f.ContForceAll_TextBox.Text = ""
+        messages.AddRange(DismissDialogs(Sub() f.cbIronless_all.Checked = True))
+        Assert.Equal("", f.ContForceAll_TextBox.Text)
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PickedOverallMotorIsCheckedAgainstAllProfilesAndKeptAfterARecalculation()
+        Dim messages As New List(Of String)
+        Dim f = Overall(TwoProfiles(messages), messages)
+        messages.AddRange(DismissDialogs(Sub() f.ListBox_RecommendAll.SelectedIndex = 0))
+        ' ACM2SN100: Kt 50 N/A, 4 A continuous, 600/200 N.
+        Assert.Equal("ACM2SN100", f.ComboBox2.Text)
+        Assert.Equal("ACM2SN100", f.selectedMotorAll(22))
+        Assert.Equal(0, f.selectedMotorAll_index)
+        Assert.Equal("0.45", f.IcAll_TextBox.Text)
+        Assert.Equal("0.75", f.IpAll_TextBox.Text)
+        Assert.Equal("22.97", f.CoilTempAll_TextBox.Text)
+        Assert.Equal("34.45", f.VBusAll_TextBox.Text)
+        Assert.Equal("11.356", f.txtRMSLF_ALL.Text)
+        Assert.Equal("6.250", f.txtPEALLF_ALL.Text)
+        Assert.Equal("The selected motor is suitable !", f.lblResultInfoAll.Text)
+        ' Natural cooling recalculates; the motor picked is shown and checked again.
+        messages.AddRange(DismissDialogs(Sub() f.cbConmomCool_all.Checked = True))
+        Assert.Equal("ACM2SN100", f.ComboBox2.Text)
+        Assert.Equal("0.45", f.IcAll_TextBox.Text)
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DrivesAreListedForTheOverallMotorAndShownWhenPicked()
+        Dim messages As New List(Of String)
+        Dim f = Overall(TwoProfiles(messages), messages)
+        messages.AddRange(DismissDialogs(Sub() f.ComboBox2.SelectedItem = "ACM2SN100"))
+        ' The first drive of each file with 1.2 times the currents and bus voltage, of type 2.
+        Assert.Equal({"DX20-10", "HAR-10", "SOLWHI-20"}, f.SelectedDrive_ComboBox.Items.Cast(Of String)())
+        Assert.Equal("230VAC", f.Drive_Supply.Text)
+        Assert.Equal("manual_DX20.pdf", f.Drive_URLManual_LinkLabel.Text)
+        f.SelectedDrive_ComboBox.SelectedIndex = 2
+        Assert.Equal("20", f.Drive_ContCurrent.Text)
+        Assert.Equal("60", f.Drive_PeakCurrent.Text)
+        Assert.Equal("qsg_SOL.pdf", f.Drive_URLQSG_LinkLabel.Text)
+        Assert.NotNull(f.Drive_PictureBox.Image)
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub UndersizedOverallMotorIsMarkedAndGetsNoDrive()
+        Dim messages As New List(Of String)
+        ' 100 kg: 375 N peak, far above the 150 N of AJM1SN040.
+        Dim f = Overall(TwoProfiles(messages, "100"), messages)
+        messages.AddRange(DismissDialogs(Sub() f.ComboBox2.SelectedItem = "AJM1SN040"))
+        Assert.StartsWith("<undersized>", f.IpAll_TextBox.Text)
+        Assert.StartsWith("<undersized>", f.CoilTempAll_TextBox.Text)
+        Assert.Equal("Coil temperature too high ! ", f.lblResultInfoAll.Text)
+        Assert.Empty(f.SelectedDrive_ComboBox.Items)
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RfqPanelFollowsItsCheckBoxes()
+        Dim messages As New List(Of String)
+        Dim f = Overall(TwoProfiles(messages), messages)
+        messages.AddRange(DismissDialogs(Sub()
+                                             f.ListBox_RecommendAll.SelectedIndex = 0
+                                             Click(f.Label146)
+                                         End Sub))
+        Assert.Equal(2, f.Prof_tab.SelectedIndex)
+        f.RFQEncoder_CheckBox.Checked = Not f.RFQEncoder_CheckBox.Checked
+        Assert.Equal(f.RFQEncoder_CheckBox.Checked, f.Panel10.Visible)
+        f.RFQMC_CheckBox.Checked = Not f.RFQMC_CheckBox.Checked
+        Assert.Equal(f.RFQMC_CheckBox.Checked, f.Panel8.Visible)
+        f.RFQServodrive_CheckBox.Checked = Not f.RFQServodrive_CheckBox.Checked
+        Assert.Equal(f.RFQServodrive_CheckBox.Checked, f.Panel9.Visible)
+        f.RFQMotor_CheckBox.Checked = True
+        Assert.Equal("ACM2SN100", f.TextBox1.Text)
+        f.RFQMotor_CheckBox.Checked = False
+        Assert.Equal("", f.TextBox1.Text)
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PageAndMotorKindSwitches()
+        Dim messages As New List(Of String)
+        Dim f As New MotorSizer_Dialog()
+        messages.AddRange(DismissDialogs(Sub()
+                                             f.Show()
+                                             Click(f.Label146)
+                                             Assert.Equal(2, f.Prof_tab.SelectedIndex)
+                                             Click(f.Label79)
+                                             Assert.Equal(0, f.Prof_tab.SelectedIndex)
+                                             Click(f.Rorary_Label)
+                                             Assert.Equal("DDR", f.Motor_Type_ComboBox.Text)
+                                             Assert.Equal("DDR", f.MotorTypeAll_ComboBox.Text)
+                                             Assert.Same(f.TabPage22, f.TabControl2.SelectedTab)
+                                             Assert.Same(f.TabPage26, f.TabControl5.SelectedTab)
+                                             Click(f.Linear_Label)
+                                             Assert.Equal("ALL", f.Motor_Type_ComboBox.Text)
+                                             Assert.Equal(0, f.TabControl2.SelectedIndex)
+                                         End Sub))
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AxisAndCustomerDetailsAreKeptAndMirrored()
+        Dim messages As New List(Of String)
+        Dim f As New MotorSizer_Dialog()
+        messages.AddRange(DismissDialogs(Sub() f.Show()))
+        Assert.Equal(Date.Today.ToString("MM-dd-yyyy", New Globalization.CultureInfo("en-US")), f.DateParam)
+        f.MachineName_TextBox.Text = "Press"
+        Assert.Equal("Press", f.TextBox14.Text)
+        f.TextBox13.Text = "Z"
+        Assert.Equal("Z", f.AxisName_TextBox.Text)
+        Assert.Equal("Press", f.MachineName)
+        Assert.Equal("Z", f.AxisName)
+        f.CreatedDateMirror_DateTimePicker.Value = New Date(2024, 12, 5)
+        Assert.Equal(New Date(2024, 12, 5), f.CreatedDate_DateTimePicker.Value)
+        Assert.Equal("12-05-2024", f.DateParam)
+        f.CustName_TextBox.Text = "Ann"
+        f.CustName_TextBox.Text = ""
+        Assert.Equal(Drawing.Color.Yellow, f.CustName_TextBox.BackColor)
+        f.CompanyCountry_ComboBox.SelectedIndex = 0
+        Assert.Equal(Drawing.Color.Yellow, f.CompanyCountry_ComboBox.BackColor)
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+End Class
