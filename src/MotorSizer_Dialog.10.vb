@@ -809,7 +809,7 @@ Partial Public Class MotorSizer_Dialog
             DwellTime_sum = DwellTime_sum + DwellTime_Arr(i)
             TravelDist_sum = TravelDist_sum + Distance_Arr(i)
 
-            If Velocity_Arr(i) > MaxVel_var Or Velocity_Arr(i) = MaxVel_var And PeakForce_Arr(lineNum_var) Then
+            If Velocity_Arr(i) > MaxVel_var Or Velocity_Arr(i) = MaxVel_var And PeakForce_Arr(i) > PeakForce_Arr(lineNum_var) Then
                 MaxVel_var = Velocity_Arr(i)
                 lineNum_var = i
             End If
@@ -847,6 +847,9 @@ Partial Public Class MotorSizer_Dialog
 
         'For Ambient Temperature	
         MaxAmbient_TextBox.Text = Ambient_Arr.Max
+
+        'For the stroke, which all profiles share
+        StrokeAll_TextBox.Text = Stroke_TextBox.Text
 
         If ContForce_var <> 0 Then
             ' No recommendation is made when the continuous force is zero, as when every step
