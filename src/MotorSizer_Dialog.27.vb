@@ -95,6 +95,7 @@ Partial Public Class MotorSizer_Dialog
         saveParam(temp) '保存最后加入进去的值
         saveInfoArr.Item(currProf) = temp
         saveStateArr.Item(currProf) = True
+        updateProfileStatus()
 
     End Sub
 

@@ -97,6 +97,32 @@ Public Class SizerTests
     End Sub
 
     <Fact>
+    Public Sub BadInputIsRefusedOrMarked()
+        WithSizer(Sub(sizer)
+                      EnterMove(sizer)
+                      ' Letters, commas and a second point never reach the boxes.
+                      Assert.False(Accepts(sizer.Velocity_TextBox, "a"c))
+                      Assert.False(Accepts(sizer.Velocity_TextBox, ","c))
+                      Assert.False(Accepts(sizer.Distance_TextBox, "."c))
+                      ' An emptied box counts as 0: distance alone cannot make a trapezoid, so the
+                      ' box is marked and the results stay.
+                      sizer.Velocity_TextBox.Text = ""
+                      Assert.Equal("0", sizer.Velocity_TextBox.Text)
+                      Assert.Equal("Please Enter Either Velocity or Travel Time", sizer.prompt.Text)
+                      Assert.Equal(Drawing.Color.Yellow, sizer.Velocity_TextBox.BackColor)
+                      Assert.Equal("60.00000", sizer.CalPeakForce_TextBox.Text)
+                      ' 1 m/s at 10 m/s² needs 0.2 s of ramps: a 0.15 s move cannot reach it.
+                      sizer.Distance_TextBox.Text = "0"
+                      sizer.Velocity_TextBox.Text = "1"
+                      sizer.TravelTime_TextBox.Text = "0.15"
+                      Assert.Equal("The entered velocity can't be achieved with entered acceleration.", sizer.prompt.Text)
+                      Assert.Equal(Drawing.Color.Yellow, sizer.TravelTime_TextBox.BackColor)
+                      ' Mass "5" takes its point, whatever Travel Time holds.
+                      Assert.True(Accepts(sizer.Mass_TextBox, "."c))
+                  End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FamilyAndCoolingFilters()
         WithSizer(Sub(sizer)
                       EnterMove(sizer)
@@ -129,6 +155,72 @@ Public Class SizerTests
                                      Assert.Equal("The selected motor is suitable !", sizer.lblResultInfo.Text)
                                  End Sub)
         Assert.Empty(messages)
+    End Sub
+
+    <Fact>
+    Public Sub ProfilesAreSavedAndBrowsed()
+        Dim messages = WithSizer(Sub(sizer)
+                                     EnterMove(sizer)
+                                     Assert.Equal("Not Saved", sizer.save_Label.Text)
+                                     sizer.save_Button.PerformClick()
+                                     Assert.Equal("Saved", sizer.save_Label.Text)
+                                     sizer.new_Button.PerformClick()
+                                     Assert.Equal("2 / 2", sizer.profileno_Label.Text)
+                                     Assert.Equal("0", sizer.Velocity_TextBox.Text)
+                                     EnterMove(sizer, mass:="8")
+                                     sizer.save_Button.PerformClick()
+                                     sizer.new_Button.PerformClick()
+                                     EnterMove(sizer, mass:="9")
+                                     sizer.save_Button.PerformClick()
+                                     MouseClick(sizer.prev_pic)
+                                     Assert.Equal("2 / 3", sizer.profileno_Label.Text)
+                                     Assert.Equal("8", sizer.Mass_TextBox.Text)
+                                     MouseClick(sizer.prev_pic)
+                                     Assert.Equal("1 / 3", sizer.profileno_Label.Text)
+                                     Assert.Equal("5", sizer.Mass_TextBox.Text)
+                                     Assert.False(sizer.prev_pic.Enabled)
+                                     MouseClick(sizer.next_pic)
+                                     Assert.Equal("2 / 3", sizer.profileno_Label.Text)
+                                     Assert.Equal("8", sizer.Mass_TextBox.Text)
+                                     ' The bin removes the profile shown and shows the one before it.
+                                     MouseClick(sizer.PictureBox7)
+                                     Assert.Equal("1 / 2", sizer.profileno_Label.Text)
+                                     Assert.Equal("5", sizer.Mass_TextBox.Text)
+                                 End Sub)
+        Assert.Empty(messages)
+    End Sub
+
+    <Fact>
+    Public Sub ProfilesAreCopiedClearedAndDeleted()
+        Dim sizer As New MotorSizer_Dialog
+        sizer.Show()
+        Try
+            EnterMove(sizer)
+            sizer.RepeCount_TextBox.Text = "2"
+            sizer.btnRepeAdd.PerformClick()
+            Assert.Equal("3 / 3", sizer.profileno_Label.Text)
+            Assert.Equal("5", sizer.Mass_TextBox.Text)
+            Assert.Equal("Saved", sizer.save_Label.Text)
+            ' Changed and not saved: New asks; No keeps the profile, Yes puts the saved values back
+            ' and opens a new one.
+            sizer.Mass_TextBox.Text = "7"
+            Assert.Single(DismissDialogs(Sub() sizer.new_Button.PerformClick(), "No"))
+            Assert.Equal("3 / 3", sizer.profileno_Label.Text)
+            Assert.Equal(Drawing.Color.Red, sizer.save_Button.BackColor)
+            Assert.Single(DismissDialogs(Sub() sizer.new_Button.PerformClick(), "Yes"))
+            Assert.Equal("4 / 4", sizer.profileno_Label.Text)
+            Assert.Equal("0", sizer.Velocity_TextBox.Text)
+            DismissDialogs(Sub() MouseClick(sizer.prev_pic), "Yes")
+            Assert.Equal("5", sizer.Mass_TextBox.Text)
+            ' "Delete Profile" clears the inputs; "Delete All Profiles" leaves one.
+            sizer.ClearData_Button.PerformClick()
+            Assert.Equal("0", sizer.Mass_TextBox.Text)
+            Assert.Equal("0", sizer.CalRMSForce_TextBox.Text)
+            sizer.btnDeleAll.PerformClick()
+            Assert.Equal("1 / 1", sizer.profileno_Label.Text)
+        Finally
+            sizer.Close()
+        End Try
     End Sub
 
     <Fact>
