@@ -17,7 +17,7 @@ Public Class FormAddMotor
         TabControl1.SizeMode = TabSizeMode.Fixed
         TabControl1.ItemSize = New Size(1, 1)
         ' The designer hides the Delete buttons, and places the linear one outside its page.
-        btnLinearDelete.Location = New Point(305, 360)
+        btnLinearDelete.Location = New Point(btnDDRDelete.Left, btnLinearAdd.Top)
         btnLinearDelete.Visible = True
         btnDDRDelete.Visible = True
         btnVoiceDelete.Visible = True
