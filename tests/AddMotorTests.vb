@@ -49,6 +49,59 @@ Public Class AddMotorTests
         Return File.ReadAllText(Path.Combine(Folder, Path.Combine(parts)))
     End Function
 
+    ''' <summary>
+    ''' Through the sizer's Add Motor button and its password, a linear motor is added while the
+    ''' ironless family is shown: on closing, the sizer recommends it and loads the values typed;
+    ''' the linear catalogue lists it; Delete leaves the files as before.
+    ''' </summary>
+    <Fact>
+    Public Sub LinearMotorAddedFromTheSizerIsRecommendedAndCatalogued()
+        KeepingData(Sub(before)
+                        Dim sizer = MyProject.Forms.MotorSizer_Dialog
+                        sizer.Show()
+                        sizer.cbIronless.Checked = True
+                        sizer.Mass_TextBox.Text = "5"
+                        sizer.Distance_TextBox.Text = "0.5"
+                        sizer.TravelTime_TextBox.Text = "1"
+                        sizer.DwellTime_TextBox.Text = "0.5"
+                        sizer.Friction_TextBox.Text = "10"
+                        Dim recommended = Function() sizer.ListBox_Recommend.Items.Cast(Of String)().Select(Function(i) i.Split(" "c)(0)).ToList()
+                        Assert.Equal({"AUM3SN060", "AHM2SN050", "AWM2SN080"}, recommended())
+                        Dim handled As New HashSet(Of Form)
+                        HandleWindows(Sub() sizer.tolBtnAddMotor.PerformClick(),
+                                      Sub(f)
+                                          If Not handled.Add(f) Then
+                                          ElseIf TypeOf f Is FormAddMotor Then
+                                              Fill(f, "txtModelName AUM3SN099", "PeakForce 420", "ContinuousForce 105", "TextBox11 60", "PeakCurrent 12", "ContinuousCurrent 3",
+                                                   "ForceConstant 35", "BackEMFConstant 28.58", "PhaseResistance 4", "PhaseInductance 1.3", "MotorConstant 14", "CoilWeightB 0.7",
+                                                   "CoilLengthB 170", "TextBox13 0.8")
+                                              DismissDialogs(Sub() CType(f, FormAddMotor).btnLinearAdd.PerformClick())
+                                              f.Close()
+                                          ElseIf AllControls(f).OfType(Of TextBox)().Count() = 1 Then
+                                              AllControls(f).OfType(Of TextBox)().Single().Text = "2020"
+                                              AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                          End If
+                                      End Sub)
+                        Assert.Equal({"AUM3SN060", "AHM2SN050", "AWM2SN080", "AUM3SN099"}, recommended())
+                        sizer.ListBox_Recommend.SelectedIndex = 3
+                        Assert.Equal({"AUM3SN099", "420", "105", "1.25"}, {sizer.ComboBox1.Text, sizer.PeakForce.Text, sizer.ContinuousForce.Text, sizer.ThermalResist_TextBox.Text})
+                        sizer.Close()
+
+                        Dim cat = MyProject.Forms.Catalogue
+                        cat.Show()
+                        cat.ComboBox1.SelectedItem = "AUM3SN099"
+                        Assert.Equal({"420", "960", "0.7", "0"}, {cat.PeakForce.Text, cat.PeakPower.Text, cat.CoilWeightB.Text, cat.CoilWeightA.Text})
+                        cat.Close()
+
+                        Dim add As New FormAddMotor
+                        add.Show()
+                        add.txtModelName.Text = "AUM3SN099"
+                        DismissDialogs(Sub() add.btnLinearDelete.PerformClick())
+                        add.Close()
+                        Assert.Equal(before, DataFiles())
+                    End Sub)
+    End Sub
+
     <Fact>
     Public Sub DDRAndVoiceCoilAddThenDelete()
         KeepingData(Sub(before)

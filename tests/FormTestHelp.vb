@@ -20,14 +20,25 @@ Public Module FormTestHelp
     ''' </summary>
     Public Function DismissDialogs(ByVal action As Action, Optional ByVal answer As String = Nothing) As List(Of String)
         Dim seen As New List(Of String)
+        HandleWindows(action, Sub(f)
+                                  If f.GetType().Assembly IsNot GetType(Form).Assembly Then Return
+                                  seen.Add(f.Text & ": " & String.Join(" ", AllTexts(f)))
+                                  Dim button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) answer IsNot Nothing AndAlso b.Text.Replace("&", "") = answer)
+                                  If button IsNot Nothing Then button.PerformClick() Else f.Close()
+                              End Sub)
+        Return seen
+    End Function
+
+    ''' <summary>
+    ''' Runs the action; every 100 ms each window opened meanwhile and still shown, of any library
+    ''' (an InputBox too), is passed to handle, which may fill it in and close it.
+    ''' </summary>
+    Public Sub HandleWindows(ByVal action As Action, ByVal handle As Action(Of Form))
         Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub(s, e)
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If before.Contains(f) OrElse Not f.Visible OrElse f.GetType().Assembly IsNot GetType(Form).Assembly Then Continue For
-                                       seen.Add(f.Text & ": " & String.Join(" ", AllTexts(f)))
-                                       Dim button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) answer IsNot Nothing AndAlso b.Text.Replace("&", "") = answer)
-                                       If button IsNot Nothing Then button.PerformClick() Else f.Close()
+                                       If f.Visible AndAlso Not before.Contains(f) Then handle(f)
                                    Next
                                End Sub
         timer.Start()
@@ -36,8 +47,7 @@ Public Module FormTestHelp
         Finally
             timer.Stop()
         End Try
-        Return seen
-    End Function
+    End Sub
 
     Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
