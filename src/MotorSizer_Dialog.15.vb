@@ -78,6 +78,8 @@ Partial Public Class MotorSizer_Dialog
             Safety_Factor_var = 1.9
         ElseIf SFactor_ComboBox.Text = "100%" Then
             Safety_Factor_var = 2
+        ElseIf SFactor_ComboBox.Text.EndsWith("%") Then
+            Safety_Factor_var = 1 + Val(SFactor_ComboBox.Text) / 100
         Else
             ' Any text not in the list, including an empty box, falls back to 1.5, the same as
             ' "50%". Each listed entry maps to 1 + percent/100, so "30%" gives 1.3.

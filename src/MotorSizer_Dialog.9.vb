@@ -714,6 +714,8 @@ Partial Public Class MotorSizer_Dialog
             Safety_Factor_var = 1.9
         ElseIf SFactor_ComboBox.Text = "100%" Then
             Safety_Factor_var = 2.0 ' 100%
+        ElseIf SFactor_ComboBox.Text.EndsWith("%") Then
+            Safety_Factor_var = 1 + Val(SFactor_ComboBox.Text) / 100
         Else
             Safety_Factor_var = 1.5
         End If

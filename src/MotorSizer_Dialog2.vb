@@ -741,6 +741,8 @@ Partial Public Class MotorSizer_Dialog
             Me.Safety_Factor_var = 1.9
         ElseIf Me.SFactor_ComboBox.Text = "100%" Then
             Me.Safety_Factor_var = 2.0
+        ElseIf Me.SFactor_ComboBox.Text.EndsWith("%") Then
+            Me.Safety_Factor_var = 1 + Val(Me.SFactor_ComboBox.Text) / 100
         Else
             Me.Safety_Factor_var = 1.5
         End If

@@ -123,6 +123,17 @@ Public Class SizerTests
     End Sub
 
     <Fact>
+    Public Sub SafetyFactorAbove100Percent()
+        WithSizer(Sub(sizer)
+                      EnterMove(sizer)
+                      ' 200 % needs 3 · 22.563 = 67.7 N continuous and 180 N peak: AHM (60 N) and
+                      ' AJM (50 N) drop out.
+                      sizer.SFactor_ComboBox.SelectedItem = "200%"
+                      Assert.Equal({"ACM2SN100", "AKM3SN150", "AQM2SN070", "AUM3SN060", "AWM2SN080"}, Recommended(sizer).Select(Function(r) r.Split(" "c)(0)).ToArray())
+                  End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FamilyAndCoolingFilters()
         WithSizer(Sub(sizer)
                       EnterMove(sizer)
