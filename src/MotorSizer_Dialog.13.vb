@@ -10,6 +10,13 @@ Partial Public Class MotorSizer_Dialog
     ' The top right corner of the plotting region.
     Private end_boundary As Point
 
+    ' The charts are drawn into the picture boxes' images and shown by Refresh. Under Mono,
+    ' Refresh repaints only the form's direct children, and the charts sit deeper, in GroupBox1.
+    Public Overrides Sub Refresh()
+        MyBase.Refresh()
+        GroupBox1.Refresh()
+    End Sub
+
     ' Draw the velocity profile of a move.
     Private Sub DrawPic(ByVal Velocity As Double, ByVal AccTime As Double, ByVal MaxVeloTime As Double, ByVal TravelTime As Double, ByVal DwellTime As Double)
         ' Get a Graphics object to draw upon.
