@@ -124,6 +124,16 @@ Public Class AddMotorTests
                         sheet = Lines("Motors", "AVM30S20.txt").Split({vbCrLf}, StringSplitOptions.None)
                         Assert.Equal({"Peak Power = 90", "Coil Weight = 0.05", "Stroke = 20", "Voicecoil ID = 0", "Thermal Resistance = 4"}, {sheet(3), sheet(13), sheet(15), sheet(16), sheet(20)})
                         Assert.Equal("AVM40S25 60 20 25" & vbCrLf & "AVM30S20 40 12 20" & vbCrLf, Lines("Forcelist", "MotorForceList_VOICE.txt"))
+                        ' The sizer loads both sheets; its DDR family opens from a project file only.
+                        Dim sizer = MyProject.Forms.MotorSizer_Dialog
+                        sizer.Show()
+                        sizer.Motor_Type_ComboBox.SelectedItem = "DDR"
+                        sizer.ComboBox1.SelectedItem = "ADR135-A05"
+                        Assert.Equal({"15", "0", "2"}, {sizer.PeakForce.Text, sizer.CoilWeightB.Text, sizer.ThermalResist_TextBox.Text})
+                        sizer.cbVoice.Checked = True
+                        sizer.ComboBox1.SelectedItem = "AVM30S20"
+                        Assert.Equal({"40", "0", "20"}, {sizer.PeakForce.Text, sizer.CoilWeightB.Text, sizer.CoilLengthA.Text})
+                        sizer.Close()
 
                         DismissDialogs(Sub() add.btnVoiceDelete.PerformClick())
                         Pick(add, "DDR Motor")
