@@ -42,10 +42,11 @@ Partial Public Class FrmSCurve
         dgvAxisDesign.Rows(0).Cells(0).Value = "Mass"
         dgvAxisDesign.Rows(1).Cells(0).Value = "Friction"
         dgvAxisDesign.Rows(2).Cells(0).Value = "Application Angle"
-        ' The defaults are Integer zeros, not strings, until the user edits a cell.
-        dgvAxisDesign.Rows(0).Cells(1).Value = 0
-        dgvAxisDesign.Rows(1).Cells(1).Value = 0
-        dgvAxisDesign.Rows(2).Cells(1).Value = 0
+        ' The defaults are strings, as typed values are: Mono parses what the user types with the
+        ' converter of the value the cell holds, so an Integer zero would refuse "0.5".
+        dgvAxisDesign.Rows(0).Cells(1).Value = "0"
+        dgvAxisDesign.Rows(1).Cells(1).Value = "0"
+        dgvAxisDesign.Rows(2).Cells(1).Value = "0"
         dgvAxisDesign.Rows(0).Cells(2).Value = "kg"
         dgvAxisDesign.Rows(1).Cells(2).Value = "N"
         dgvAxisDesign.Rows(2).Cells(2).Value = "。"

@@ -20,10 +20,11 @@ Partial Public Class FrmSCurve
         dgvVelocityProfile1.Rows(3).Cells(0).Value = "Dwell Time"
 
         ' Columns 1 and 2 are both value columns and start at zero; column 3 holds the unit text.
-        dgvVelocityProfile1.Rows(0).Cells(1).Value = 0
-        dgvVelocityProfile1.Rows(1).Cells(1).Value = 0
-        dgvVelocityProfile1.Rows(2).Cells(1).Value = 0
-        dgvVelocityProfile1.Rows(3).Cells(1).Value = 0
+        ' Column 1 takes the user's entries, so its zeros are strings like those in initAxisDesign.
+        dgvVelocityProfile1.Rows(0).Cells(1).Value = "0"
+        dgvVelocityProfile1.Rows(1).Cells(1).Value = "0"
+        dgvVelocityProfile1.Rows(2).Cells(1).Value = "0"
+        dgvVelocityProfile1.Rows(3).Cells(1).Value = "0"
 
         dgvVelocityProfile1.Rows(0).Cells(2).Value = 0
         dgvVelocityProfile1.Rows(1).Cells(2).Value = 0
@@ -54,12 +55,12 @@ Partial Public Class FrmSCurve
         dgvVelocityProfile1.Rows(4).Cells(0).Value = "Dec Time"
         dgvVelocityProfile1.Rows(5).Cells(0).Value = "Dwell Time"
 
-        dgvVelocityProfile1.Rows(0).Cells(1).Value = 0
-        dgvVelocityProfile1.Rows(1).Cells(1).Value = 0
-        dgvVelocityProfile1.Rows(2).Cells(1).Value = 0
-        dgvVelocityProfile1.Rows(3).Cells(1).Value = 0
-        dgvVelocityProfile1.Rows(4).Cells(1).Value = 0
-        dgvVelocityProfile1.Rows(5).Cells(1).Value = 0
+        dgvVelocityProfile1.Rows(0).Cells(1).Value = "0"
+        dgvVelocityProfile1.Rows(1).Cells(1).Value = "0"
+        dgvVelocityProfile1.Rows(2).Cells(1).Value = "0"
+        dgvVelocityProfile1.Rows(3).Cells(1).Value = "0"
+        dgvVelocityProfile1.Rows(4).Cells(1).Value = "0"
+        dgvVelocityProfile1.Rows(5).Cells(1).Value = "0"
 
         dgvVelocityProfile1.Rows(0).Cells(2).Value = 0
         dgvVelocityProfile1.Rows(1).Cells(2).Value = 0

@@ -4,25 +4,33 @@ Imports GarbeNor.My
 ''' The sizer's tool windows: the S-curve tool, the moment-of-inertia tool and the revision history.
 ''' </summary>
 Public Class ToolFormsTests
-    ' Triangular S-curve (index 1): 10 kg, 1 m/s in 0.4 s with 0.6 s dwell, so Ta = 0.2 s,
-    ' a = V/Ta = 5 m/s², jerk = 4V/Ta² = 100 m/s³; then the motor AUM3SN060 is picked.
+    ' Triangular S-curve (index 1), typed into the grids: 10 kg, 1 m/s in 0.4 s with 0.6 s dwell,
+    ' so Ta = 0.2 s, a = V/Ta = 5 m/s², jerk = 4V/Ta² = 100 m/s³; then the motor AUM3SN060 is picked.
     Private Function SCurveMove(ByVal messages As List(Of String)) As FrmSCurve
         Dim form As New FrmSCurve()
         messages.AddRange(DismissDialogs(Sub()
                                              form.Show()
-                                             Application.DoEvents()
-                                             form.TabControl1.SelectedIndex = 2
-                                             Application.DoEvents()
-                                             form.dgvAxisDesign.Rows(0).Cells(1).Value = "10"
+                                             TypeCell(form.dgvAxisDesign, 0, "10")
+                                             form.TabControl1.SelectedIndex = 1
                                              form.cbVelocityTriangularProfile.SelectedIndex = 1
-                                             form.dgvVelocityProfile1.Rows(0).Cells(1).Value = "1"
-                                             form.dgvVelocityProfile1.Rows(3).Cells(1).Value = "0.6"
-                                             form.dgvVelocityProfile1.Rows(1).Cells(1).Value = "0.4"
+                                             TypeCell(form.dgvVelocityProfile1, 0, "1")
+                                             TypeCell(form.dgvVelocityProfile1, 3, "0.6")
+                                             TypeCell(form.dgvVelocityProfile1, 1, "0.4")
+                                             form.TabControl1.SelectedIndex = 2
                                              Dim row = form.dgvMotorList.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) CStr(r.Cells(2).Value) = "AUM3SN060")
                                              If row IsNot Nothing Then form.dgvMotorList.CurrentCell = row.Cells(2)
                                          End Sub))
         Return form
     End Function
+
+    ' Types text into the entry column (1) of a grid row as a user does, and commits it.
+    Private Sub TypeCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal text As String)
+        grid.CurrentCell = grid.Rows(row).Cells(1)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        grid.NotifyCurrentCellDirty(True)
+        Assert.True(grid.EndEdit(), text)
+    End Sub
 
     <Fact>
     Public Sub SCurveMoveGivesPeakAndRmsForcesAndAMotor()
@@ -41,6 +49,27 @@ Public Class ToolFormsTests
         Assert.Equal("33.33", form.VBus_TextBox.Text)
         Assert.Empty(messages)
         form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SCurveBoxOpensTheToolOnceAndClears()
+        Dim sizer = MyProject.Forms.MotorSizer_Dialog
+        sizer.Show()
+        Dim shown As New List(Of String)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each f In Application.OpenForms.OfType(Of FrmSCurve)().Where(Function(x) x.Visible).ToList()
+                                       shown.Add(f.Text)
+                                       f.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+        Dim messages = DismissDialogs(Sub() sizer.cbSCurve.Checked = True)
+        timer.Stop()
+        Assert.Equal({"S-Curve"}, shown.ToArray())
+        Assert.False(sizer.cbSCurve.Checked)
+        sizer.Close()
+        Assert.Empty(messages)
     End Sub
 
     <Fact>
@@ -68,11 +97,11 @@ Public Class ToolFormsTests
         Dim messages As New List(Of String)
         Dim form = SCurveMove(messages)
         ' Velocity alone: the triangular move needs a time or a distance too.
-        form.dgvVelocityProfile1.Rows(1).Cells(1).Value = "0"
+        TypeCell(form.dgvVelocityProfile1, 1, "0")
         Assert.StartsWith("Please Enter Either Travel Time or Travel Distance", form.prompt.Text)
         ' 1 m/s in 0.4 s covers 0.2 m, not 0.5 m: the results are cleared and no motor is listed.
-        form.dgvVelocityProfile1.Rows(1).Cells(1).Value = "0.4"
-        form.dgvVelocityProfile1.Rows(2).Cells(1).Value = "0.5"
+        TypeCell(form.dgvVelocityProfile1, 1, "0.4")
+        TypeCell(form.dgvVelocityProfile1, 2, "0.5")
         Assert.StartsWith("The entered Travel distance is not consistent", form.prompt.Text)
         Assert.Equal(0.0, CDbl(form.dgvVelocityProfile1.Rows(0).Cells(2).Value))
         Assert.Equal(1, form.dgvMotorList.Rows.Count)
@@ -110,20 +139,61 @@ Public Class ToolFormsTests
         form.Close()
     End Sub
 
+    ' Opens the tool from the sizer's button, adds the steel disc d 10, h 2 and, if asked, the steel
+    ' block 10 × 5 × 2, and sends the totals back with OK.
+    Private Function InertiaFromSizer(ByVal sizer As MotorSizer_Dialog, ByVal withBlock As Boolean) As List(Of String)
+        Return DismissDialogs(Sub()
+                                  sizer.btnRotaryInertia.PerformClick()
+                                  Dim tool = MyProject.Forms.FrmMomentOfInertia
+                                  EnterPart(tool, 0, "10", "2")
+                                  tool.btnAdd.PerformClick()
+                                  If withBlock Then
+                                      EnterPart(tool, 1, "10", "5", "2")
+                                      tool.btnAdd.PerformClick()
+                                      ' Disc 1.225221 kg, 0.00153153 kg·m²; block 0.78 kg, 0.00065 kg·m².
+                                      Assert.Equal(2.005221, CDbl(tool.lblMassSum.Text), 6)
+                                      Assert.Equal(0.00218153, CDbl(tool.lblJSum.Text), 8)
+                                  End If
+                                  tool.btnOk.PerformClick()
+                              End Sub)
+    End Function
+
     <Fact>
-    Public Sub TwoPartsSumTheirMassAndInertia()
-        Dim form As New FrmMomentOfInertia()
-        Dim messages = DismissDialogs(Sub()
-                                          form.Show()
-                                          EnterPart(form, 0, "10", "2")
-                                          form.btnAdd.PerformClick()
-                                          EnterPart(form, 1, "10", "5", "2")
-                                          form.btnAdd.PerformClick()
-                                      End Sub)
-        ' Disc 1.225221 kg, 0.00153153 kg·m²; steel block 0.78 kg, 0.00065 kg·m².
-        Assert.Equal(2.005221, CDbl(form.lblMassSum.Text), 6)
-        Assert.Equal(0.00218153, CDbl(form.lblJSum.Text), 8)
+    Public Sub TwoPartsSumTheirMassAndInertiaIntoTheSizer()
+        Dim sizer = MyProject.Forms.MotorSizer_Dialog
+        sizer.Show()
+        Dim messages = InertiaFromSizer(sizer, True)
+        Assert.Equal(2.005221, CDbl(sizer.Mass_TextBox.Text), 6)
+        sizer.Close()
         Assert.Empty(messages)
-        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub InertiaToolGivesTheDdrSizerTheLoadInertiaPlusTheRotor()
+        Dim sizer = MyProject.Forms.MotorSizer_Dialog
+        sizer.Show()
+        Dim messages = DismissDialogs(Sub()
+                                          sizer.Motor_Type_ComboBox.SelectedItem = "DDR"
+                                          sizer.TextBox5.Text = "0.002"
+                                      End Sub)
+        messages.AddRange(InertiaFromSizer(sizer, False))
+        ' The disc's 0.00153153 kg·m² plus the rotor's 0.002; the rotor store keeps its value.
+        Assert.Equal(0.00353153, CDbl(sizer.Mass_TextBox.Text), 8)
+        Assert.Equal("0.002", sizer.TextBox5.Text)
+        sizer.Close()
+        Assert.Empty(messages)
+    End Sub
+
+    <Fact>
+    Public Sub RevisionHistoryOpensFromTheSizer()
+        Dim sizer = MyProject.Forms.MotorSizer_Dialog
+        sizer.Show()
+        sizer.btnRevise.PerformClick()
+        Dim revise = Application.OpenForms.OfType(Of FormRevise)().Single()
+        Dim rows = revise.DataGridView1.Rows
+        Assert.Equal({"V2.11", "V2.12", "V2.13", "V2.13", "V2.14", "V2.15", Nothing}, Enumerable.Range(0, 7).Select(Function(i) rows(i).Cells(0).Value).ToArray())
+        Assert.Equal("Update AXD400-155 Motor Data ！", rows(5).Cells(4).Value)
+        revise.Close()
+        sizer.Close()
     End Sub
 End Class
