@@ -831,7 +831,6 @@ Partial Class MotorSizer_Dialog
         '
         'prev_pic
         '
-        Me.prev_pic.Cursor = System.Windows.Forms.Cursors.Hand
         Me.prev_pic.Image = CType(resources.GetObject("prev_pic.Image"), System.Drawing.Image)
         Me.prev_pic.Location = New System.Drawing.Point(150, 700)
         Me.prev_pic.Name = "prev_pic"
@@ -842,7 +841,6 @@ Partial Class MotorSizer_Dialog
         '
         'next_pic
         '
-        Me.next_pic.Cursor = System.Windows.Forms.Cursors.Hand
         Me.next_pic.Image = CType(resources.GetObject("next_pic.Image"), System.Drawing.Image)
         Me.next_pic.Location = New System.Drawing.Point(270, 700)
         Me.next_pic.Name = "next_pic"
@@ -853,7 +851,6 @@ Partial Class MotorSizer_Dialog
         '
         'PictureBox7
         '
-        Me.PictureBox7.Cursor = System.Windows.Forms.Cursors.Hand
         Me.PictureBox7.Image = CType(resources.GetObject("PictureBox7.Image"), System.Drawing.Image)
         Me.PictureBox7.Location = New System.Drawing.Point(330, 700)
         Me.PictureBox7.Name = "PictureBox7"

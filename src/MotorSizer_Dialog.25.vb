@@ -366,6 +366,9 @@ Partial Public Class MotorSizer_Dialog
     End Sub
 
     Private Sub PictureBox7_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox7.MouseLeave, next_pic.MouseLeave, prev_pic.MouseLeave
+        ' Under Mono a new border style makes a new window, and the old one reports a leave while
+        ' the pointer is still over the picture; only a real leave takes the frame off.
+        If sender.ClientRectangle.Contains(sender.PointToClient(Control.MousePosition)) Then Exit Sub
         sender.BorderStyle = BorderStyle.None
         sender.Refresh()
     End Sub
