@@ -726,11 +726,11 @@ Partial Public Class MotorSizer_Dialog
                 ' The trapezoid case adds a constant-velocity force term held for vel2_var
                 ' seconds. The triangle branch below has no such term.
                 Facc_var = force_var * ctf_var + load_var + afc_var + inr_var '(+) acceleration
-                Fdec_var = -force_var * ctf_var + load_var + afc_var + afc_var + inr_var 'deceleration force
+                Fdec_var = -force_var * ctf_var + load_var + afc_var + inr_var 'deceleration force
                 Fdec_calc = Fdec_var
                 Fpeak_var = Math.Max(Math.Abs(Facc_var), Math.Abs(Fdec_calc))
-                Fconst_var = load_var + afc_var + afc_var + inr_var
-                Fdwell_var = afc_var + afc_var + inr_var
+                Fconst_var = load_var + afc_var + inr_var
+                Fdwell_var = afc_var + inr_var
                 ' RMS is the time-weighted root mean square over the cycle. For example, 10 N for
                 ' 0.5 s, -6 N for 0.5 s and 0 N dwell for 1 s gives sqrt((50 + 18) / 2) = about
                 ' 5.83 N.
@@ -740,10 +740,10 @@ Partial Public Class MotorSizer_Dialog
                 Fsq_sum += Facc_var * Facc_var * vel_var + Fconst_var * Fconst_var * vel2_var + Fdec_calc * Fdec_calc * vel_var + Fdwell_var * Fdwell_var * dwell_trav
 
             ElseIf (tias_var <> 0 And Not con_bool) Then
-                Facc_var = force_var * ctf_var + load_var + afc_var + afc_var + inr_var '(+) acceleration
-                Fdec_var = -force_var * ctf_var + load_var + afc_var + afc_var + inr_var 'deceleration force
+                Facc_var = force_var * ctf_var + load_var + afc_var + inr_var '(+) acceleration
+                Fdec_var = -force_var * ctf_var + load_var + afc_var + inr_var 'deceleration force
                 Fdec_calc = Fdec_var
-                Fdwell_var = afc_var + afc_var + inr_var
+                Fdwell_var = afc_var + inr_var
                 Fpeak_var = Math.Max(Math.Abs(Facc_var), Math.Abs(Fdec_calc))
                 Frms_var = Sqrt((Facc_var * Facc_var * vel_var + Fdec_calc * Fdec_calc * vel_var + Fdwell_var * Fdwell_var * dwell_trav) / tinact)
                 Fsq_sum += Facc_var * Facc_var * vel_var + Fdec_calc * Fdec_calc * vel_var + Fdwell_var * Fdwell_var * dwell_trav

@@ -13,20 +13,20 @@ Partial Class MotorSizer_Dialog
         Me.CheckBox16.Text = "加上限"
         Me.Label81.Text = "上限"
         Me.Label80.Text = "下限"
-        Me.Label_Window_down.Text = "30 %"
-        Me.Label_Window.Text = "300 %"
-        Me.profileNo.Text = "1"
-        Me.Motor_Type_ComboBox.Text = "ALL"
+        If Not languageSwitched Then Me.Label_Window_down.Text = "30 %"
+        If Not languageSwitched Then Me.Label_Window.Text = "300 %"
+        If Not languageSwitched Then Me.profileNo.Text = "1"
+        If Not languageSwitched Then Me.Motor_Type_ComboBox.Text = "ALL"
 
         Me.btnEditProfile.Text = "查看轨迹"
         Me.new_Button.Text = "新建曲线"
         Me.save_Button.Text = "保存曲线"
         Me.GroupBox11.Text = "加速时间比运行时间"
-        Me.TextBox8.Text = "3"
+        If Not languageSwitched Then Me.TextBox8.Text = "3"
         Me.GroupBox10.Text = "轴信息"
         Me.Label205.Text = "日期（日-月-年）："
         Me.Label177.Text = "轴名称 :"
-        Me.MachineName_TextBox.Text = "常规机器"
+        If Not languageSwitched Then Me.MachineName_TextBox.Text = "常规机器"
         Me.Label27.Text = "机器名称 :"
         Me.Up_RadioButton.Text = "上"
         Me.Down_RadioButton.Text = "下"
@@ -140,7 +140,7 @@ Partial Class MotorSizer_Dialog
         Me.GroupBox13.Text = "轴信息"
         Me.Label72.Text = "日期（日-月-年） :"
         Me.Label58.Text = "轴名称 :"
-        Me.TextBox14.Text = "General Machine"
+        If Not languageSwitched Then Me.TextBox14.Text = "General Machine"
         Me.Label71.Text = "机器名称 :"
         Me.GenSimpleReport_Button.Text = "Gen Report"
 
@@ -191,7 +191,7 @@ Partial Class MotorSizer_Dialog
 
         Me.GroupBox18.Text = "公司信息"
         Me.Label187.Text = "*必填"
-        Me.CompanyCountry_ComboBox.Items.AddRange(New Object() {"Unspecified 未知", "Angola 安哥拉", "Afghanistan 阿富汗", "Albania 阿尔巴尼亚", "Algeria 阿尔及利亚",
+        If Me.CompanyCountry_ComboBox.Items.Count = 0 Then Me.CompanyCountry_ComboBox.Items.AddRange(New Object() {"Unspecified 未知", "Angola 安哥拉", "Afghanistan 阿富汗", "Albania 阿尔巴尼亚", "Algeria 阿尔及利亚",
                                            "Andorra 安道尔共和国", "Anguilla 安圭拉岛", "Antigua and Barbuda 安提瓜和巴布达", "Argentina 阿根廷",
                                            "Armenia 亚美尼亚", "Ascension 阿森松", "Australia 澳大利亚", "Austria 奥地利", "Azerbaijan 阿塞拜疆", "Bahamas 巴哈马",
                                            "Bahrain 巴林", "Bangladesh 孟加拉国", "Barbados 巴巴多斯", "Belarus 白俄罗斯", "Belgium 比利时", "Belize 伯利兹",
@@ -223,7 +223,7 @@ Partial Class MotorSizer_Dialog
                                            "Venezuela 委内瑞拉", "Vietnam 越南", "Yemen 也门", "Yugoslavia 南斯拉夫", "Zimbabwe 津巴布韦", "Zaire 扎伊尔", "Zambia 赞比亚"})
         Me.Label19.Text = "国家 :"
         Me.Label9.Text = "公司名称 :"
-        Me.Bearing_Type_ComboBox.Items.AddRange(New Object() {"未选择", "滚珠轴承 (轨道式)", "滚珠轴承 (套管式)", "交叉滚子轴承", "空气轴承", "液压轴承", "其他"})
+        If Me.Bearing_Type_ComboBox.Items.Count = 0 Then Me.Bearing_Type_ComboBox.Items.AddRange(New Object() {"未选择", "滚珠轴承 (轨道式)", "滚珠轴承 (套管式)", "交叉滚子轴承", "空气轴承", "液压轴承", "其他"})
 
         Me.TabPage1.Text = "当前选定电机"
         Me.Label151.Text = "控制器用户手册 URL :"

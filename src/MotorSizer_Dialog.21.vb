@@ -8,9 +8,9 @@ Partial Public Class MotorSizer_Dialog
     ''' passes in stays at the front. OtherDescriptions is overwritten and SingleSpecs is
     ''' reallocated only when MotorTypeAll_ComboBox.Text is "ALL", "AUM", "ACM", "VOICE" or "DDR".
     ''' For any other text only the parsing and calcAll run, and all four arguments keep what the
-    ''' caller passed.
+    ''' caller passed. head returns the profiles in the form calcAll and calcSingle take.
     ''' </summary>
-    Private Sub genSimpleReport(Optional ByRef Report As String = "", Optional ByRef overallSpecs As String = "", Optional ByRef OtherDescriptions As String = "", Optional ByRef SingleSpecs As String() = Nothing)
+    Private Sub genSimpleReport(Optional ByRef Report As String = "", Optional ByRef overallSpecs As String = "", Optional ByRef OtherDescriptions As String = "", Optional ByRef SingleSpecs As String() = Nothing, Optional ByRef head As System.Collections.ArrayList() = Nothing)
         ' These outputs start as empty strings and are filled by reference by calcAll and
         ' calcSingle. The same variables are reused for every profile.
         Dim ctime As String = ""
@@ -44,7 +44,7 @@ Partial Public Class MotorSizer_Dialog
         ' VB array bounds are upper bounds, so this holds saveInfoLength + 1 lists, one per saved
         ' profile. saveInfoLength is therefore the last index, not a count. A value of -1 gives an
         ' empty array, and every loop below then runs zero times.
-        Dim head() As System.Collections.ArrayList = New System.Collections.ArrayList(saveInfoLength) {}
+        head = New System.Collections.ArrayList(saveInfoLength) {}
 
 
         'single delim()
@@ -147,9 +147,7 @@ Partial Public Class MotorSizer_Dialog
                     Report += " Continuous Force = " + cdist + " N" + System.Environment.NewLine
                     Report += " Payload = " + temp9 + " kg" + System.Environment.NewLine
                     Report += " Acceleration = " + temp4 + " m/s^2" + System.Environment.NewLine
-                    ' Report takes max velocity from temp7, while SingleSpecs below takes it from
-                    ' temp3.
-                    Report += " Max Velocity = " + temp7 + " m/s" + System.Environment.NewLine
+                    Report += " Max Velocity = " + temp3 + " m/s" + System.Environment.NewLine
                     Report += " Total Distance = " + temp2 + " m" + System.Environment.NewLine
                     ' Total time is moving time plus dwell time, rounded to two decimals. For
                     ' example, 2.25 s moving and 1.25 s dwell give "3.50".
@@ -221,7 +219,7 @@ Partial Public Class MotorSizer_Dialog
                     Report += " Continuous Force = " + cdist + " N" + System.Environment.NewLine
                     Report += " Payload = " + temp9 + " kg" + System.Environment.NewLine
                     Report += " Acceleration = " + temp4 + " m/s^2" + System.Environment.NewLine
-                    Report += " Max Velocity = " + temp7 + " m/s" + System.Environment.NewLine
+                    Report += " Max Velocity = " + temp3 + " m/s" + System.Environment.NewLine
                     Report += " Total Distance = " + temp2 + " m" + System.Environment.NewLine
                     Report += " Total Time = " + (CDbl(temp1) + CDbl(temp8)).ToString("0.00") + " s" + System.Environment.NewLine
                     Report += " Travel/Moving Time = " + temp1 + " s" + System.Environment.NewLine
@@ -283,7 +281,7 @@ Partial Public Class MotorSizer_Dialog
                     Report += " Continuous Force = " + cdist + " Nm" + System.Environment.NewLine
                     Report += " Payload = " + temp9 + " kgm^2" + System.Environment.NewLine
                     Report += " Acceleration = " + temp4 + " rad/s^2" + System.Environment.NewLine
-                    Report += " Max Velocity = " + temp7 + " rad/s" + System.Environment.NewLine
+                    Report += " Max Velocity = " + temp3 + " rad/s" + System.Environment.NewLine
                     Report += " Total Distance = " + temp2 + " rad" + System.Environment.NewLine
                     Report += " Total Time = " + (CDbl(temp1) + CDbl(temp8)).ToString("0.00") + " s" + System.Environment.NewLine
                     Report += " Travel/Moving Time = " + temp1 + " s" + System.Environment.NewLine
@@ -350,7 +348,7 @@ Partial Public Class MotorSizer_Dialog
                     Report += " Continuous Force = " + cdist + " N" + System.Environment.NewLine
                     Report += " Payload = " + temp9 + " kg" + System.Environment.NewLine
                     Report += " Acceleration = " + temp4 + " m/s^2" + System.Environment.NewLine
-                    Report += " Max Velocity = " + temp7 + " m/s" + System.Environment.NewLine
+                    Report += " Max Velocity = " + temp3 + " m/s" + System.Environment.NewLine
                     Report += " Total Distance = " + temp2 + " m" + System.Environment.NewLine
                     Report += " Total Time = " + (CDbl(temp1) + CDbl(temp8)).ToString("0.00") + " s" + System.Environment.NewLine
                     Report += " Travel/Moving Time = " + temp1 + " s" + System.Environment.NewLine
@@ -415,7 +413,7 @@ Partial Public Class MotorSizer_Dialog
                     Report += " Continuous Force = " + cdist + " N" + System.Environment.NewLine
                     Report += " Payload = " + temp9 + " kg" + System.Environment.NewLine
                     Report += " Acceleration = " + temp4 + " m/s^2" + System.Environment.NewLine
-                    Report += " Max Velocity = " + temp7 + " m/s" + System.Environment.NewLine
+                    Report += " Max Velocity = " + temp3 + " m/s" + System.Environment.NewLine
                     Report += " Total Distance = " + temp2 + " m" + System.Environment.NewLine
                     Report += " Total Time = " + (CDbl(temp1) + CDbl(temp8)).ToString("0.00") + " s" + System.Environment.NewLine
                     Report += " Travel/Moving Time = " + temp1 + " s" + System.Environment.NewLine
@@ -472,7 +470,7 @@ Partial Public Class MotorSizer_Dialog
                     Report += " RMS Torque = " + cdist + " Nm" + System.Environment.NewLine
                     Report += " Payload = " + temp9 + " kgm^2" + System.Environment.NewLine
                     Report += " Acceleration = " + temp4 + " rad/s^2" + System.Environment.NewLine
-                    Report += " Max Velocity = " + temp7 + " rad/s" + System.Environment.NewLine
+                    Report += " Max Velocity = " + temp3 + " rad/s" + System.Environment.NewLine
                     Report += " Total Distance = " + temp2 + " rad" + System.Environment.NewLine
                     Report += " Total Time = " + (CDbl(temp1) + CDbl(temp8)).ToString("0.00") + " s" + System.Environment.NewLine
                     Report += " Travel/Moving Time = " + temp1 + " s" + System.Environment.NewLine

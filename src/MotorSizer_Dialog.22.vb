@@ -257,7 +257,7 @@ Partial Public Class MotorSizer_Dialog
 
         If ServoDrive_TextBox.Text.Length > 0 Then
 
-            ServoSizing_Title = New Chunk("入选伺服驱动器 : ", New iTextSharp.text.Font(ChineseFont, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK))
+            ServoSizing_Title = New Chunk("入选控制器 : ", New iTextSharp.text.Font(ChineseFont, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK))
             ServoSizing = New Chunk(ServoDrive_TextBox.Text & vbNewLine, New iTextSharp.text.Font(ChineseFont, 10, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK))
             ParagraphChunk.Add(ServoSizing_Title)
             ParagraphChunk.Add(ServoSizing)
@@ -267,9 +267,9 @@ Partial Public Class MotorSizer_Dialog
         ' A URL line is left out when the box still holds the default vendor address or has one
         ' character or fewer. `And` evaluates both tests, which is harmless here because Text is
         ' never Nothing on a TextBox.
-        If ServoDriveURL_TextBox.Text <> "http://www.motion-vendor.example/" And ServoDriveURL_TextBox.Text.Length > 1 Then
+        If ServoDriveURL_TextBox.Text <> "http://www.motion-vendor.example" And ServoDriveURL_TextBox.Text.Length > 1 Then
 
-            ServoSizingURL_Title = New Chunk("伺服驱动器使用手册 URL : ", New iTextSharp.text.Font(ChineseFont, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK))
+            ServoSizingURL_Title = New Chunk("控制器使用手册 URL : ", New iTextSharp.text.Font(ChineseFont, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK))
             ' The URL is drawn smaller, underlined and in blue. The anchor on the next line makes
             ' it a clickable link in the PDF.
             ServoSizingURL = New Chunk(ServoDriveURL_TextBox.Text & vbNewLine, New iTextSharp.text.Font(ChineseFont, 8, iTextSharp.text.Font.UNDERLINE, iTextSharp.text.BaseColor.BLUE))
@@ -290,7 +290,7 @@ Partial Public Class MotorSizer_Dialog
         End If
 
         ' The encoder URL is filtered by the same two rules as the drive URL.
-        If EncoderURL_TextBox.Text <> "http://www.motion-vendor.example/" And EncoderURL_TextBox.Text.Length > 1 Then
+        If EncoderURL_TextBox.Text <> "http://www.motion-vendor.example" And EncoderURL_TextBox.Text.Length > 1 Then
 
             EncoderSizingURL_Title = New Chunk("编码器使用手册 URL : ", New iTextSharp.text.Font(ChineseFont, 10, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK))
             EncoderSizingURL = New Chunk(EncoderURL_TextBox.Text & vbNewLine, New iTextSharp.text.Font(ChineseFont, 8, iTextSharp.text.Font.UNDERLINE, iTextSharp.text.BaseColor.BLUE))

@@ -17,6 +17,109 @@ Partial Public Class MotorSizer_Dialog
     '=================================================
     Dim ChineseFont As iTextSharp.text.pdf.BaseFont
 
+    ''' <summary>
+    ''' The toolbar's PDF button. The customer fields must be filled before a file name is asked
+    ''' for; the report is written only when the dialog returns OK.
+    ''' </summary>
+    Private Sub ToolStripButton8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
+        If CompanyName_TextBox.Text = "" Or CompanyCountry_ComboBox.Text = "" Or CustName_TextBox.Text = "" Or CustTitle_TextBox.Text = "" Then
+            MessageBox.Show("Please Entry Custom Informatins !")
+            Exit Sub
+        End If
+
+        SaveFileDialog2.FileName = CompanyName_TextBox.Text & "_" & MachineName & "_" & AxisName & "_" & DateParam & ".pdf"
+        SaveFileDialog2.Filter = "PDF Document (*.pdf)|*.pdf|All files (*.*)|*.*"
+        SaveFileDialog2.FilterIndex = 1
+        If SaveFileDialog2.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            genAdvReport(SaveFileDialog2.FileName)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes the report: header and date, customer, the overall profile and each profile with
+    ''' their graphs, the overall selected motor (ComboBox2) and the descriptions. ChineseFont is
+    ''' made here the way FrmSCurve makes its own.
+    ''' </summary>
+    Private Sub genAdvReport(ByVal filePath As String)
+        ChineseFont = BaseFont.CreateFont(CurrentDirectory + "\\Fonts\\Calibri.ttf", "Identity-H", True)
+
+        Dim overallSpecs As String = ""
+        Dim OtherDescriptions As String = ""
+        Dim SingleSpecs() As String = Nothing
+        Dim head() As ArrayList = Nothing
+        genSimpleReport("", overallSpecs, OtherDescriptions, SingleSpecs, head)
+
+        ' The graphs are drawn on bitmaps of the picture boxes' size, as the live ones.
+        Dim allVelocityPlot As New Bitmap(PictureBox1.Width, PictureBox1.Height)
+        Dim allForcePlot As New Bitmap(PictureBox1.Width, PictureBox1.Height)
+        calcAll(head, allVelocityPlot, allForcePlot)
+        Dim SingleVelocityImage(saveInfoLength) As Bitmap
+        Dim SingleForceImage(saveInfoLength) As Bitmap
+        For i = 0 To saveInfoLength
+            SingleVelocityImage(i) = New Bitmap(PictureBox1.Width, PictureBox1.Height)
+            SingleForceImage(i) = New Bitmap(PictureBox1.Width, PictureBox1.Height)
+            calcSingle(head(i), SingleForceImage(i), SingleVelocityImage(i))
+        Next
+
+        Dim document As New Document(PageSize.A4, 5.0F, 5.0F, 5.0F, 5.0F)
+        PdfWriter.GetInstance(document, New System.IO.FileStream(filePath, System.IO.FileMode.Create))
+        document.Open()
+
+        template_header(document)
+        template_dateheader(document, MachineName & " / " & AxisName & "   " & DateParam)
+        template_mainheader(document, "  Motor Sizer Scheme")
+        Dim CustomDet As New PdfPCell
+        genCompanyDesc(CustomDet)
+        template_OtherDescriptions(document, CustomDet)
+
+        template_subheader(document, "Overall Profile")
+        template_AllProfile(document, overallSpecs, allForcePlot, allVelocityPlot)
+        ' genSimpleReport fills SingleSpecs only for the types it writes text for.
+        If SingleSpecs IsNot Nothing Then
+            template_subheader(document, "Profiles")
+            template_IndividualProfile(document, SingleSpecs, SingleVelocityImage, SingleForceImage)
+        End If
+
+        Dim Coil_Drive As String = ""
+        Dim Mission As String = ""
+        Dim IpIcVdc As String = ""
+        Coil_Drive += " Caculated Peak Force  : " + PeakForceAll_TextBox.Text + Environment.NewLine
+        Coil_Drive += " Caculated RMS Force  : " + ContForceAll_TextBox.Text + Environment.NewLine
+        Coil_Drive += "Recommended Motor : " + ComboBox2.Text + Environment.NewLine
+        Coil_Drive += "Peak Force : " + PeakForceAll.Text + " N" + Environment.NewLine
+        Coil_Drive += "RMS Force : " + ContinuousForceAll.Text + " N" + Environment.NewLine
+        Coil_Drive += "Peak Power : " + PeakPowerAll.Text + " W" + Environment.NewLine
+        Coil_Drive += "RMS Power : " + ContinuousPowerAll.Text + " W" + Environment.NewLine
+        Coil_Drive += "Peak Current : " + PeakCurrentAll.Text + " A" + Environment.NewLine
+        Coil_Drive += "RMS Current : " + ContinuousCurrentAll.Text + " A" + Environment.NewLine
+        Coil_Drive += "Force Constant : " + ForceConstantAll.Text + " N/A" + Environment.NewLine
+        Coil_Drive += "Back EMF Constant : " + BackEMFConstantAll.Text + " V/(m/s)" + Environment.NewLine
+        Coil_Drive += "Resistance @ 25°C : " + PhaseResistanceAll.Text + " Ohms" + Environment.NewLine
+        Coil_Drive += "Inductance : " + PhaseInductanceAll.Text + " mH" + Environment.NewLine
+        Mission += "Motor Constant : " + MotorConstantAll.Text + " N/SqRt(W)" + Environment.NewLine
+        Mission += "Coil Weight : " + CoilWeightBAll.Text + " kg" + Environment.NewLine
+        Mission += "Coil Length : " + CoilLengthBAll.Text + " mm" + Environment.NewLine
+        Mission += "Stroke : " + CoilLengthAAll.Text + " mm" + Environment.NewLine
+        IpIcVdc += "Peak Current : " + IpAll_TextBox.Text + " A" + Environment.NewLine
+        IpIcVdc += "RMS Current : " + IcAll_TextBox.Text + " A" + Environment.NewLine
+        IpIcVdc += "Coil temperature : " + CoilTempAll_TextBox.Text + " °C" + Environment.NewLine
+        IpIcVdc += "DC Bus Voltage  : " + VBusAll_TextBox.Text + " V" + Environment.NewLine
+        IpIcVdc += "Safty Margin : " + TextBox15.Text
+        template_subheader(document, "Selected Motor")
+        template_SizedMotor(document, Coil_Drive, Mission, IpIcVdc, ComboBox2.Text)
+
+        Dim AppDesc As New PdfPCell
+        Dim MechDesc As New PdfPCell
+        Dim ElectDesc As New PdfPCell
+        genAppDesc(AppDesc)
+        template_OtherDescriptions(document, AppDesc)
+        If Not genMechDesc(MechDesc) Then template_OtherDescriptions(document, MechDesc)
+        If Not genElectDesc(ElectDesc) Then template_OtherDescriptions(document, ElectDesc)
+
+        template_footer(document)
+        document.Close()
+    End Sub
+
     Private Sub template_mainheader(ByRef document As Document, ByVal subheader As String) 'create main table
 
         Dim Table As New PdfPTable(3)
@@ -273,15 +376,15 @@ Partial Public Class MotorSizer_Dialog
         Dim bchunk As Chunk
 
         Dim background_color As BaseColor = BaseColor.BLACK
-        ' Only these Chinese markers are searched for, in both spec2 and spec2b. Each match puts
-        ' its own warning line in front of spec1, so when both match, the 太短 warning ends up above
-        ' the 型号过低 one.
-        If spec2.Contains("型号过低") Or spec2b.Contains("型号过低") Then
+        ' The markers are those Cal_Motor_Appl puts into the result boxes, searched for in both
+        ' spec2 and spec2b. Each match puts its own warning line in front of spec1, so when both
+        ' match, the 太短 warning ends up above the 型号过低 one.
+        If spec2.Contains("<undersized>") Or spec2b.Contains("<undersized>") Then
             spec1 = "警告: 电机型号过低" & Environment.NewLine & spec1
             background_color = BaseColor.BLACK
         End If
 
-        If spec2.Contains("太短") Or spec2b.Contains("太短") Then
+        If spec2.Contains("<too short>") Or spec2b.Contains("<too short>") Then
             spec1 = "警告: 行程太短!" & Environment.NewLine & spec1
             background_color = BaseColor.BLACK
         End If

@@ -9,7 +9,7 @@ Partial Public Class MotorSizer_Dialog
     ''' field 8 and the last five fields backward from the end, so this order must match it exactly.
     ''' Fields are not escaped, so every value has to stay free of "|".
     ''' </summary>
-    Public Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+    Public Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click, ToolStripButton6.Click
         ''save a file to hard disk
         Dim str As [Byte]()
         Dim fileData As New System.Text.UTF8Encoding()
@@ -148,8 +148,41 @@ Partial Public Class MotorSizer_Dialog
         Return OtherDescriptionStr
     End Function
 
+    ''' <summary>
+    ''' Reads back the 22 values OtherDescription writes, in the same order.
+    ''' </summary>
     Sub LoadOtherDescription(ByVal OtherDescriptionStr As String)
+        Dim str() As String = OtherDescriptionStr.Split(";")
+        With Me
+            .DescApplication_TextBox.Text = str(0)
+            .New_RadioButton.Checked = Convert.ToBoolean(str(1))
+            .Quantity_NumericUpDown.Value = str(2)
 
+            .MechMicrons_RadioButton.Checked = Convert.ToBoolean(str(3))
+            .MechAccuracy_TextBox.Text = str(4)
+            .MechFlatness_TextBox.Text = str(5)
+            .MechStraightness_TextBox.Text = str(6)
+            .MechDetails_TextBox.Text = str(7)
+
+            .ServoDrive_TextBox.Text = str(8)
+            .ServoDriveURL_TextBox.Text = str(9)
+            .Encoder_TextBox.Text = str(10)
+            .EncoderURL_TextBox.Text = str(11)
+
+            .Bearing_Type_ComboBox.SelectedIndex = str(12)
+            .noBearings_NumericUpDown.Value = str(13)
+
+            .CompanyName_TextBox.Text = str(14)
+            .CompanyCountry_ComboBox.SelectedIndex = str(15)
+            .CustName_TextBox.Text = str(16)
+            .CustAreaCode_TextBox.Text = str(17)
+            .CustContact_TextBox.Text = str(18)
+            .CustEmail_TextBox.Text = str(19)
+
+            .MechRepeatability_TextBox.Text = str(20)
+
+            .CustTitle_TextBox.Text = str(21)
+        End With
     End Sub
 
     ''' <summary>
@@ -293,7 +326,7 @@ Partial Public Class MotorSizer_Dialog
     End Sub
 #End Region
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click, ToolStripButton7.Click
         ' open a file into memory,
         Dim i As Integer = 0
 
@@ -402,6 +435,8 @@ Partial Public Class MotorSizer_Dialog
         Me.selectedMotor_bool = convertStr2(5)
         Me.selectedMotorAll_index = convertStr2(6)
         Me.selectedMotorAll = convertStr2(7).Split(";")
+        ' Drops the empty item after the trailing ";", so that saving again writes the same list.
+        ReDim Preserve selectedMotorAll(22)
         saveInfoArr.Clear()
         For i = 8 To convertStr2.Length - 6
             saveInfoArr.Add(convertStr2(i))

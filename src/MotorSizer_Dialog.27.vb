@@ -10,30 +10,25 @@ Imports iTextSharp.text.pdf
 Partial Public Class MotorSizer_Dialog
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Set by the first switch. From then on InitializeComponent_EN/_CN change the captions only
+    ''' and keep the inputs, which they set to their defaults at Load.
+    ''' </summary>
+    Private languageSwitched As Boolean
+
     Private Sub LanguageToolStripBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LanguageToolStripBtn.Click
+        languageSwitched = True
         ' The button text names the language to switch to. While it reads "English Version", the
         ' form is in Chinese.
         If LanguageToolStripBtn.Text = "English Version" Then
 
             InitializeComponent_EN()
-            ' The prompt is flipped based on its own current text, not on the button. This means
-            ' it always alternates between the two wordings, whichever layout is loaded.
-            If prompt.Text.StartsWith("请输入下列三个条件中的任意两项") Then
-                prompt.Text = "Please Enter any two of the following three." & vbCrLf & _
-                "1. Velocity" & vbCrLf & "2. Travel Distance" & vbCrLf & "3. Travel Time"
-            Else
-                prompt.Text = "请输入下列三个条件中的任意两项" & vbCrLf & "1. 速度" & vbCrLf & "2. 运动距离" & vbCrLf & "3. 运动时间" '用\r\n进行换行
-
-            End If
+            ' The prompt takes the language just switched to.
+            prompt.Text = "Please Enter any two of the following three." & vbCrLf & _
+            "1. Velocity" & vbCrLf & "2. Travel Distance" & vbCrLf & "3. Travel Time"
         Else
             InitializeComponent_CN()
-            If prompt.Text.StartsWith("请输入下列三个条件中的任意两项") Then
-                prompt.Text = "Please Enter any two of the following three." & vbCrLf & _
-                "1. Velocity" & vbCrLf & "2. Travel Distance" & vbCrLf & "3. Travel Time"
-            Else
-                prompt.Text = "请输入下列三个条件中的任意两项" & vbCrLf & "1. 速度" & vbCrLf & "2. 运动距离" & vbCrLf & "3. 运动时间" '用\r\n进行换行
-
-            End If
+            prompt.Text = "请输入下列三个条件中的任意两项" & vbCrLf & "1. 速度" & vbCrLf & "2. 运动距离" & vbCrLf & "3. 运动时间" '用\r\n进行换行
         End If
 
     End Sub

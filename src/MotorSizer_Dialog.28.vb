@@ -444,7 +444,7 @@ Partial Public Class MotorSizer_Dialog
     ''' Win32Exception.
     ''' </summary>
     Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
-        Process.Start(Application.StartupPath & "\\Fonts\\" & "Melletra Motor Sizer.chm")
+        Process.Start(IO.Path.Combine(Application.StartupPath, "Fonts", "Melletra Motor Sizer.chm"))
     End Sub
 
     ''' <summary>

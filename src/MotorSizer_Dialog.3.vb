@@ -131,13 +131,6 @@ Partial Public Class MotorSizer_Dialog
         notcommand2 = True
         notcommand3 = True
         updateProfileStatus()
-        ' Only the last double-quoted argument is taken, so an unquoted path is not found. For
-        ' "app.exe" "C:\p\a.akb" the split gives 5 pieces, and piece 3 is the path. The extension
-        ' test ignores case.
-        Dim str() As String = System.Environment.CommandLine.Split(""""c)
-        If str.Length > 1 AndAlso str(str.Length - 2).ToLower.Contains(".akb") Then
-            openfile(str(str.Length - 2))
-        End If
         Dim ilsmall As New ImageList()  'for small icons
         Dim illarge As New ImageList()  'For large icons
         ' The handler gets Nothing for both sender and arguments, so it must not use them.
@@ -159,6 +152,12 @@ Partial Public Class MotorSizer_Dialog
             prompt.Text = "Please Enter any two of the following three." & vbCrLf & "1. Velocity" & vbCrLf & "2. Travel Distance" & vbCrLf & "3. Travel Time"
         Else
             prompt.Text = "请输入下列三个条件中的任意两项" & vbCrLf & "1. 速度" & vbCrLf & "2. 运动距离" & vbCrLf & "3. 运动时间"
+        End If
+        ' Opened last, so that InitializeComponent_EN does not reset what the file sets. Only the
+        ' last argument is taken, quoted or not. The extension test ignores case.
+        Dim str() As String = System.Environment.GetCommandLineArgs()
+        If str.Length > 1 AndAlso str(str.Length - 1).ToLower.Contains(".akb") Then
+            openfile(str(str.Length - 1))
         End If
     End Sub
 

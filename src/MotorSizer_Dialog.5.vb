@@ -4,20 +4,29 @@ Partial Public Class MotorSizer_Dialog
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub SaveScreen_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    ''' <summary>
+    ''' Saves the window's client area as PNG or JPEG to the file picked in SaveFileDialog3. The
+    ''' image is taken before the dialog opens, so the dialog is not in it.
+    ''' </summary>
+    Private Sub SaveScreen_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton10.Click
+        Dim screen_bm As Bitmap = GetFormImage(False)
+        SaveFileDialog3.Filter = "PNG Image (*.png)|*.png|JPEG Image (*.jpg)|*.jpg"
+        If SaveFileDialog3.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            screen_bm.Save(SaveFileDialog3.FileName, If(SaveFileDialog3.FilterIndex = 2, Imaging.ImageFormat.Jpeg, Imaging.ImageFormat.Png))
+        End If
     End Sub
 
     ''' <summary>
-    ''' DrawToBitmap renders the whole window including the title bar and borders; the client area
-    ''' is then cut out of that image.
+    ''' Copies the window as the screen shows it, including the title bar and borders; the client
+    ''' area is then cut out of that image. (DrawToBitmap of a whole form draws no child controls
+    ''' under Mono.)
     ''' </summary>
     Private Function GetFormImage(ByVal include_borders As Boolean) As Bitmap
         ' Make a Bitmap to copy the entire screen into.
         Dim wid As Integer = Me.Width
         Dim hgt As Integer = Me.Height
         Dim full_bm As New Bitmap(wid, hgt)
-        Me.DrawToBitmap( _
-            full_bm, New Rectangle(0, 0, wid, hgt))
+        Graphics.FromImage(full_bm).CopyFromScreen(Me.Left, Me.Top, 0, 0, full_bm.Size)
         If include_borders Then Return full_bm
 
         ' We want to cut off the borders.
