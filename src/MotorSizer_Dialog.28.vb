@@ -440,11 +440,16 @@ Partial Public Class MotorSizer_Dialog
     End Sub
 
     ''' <summary>
-    ''' Process.Start opens the .chm with its associated viewer. If the file is missing, it throws
-    ''' Win32Exception.
+    ''' Process.Start opens the .chm with its associated viewer. Mono opens no document itself and
+    ''' throws Win32Exception: there the desktop's opener, xdg-open, starts the CHM viewer.
     ''' </summary>
     Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
-        Process.Start(IO.Path.Combine(Application.StartupPath, "Fonts", "Melletra Motor Sizer.chm"))
+        Dim helpFile As String = IO.Path.Combine(Application.StartupPath, "Fonts", "Melletra Motor Sizer.chm")
+        Try
+            Process.Start(helpFile)
+        Catch ex As System.ComponentModel.Win32Exception
+            Process.Start("xdg-open", """" & helpFile & """")
+        End Try
     End Sub
 
     ''' <summary>

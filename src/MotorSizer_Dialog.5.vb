@@ -10,6 +10,7 @@ Partial Public Class MotorSizer_Dialog
     ''' </summary>
     Private Sub SaveScreen_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton10.Click
         Dim screen_bm As Bitmap = GetFormImage(False)
+        SaveFileDialog3.FileName = MachineName & "_" & AxisName & "_" & DateParam & ".png"
         SaveFileDialog3.Filter = "PNG Image (*.png)|*.png|JPEG Image (*.jpg)|*.jpg"
         If SaveFileDialog3.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             screen_bm.Save(SaveFileDialog3.FileName, If(SaveFileDialog3.FilterIndex = 2, Imaging.ImageFormat.Jpeg, Imaging.ImageFormat.Png))
