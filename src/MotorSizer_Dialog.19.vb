@@ -363,10 +363,12 @@ Partial Public Class MotorSizer_Dialog
 
     ''' <summary>
     ''' Shows the record kept by SizeDrive for the drive picked: supply, currents, links and picture.
+    ''' Its name goes into the Driver box of the RFQ page, which the report takes as the drive.
     ''' </summary>
     Private Sub SelectedDrive_ComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectedDrive_ComboBox.SelectedIndexChanged
         If SelectedDrive_ComboBox.SelectedIndex < 0 Then Return
         Dim drive As drive = driveList(SelectedDrive_ComboBox.SelectedIndex)
+        txtDriveer.Text = drive.Name
         Drive_Supply.Text = drive.Supply
         Drive_PeakCurrent.Text = drive.PeakCurrent
         Drive_ContCurrent.Text = drive.ContCurrent

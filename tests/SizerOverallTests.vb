@@ -129,6 +129,7 @@ Public Class SizerOverallTests
         ' The first drive of each file with 1.2 times the currents and bus voltage, of type 2.
         Assert.Equal({"DX20-10", "HAR-10", "SOLWHI-20"}, f.SelectedDrive_ComboBox.Items.Cast(Of String)())
         Assert.Equal("230VAC", f.Drive_Supply.Text)
+        Assert.Equal("DX20-10", f.txtDriveer.Text)
         Assert.Equal("manual_DX20.pdf", f.Drive_URLManual_LinkLabel.Text)
         f.SelectedDrive_ComboBox.SelectedIndex = 2
         Assert.Equal("20", f.Drive_ContCurrent.Text)
