@@ -463,7 +463,8 @@ Partial Public Class MotorSizer_Dialog
             new_x = secpx(AccTime + StartTime, TotalTime)
             ' Peak height scales with Velocity / MultMaxVel between the zero line and 4 *
             ' end_boundary.Y. With Y values 200 and 20 and half of MultMaxVel, y = 200 + 0.5 * (80
-            ' - 200) = 140. When every velocity is zero, the zero line is drawn.
+            ' - 200) = 140. When every velocity rounds to zero (a very slow move), the zero line is
+            ' drawn.
             If MultMaxVel = 0 Then MultMaxVel = 1
             new_y = Convert.ToInt32(start_boundary.Y + (Velocity / MultMaxVel * (4 * end_boundary.Y - start_boundary.Y)))
 

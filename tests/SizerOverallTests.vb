@@ -98,6 +98,38 @@ Public Class SizerOverallTests
     End Sub
 
     <Fact>
+    Public Sub OverallChartOfMovesTooSlowToShowIsFlat()
+        Dim messages As New List(Of String)
+        Dim f As New MotorSizer_Dialog()
+        ' 10 µm in 1 s: the velocity rounds to 0.0000 m/s, the cycle still takes 1.5 s.
+        messages.AddRange(DismissDialogs(Sub()
+                                             f.Show()
+                                             Profile(f, "5", "0.00001", "1", "0.5")
+                                         End Sub))
+        Overall(f, messages)
+        Assert.Equal("0.000", f.MaxVelAll_TextBox.Text)
+        Assert.Equal("0.500", f.DwellTime_All.Text)
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OfProfilesEquallyFastTheLargerForceIsTheForceAtTopSpeed()
+        Dim messages As New List(Of String)
+        Dim f As New MotorSizer_Dialog()
+        messages.AddRange(DismissDialogs(Sub()
+                                             f.Show()
+                                             Profile(f, "10", "0.3", "0.6", "0")
+                                             f.new_Button.PerformClick()
+                                             Profile(f, "5", "0.3", "0.6", "0")
+                                         End Sub))
+        Overall(f, messages)
+        Assert.Equal("37.500", f.FpMaxVel_TextBox.Text)
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub PickedOverallMotorIsCheckedAgainstAllProfilesAndKeptAfterARecalculation()
         Dim messages As New List(Of String)
         Dim f = Overall(TwoProfiles(messages), messages)
