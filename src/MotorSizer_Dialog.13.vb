@@ -4,11 +4,18 @@ Imports System.Drawing.Drawing2D
 Partial Public Class MotorSizer_Dialog
     Inherits System.Windows.Forms.Form
 
-    ' The top left corner of the plotting region.
+    ' The bottom left corner of the plotting region: the origin, with the zero line at its Y.
     Private start_boundary As Point
 
-    ' The bottom right corner of the plotting region.
+    ' The top right corner of the plotting region.
     Private end_boundary As Point
+
+    ' The charts are drawn into the picture boxes' images and shown by Refresh. Under Mono,
+    ' Refresh repaints only the form's direct children, and the charts sit deeper, in GroupBox1.
+    Public Overrides Sub Refresh()
+        MyBase.Refresh()
+        GroupBox1.Refresh()
+    End Sub
 
     ' Draw the velocity profile of a move.
     Private Sub DrawPic(ByVal Velocity As Double, ByVal AccTime As Double, ByVal MaxVeloTime As Double, ByVal TravelTime As Double, ByVal DwellTime As Double)
@@ -456,7 +463,9 @@ Partial Public Class MotorSizer_Dialog
             new_x = secpx(AccTime + StartTime, TotalTime)
             ' Peak height scales with Velocity / MultMaxVel between the zero line and 4 *
             ' end_boundary.Y. With Y values 200 and 20 and half of MultMaxVel, y = 200 + 0.5 * (80
-            ' - 200) = 140. A zero MultMaxVel makes Convert.ToInt32 throw OverflowException.
+            ' - 200) = 140. When every velocity rounds to zero (a very slow move), the zero line is
+            ' drawn.
+            If MultMaxVel = 0 Then MultMaxVel = 1
             new_y = Convert.ToInt32(start_boundary.Y + (Velocity / MultMaxVel * (4 * end_boundary.Y - start_boundary.Y)))
 
             pic_gr.DrawLine(thick_pen, x, y, new_x, new_y)

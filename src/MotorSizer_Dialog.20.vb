@@ -71,6 +71,8 @@ Partial Public Class MotorSizer_Dialog
                     Safety_Factor_var = 1.9
                 ElseIf SFactor_ComboBox.Text = "100%" Then
                     Safety_Factor_var = 2.0
+                ElseIf SFactor_ComboBox.Text.EndsWith("%") Then
+                    Safety_Factor_var = 1 + Val(SFactor_ComboBox.Text) / 100
                 Else
                     Safety_Factor_var = 1.5
                 End If
@@ -133,61 +135,7 @@ Partial Public Class MotorSizer_Dialog
                         TextBox12.Text = ""
                         TextBox15.Text = ""
 
-                        ' Bus_V stays 0 when no prefix below matches. The checks run in order, so
-                        ' the first matching prefix in this chain wins.
-                        Dim Bus_V As Integer = 0
-                        Dim Series As String = TEMP_FILENAME
-                        If Series.StartsWith("AUM1") Then
-                            Bus_V = 21
-                        ElseIf Series.StartsWith("AUM2") Then
-                            Bus_V = 30
-                        ElseIf Series.StartsWith("AJM") Then
-                            Bus_V = 20
-                        ElseIf Series.StartsWith("AQM") Then
-                            Bus_V = 30
-                        ElseIf Series.StartsWith("AKM") Then
-                            Bus_V = 42
-                        ElseIf Series.StartsWith("AUM3") Or Series.StartsWith("AUM4") Then
-                            Bus_V = 60
-                        ElseIf Series.StartsWith("AUM5") Then
-                            Bus_V = 84
-                        ElseIf Series.StartsWith("AUM6") Then
-                            Bus_V = 84
-                        ElseIf Series.StartsWith("ACM1") Then
-                            Bus_V = 20
-                        ElseIf Series.StartsWith("ACM2") Or Series.StartsWith("ACM3") Or _
-                           Series.StartsWith("ACM4") Or Series.StartsWith("ACM5") Or _
-                           Series.StartsWith("ACM6") Then
-                            Bus_V = 42
-                        ElseIf Series.StartsWith("AHM") Then
-                            Bus_V = 30
-                        ElseIf Series.StartsWith("AWM1") Then
-                            Bus_V = 21
-                        ElseIf Series.StartsWith("AWM2") Or Series.StartsWith("AWM3") Or Series.StartsWith("AWM4") Then
-                            Bus_V = 30
-                        ElseIf Series.StartsWith("AWM5") Then
-                            Bus_V = 84
-                        End If
-
-                        ' This second chain runs after the first, so a match here replaces any
-                        ' voltage already chosen.
-                        If Series.StartsWith("ADR110") Or Series.StartsWith("ADR135") Or Series.StartsWith("ADR175") Then
-                            Bus_V = 16
-                        ElseIf Series.StartsWith("ADR220") Then
-                            Bus_V = 24
-                        ElseIf Series.StartsWith("ADR360") Then
-                            Bus_V = 32
-                        ElseIf Series.StartsWith("ACD62") Then
-                            Bus_V = 32
-                        ElseIf Series.StartsWith("ACD62") Then
-                            Bus_V = 8
-                        ElseIf Series.StartsWith("ACD120") Then
-                            Bus_V = 12
-                        ElseIf Series.StartsWith("ACW") Or Series.StartsWith("ATR") Then
-                            Bus_V = 16
-                        ElseIf Series.StartsWith("AXD") Then
-                            Bus_V = 0
-                        End If
+                        Dim Bus_V As Integer = PolePitch(TEMP_FILENAME)
 
 
                         Call Cal_Motor_Appl(1, Bus_V)
@@ -243,8 +191,8 @@ Partial Public Class MotorSizer_Dialog
                         TextBox12.Text = ""
                         TextBox15.Text = ""
 
-                        ' The VOICE path passes no bus voltage.
-                        Call Cal_Motor_Appl(-1)
+                        ' The VOICE path passes no pole pitch.
+                        Call Cal_Motor_Appl(1, -1)
                     Else
                         MsgBox("ERROR ComboboxFILENAME!!!")
 
@@ -275,6 +223,67 @@ Partial Public Class MotorSizer_Dialog
 
     End Sub
 
+    ''' <summary>
+    ''' The value the motor check takes for a motor series (the single and the overall one).
+    ''' </summary>
+    Private Function PolePitch(ByVal Series As String) As Integer
+        ' Bus_V stays 0 when no prefix below matches. The checks run in order, so
+        ' the first matching prefix in this chain wins.
+        Dim Bus_V As Integer = 0
+        If Series.StartsWith("AUM1") Then
+            Bus_V = 21
+        ElseIf Series.StartsWith("AUM2") Then
+            Bus_V = 30
+        ElseIf Series.StartsWith("AJM") Then
+            Bus_V = 20
+        ElseIf Series.StartsWith("AQM") Then
+            Bus_V = 30
+        ElseIf Series.StartsWith("AKM") Then
+            Bus_V = 42
+        ElseIf Series.StartsWith("AUM3") Or Series.StartsWith("AUM4") Then
+            Bus_V = 60
+        ElseIf Series.StartsWith("AUM5") Then
+            Bus_V = 84
+        ElseIf Series.StartsWith("AUM6") Then
+            Bus_V = 84
+        ElseIf Series.StartsWith("ACM1") Then
+            Bus_V = 20
+        ElseIf Series.StartsWith("ACM2") Or Series.StartsWith("ACM3") Or _
+           Series.StartsWith("ACM4") Or Series.StartsWith("ACM5") Or _
+           Series.StartsWith("ACM6") Then
+            Bus_V = 42
+        ElseIf Series.StartsWith("AHM") Then
+            Bus_V = 30
+        ElseIf Series.StartsWith("AWM1") Then
+            Bus_V = 21
+        ElseIf Series.StartsWith("AWM2") Or Series.StartsWith("AWM3") Or Series.StartsWith("AWM4") Then
+            Bus_V = 30
+        ElseIf Series.StartsWith("AWM5") Then
+            Bus_V = 84
+        End If
+
+        ' This second chain runs after the first, so a match here replaces any
+        ' voltage already chosen.
+        If Series.StartsWith("ADR110") Or Series.StartsWith("ADR135") Or Series.StartsWith("ADR175") Then
+            Bus_V = 16
+        ElseIf Series.StartsWith("ADR220") Then
+            Bus_V = 24
+        ElseIf Series.StartsWith("ADR360") Then
+            Bus_V = 32
+        ElseIf Series.StartsWith("ACD62") Then
+            Bus_V = 32
+        ElseIf Series.StartsWith("ACD62") Then
+            Bus_V = 8
+        ElseIf Series.StartsWith("ACD120") Then
+            Bus_V = 12
+        ElseIf Series.StartsWith("ACW") Or Series.StartsWith("ATR") Then
+            Bus_V = 16
+        ElseIf Series.StartsWith("AXD") Then
+            Bus_V = 0
+        End If
+        Return Bus_V
+    End Function
+
     Private Sub GroupBox2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox2.Enter
 
     End Sub
@@ -291,6 +300,14 @@ Partial Public Class MotorSizer_Dialog
         Label_Window.Text = System.Convert.ToString(TrackBar_Window.Value) + " %"
 
 
+    End Sub
+
+    ''' <summary>
+    ''' "Add upper limit" turns the upper window on or off and rebuilds the list.
+    ''' </summary>
+    Private Sub CheckBox16_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox16.CheckedChanged
+        TrackBar_Window.Enabled = CheckBox16.Checked
+        Call Recommend_Motor_L()
     End Sub
 
 

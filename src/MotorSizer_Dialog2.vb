@@ -9,9 +9,9 @@ Partial Public Class MotorSizer_Dialog
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
 
-    Private PI As Double
+    Private PI As Double = Math.PI
     Public Version As String
-    Public saveStateArr As ArrayList
+    Public saveStateArr As New ArrayList
     Public currProf As Integer
     Public notcommand As Boolean
     Public notcommand2 As Boolean
@@ -741,6 +741,8 @@ Partial Public Class MotorSizer_Dialog
             Me.Safety_Factor_var = 1.9
         ElseIf Me.SFactor_ComboBox.Text = "100%" Then
             Me.Safety_Factor_var = 2.0
+        ElseIf Me.SFactor_ComboBox.Text.EndsWith("%") Then
+            Me.Safety_Factor_var = 1 + Val(Me.SFactor_ComboBox.Text) / 100
         Else
             Me.Safety_Factor_var = 1.5
         End If
