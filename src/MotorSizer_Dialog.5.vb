@@ -27,7 +27,9 @@ Partial Public Class MotorSizer_Dialog
         Dim wid As Integer = Me.Width
         Dim hgt As Integer = Me.Height
         Dim full_bm As New Bitmap(wid, hgt)
-        Graphics.FromImage(full_bm).CopyFromScreen(Me.Left, Me.Top, 0, 0, full_bm.Size)
+        ' Only the part of the window that is on the screen can be copied.
+        Dim shown As Rectangle = Rectangle.Intersect(Me.Bounds, Screen.FromControl(Me).Bounds)
+        Graphics.FromImage(full_bm).CopyFromScreen(shown.X, shown.Y, shown.X - Me.Left, shown.Y - Me.Top, shown.Size)
         If include_borders Then Return full_bm
 
         ' We want to cut off the borders.

@@ -86,10 +86,11 @@ Public Class SizerFilesTests
     <Fact>
     Public Sub ProjectFileKeepsTheFieldOrderWithTheDateInEnglishOrder()
         SaveProfile("1", "0.5", "0.5", "5", "10")
+        Ctl(Of TextBox)("MachineName_TextBox").Text = "Gantry"
         Ctl(Of DateTimePicker)("CreatedDate_DateTimePicker").Value = New Date(2025, 3, 9)
         Dim fields = File.ReadAllText(SaveProject()).Split("|"c)
 
-        Assert.Equal({"Version=2.2", "GeneralMachine", "Axis 1", "03-09-2025", "False", "-1"}, fields.Skip(1).Take(6).ToArray())
+        Assert.Equal({"Version=2.2", "Gantry", "Axis 1", "03-09-2025", "False", "-1"}, fields.Skip(1).Take(6).ToArray())
         Assert.Equal(23, fields(7).Split(";"c).Length - 1)
         Assert.Equal(Profiles(), fields.Skip(8).Take(fields.Length - 13).ToArray())
         Assert.Equal({"True;", "0"}, fields.Skip(fields.Length - 5).Take(2).ToArray())
