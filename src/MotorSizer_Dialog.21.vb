@@ -6,9 +6,7 @@ Partial Public Class MotorSizer_Dialog
     ''' Builds the text report for every saved profile and returns its parts through the ByRef
     ''' arguments. Report and overallSpecs are appended to and never cleared, so any text the caller
     ''' passes in stays at the front. OtherDescriptions is overwritten and SingleSpecs is
-    ''' reallocated only when MotorTypeAll_ComboBox.Text is "ALL", "AUM", "ACM", "VOICE" or "DDR".
-    ''' For any other text only the parsing and calcAll run, and all four arguments keep what the
-    ''' caller passed. head returns the profiles in the form calcAll and calcSingle take.
+    ''' reallocated. head returns the profiles in the form calcAll and calcSingle take.
     ''' </summary>
     Private Sub genSimpleReport(Optional ByRef Report As String = "", Optional ByRef overallSpecs As String = "", Optional ByRef OtherDescriptions As String = "", Optional ByRef SingleSpecs As String() = Nothing, Optional ByRef head As System.Collections.ArrayList() = Nothing)
         ' These outputs start as empty strings and are filled by reference by calcAll and
@@ -95,9 +93,8 @@ Partial Public Class MotorSizer_Dialog
         If LanguageToolStripBtn.Text = "English Version" Then
 
             ' In this branch Report uses English labels, while overallSpecs and SingleSpecs use
-            ' Chinese labels. "ALL", "AUM" and "ACM" share one layout in newtons, metres and
-            ' seconds.
-            If MotorTypeAll_ComboBox.Text = "ALL" Or MotorTypeAll_ComboBox.Text = "AUM" Or MotorTypeAll_ComboBox.Text = "ACM" Then
+            ' Chinese labels. Every linear type shares one layout in newtons, metres and seconds.
+            If MotorTypeAll_ComboBox.Text <> "VOICE" And MotorTypeAll_ComboBox.Text <> "DDR" Then
                 Report += " Overall Profile" + System.Environment.NewLine + "==============" + System.Environment.NewLine + System.Environment.NewLine
                 Report += " peak force = " + PayloadSingleMotor + " N" + System.Environment.NewLine
                 Report += " continuous force = " + Ctorquesingle + " N" + System.Environment.NewLine
@@ -313,7 +310,7 @@ Partial Public Class MotorSizer_Dialog
             ' This branch runs when the toolbar button shows any text other than "English
             ' Version". Report text is the same as in the branch above, but overallSpecs and
             ' SingleSpecs use English labels here.
-            If MotorTypeAll_ComboBox.Text = "ALL" Or MotorTypeAll_ComboBox.Text = "AUM" Or MotorTypeAll_ComboBox.Text = "ACM" Then
+            If MotorTypeAll_ComboBox.Text <> "VOICE" And MotorTypeAll_ComboBox.Text <> "DDR" Then
                 Report += " Overall Profile" + System.Environment.NewLine + "==============" + System.Environment.NewLine + System.Environment.NewLine
                 Report += " peak force = " + PayloadSingleMotor + " N" + System.Environment.NewLine
                 Report += " continuous force = " + Ctorquesingle + " N" + System.Environment.NewLine

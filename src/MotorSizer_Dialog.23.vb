@@ -58,6 +58,9 @@ Partial Public Class MotorSizer_Dialog
         For i = 0 To saveInfoLength
             SingleVelocityImage(i) = New Bitmap(PictureBox1.Width, PictureBox1.Height)
             SingleForceImage(i) = New Bitmap(PictureBox1.Width, PictureBox1.Height)
+            ' White as calcAll fills its own; a new bitmap is transparent, which BMP makes black.
+            Graphics.FromImage(SingleVelocityImage(i)).Clear(Color.White)
+            Graphics.FromImage(SingleForceImage(i)).Clear(Color.White)
             calcSingle(head(i), SingleForceImage(i), SingleVelocityImage(i))
         Next
 
@@ -74,11 +77,8 @@ Partial Public Class MotorSizer_Dialog
 
         template_subheader(document, "Overall Profile")
         template_AllProfile(document, overallSpecs, allForcePlot, allVelocityPlot)
-        ' genSimpleReport fills SingleSpecs only for the types it writes text for.
-        If SingleSpecs IsNot Nothing Then
-            template_subheader(document, "Profiles")
-            template_IndividualProfile(document, SingleSpecs, SingleVelocityImage, SingleForceImage)
-        End If
+        template_subheader(document, "Profiles")
+        template_IndividualProfile(document, SingleSpecs, SingleVelocityImage, SingleForceImage)
 
         Dim Coil_Drive As String = ""
         Dim Mission As String = ""

@@ -24,75 +24,65 @@ Public Class SizerFilesTests
         Directory.Delete(folder, True)
     End Sub
 
-    Private Function Ctl(Of T As Control)(ByVal name As String) As T
-        Return CType(sizer.Controls.Find(name, True)(0), T)
-    End Function
-
-    Private Function Member(ByVal name As String) As Object
-        Return sizer.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(sizer)
-    End Function
-
-    Private Function Invoke(ByVal name As String, ParamArray args() As Object) As Object
-        Return sizer.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, args.Select(Function(a) a.GetType()).ToArray(), Nothing).Invoke(sizer, args)
-    End Function
+    Private Sub OpenFile(ByVal f As MotorSizer_Dialog, ByVal file As String)
+        GetType(MotorSizer_Dialog).GetMethod("openfile", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {file})
+    End Sub
 
     ''' <summary>Clicks a toolbar button; a file dialog it opens saves into the temp folder.</summary>
-    Private Function Click(ByVal button As String, ByVal dialog As String) As List(Of String)
-        CType(Member(dialog), FileDialog).InitialDirectory = folder
-        Return DismissDialogs(Sub() Ctl(Of ToolStrip)("ToolStrip1").Items(button).PerformClick(), "Save")
+    Private Function Click(ByVal button As ToolStripItem, ByVal dialog As FileDialog) As List(Of String)
+        dialog.InitialDirectory = folder
+        Return DismissDialogs(AddressOf button.PerformClick, "Save")
     End Function
 
-    ''' <summary>Enters and saves a profile: velocity, distance, dwell, mass, friction.</summary>
+    ''' <summary>Enters and saves a profile: mass, distance, travel time, dwell, friction.</summary>
     Private Sub SaveProfile(ParamArray values() As String)
-        Dim boxes = {"Velocity_TextBox", "Distance_TextBox", "DwellTime_TextBox", "Mass_TextBox", "Friction_TextBox"}
+        Dim boxes = {sizer.Mass_TextBox, sizer.Distance_TextBox, sizer.TravelTime_TextBox, sizer.DwellTime_TextBox, sizer.Friction_TextBox}
         For i = 0 To boxes.Length - 1
-            Ctl(Of TextBox)(boxes(i)).Text = values(i)
+            boxes(i).Text = values(i)
         Next
-        Ctl(Of Button)("save_Button").PerformClick()
+        sizer.save_Button.PerformClick()
     End Sub
 
     Private Function SaveProject() As String
-        Click("ToolStripButton6", "SaveFileDialog1")
+        Click(sizer.ToolStripButton6, sizer.SaveFileDialog1)
         Return Directory.GetFiles(folder, "*.akb").Single()
     End Function
 
-    Private Function Profiles() As String()
-        Return sizer.saveInfoArr.Cast(Of String)().ToArray()
+    Private Function Profiles(ByVal f As MotorSizer_Dialog) As String()
+        Return f.saveInfoArr.Cast(Of String)().ToArray()
     End Function
 
     <Fact>
     Public Sub SaveAsThenOpenGivesTheSameProfilesAndDetails()
-        SaveProfile("1", "0.5", "0.5", "5", "10")
-        Ctl(Of Button)("new_Button").PerformClick()
-        SaveProfile("2", "0.8", "1", "7", "3")
-        Ctl(Of TextBox)("DescApplication_TextBox").Text = "Pick and place"
-        Ctl(Of TextBox)("CompanyName_TextBox").Text = "ACME"
-        Ctl(Of NumericUpDown)("Quantity_NumericUpDown").Value = 4
-        Ctl(Of ComboBox)("CompanyCountry_ComboBox").SelectedIndex = 12
+        SaveProfile("5", "0.5", "1", "0.5", "10")
+        sizer.new_Button.PerformClick()
+        SaveProfile("7", "0.8", "2", "1", "3")
+        sizer.DescApplication_TextBox.Text = "Pick and place"
+        sizer.CompanyName_TextBox.Text = "ACME"
+        sizer.Quantity_NumericUpDown.Value = 4
+        sizer.CompanyCountry_ComboBox.SelectedIndex = 12
         Dim file = SaveProject()
 
         Dim opened As New MotorSizer_Dialog()
         opened.Show()
-        opened.GetType().GetMethod("openfile", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(opened, {file})
-        Assert.Equal(Profiles(), CType(opened.saveInfoArr, ArrayList).Cast(Of String)().ToArray())
-        Assert.Equal("Pick and place", opened.Controls.Find("DescApplication_TextBox", True)(0).Text)
-        Assert.Equal("ACME", opened.Controls.Find("CompanyName_TextBox", True)(0).Text)
-        Assert.Equal(4D, CType(opened.Controls.Find("Quantity_NumericUpDown", True)(0), NumericUpDown).Value)
-        Assert.Equal(12, CType(opened.Controls.Find("CompanyCountry_ComboBox", True)(0), ComboBox).SelectedIndex)
-        Assert.Equal("2", opened.Controls.Find("Velocity_TextBox", True)(0).Text)
+        OpenFile(opened, file)
+        Assert.Equal(Profiles(sizer), Profiles(opened))
+        Assert.Equal({"Pick and place", "ACME", "7"}, {opened.DescApplication_TextBox.Text, opened.CompanyName_TextBox.Text, opened.Mass_TextBox.Text})
+        Assert.Equal(4D, opened.Quantity_NumericUpDown.Value)
+        Assert.Equal(12, opened.CompanyCountry_ComboBox.SelectedIndex)
         opened.Close()
     End Sub
 
     <Fact>
     Public Sub ProjectFileKeepsTheFieldOrderWithTheDateInEnglishOrder()
-        SaveProfile("1", "0.5", "0.5", "5", "10")
-        Ctl(Of TextBox)("MachineName_TextBox").Text = "Gantry"
-        Ctl(Of DateTimePicker)("CreatedDate_DateTimePicker").Value = New Date(2025, 3, 9)
+        SaveProfile("5", "0.5", "1", "0.5", "10")
+        sizer.MachineName_TextBox.Text = "Gantry"
+        sizer.CreatedDate_DateTimePicker.Value = New Date(2025, 3, 9)
         Dim fields = File.ReadAllText(SaveProject()).Split("|"c)
 
         Assert.Equal({"Version=2.2", "Gantry", "Axis 1", "03-09-2025", "False", "-1"}, fields.Skip(1).Take(6).ToArray())
         Assert.Equal(23, fields(7).Split(";"c).Length - 1)
-        Assert.Equal(Profiles(), fields.Skip(8).Take(fields.Length - 13).ToArray())
+        Assert.Equal(Profiles(sizer), fields.Skip(8).Take(fields.Length - 13).ToArray())
         Assert.Equal({"True;", "0"}, fields.Skip(fields.Length - 5).Take(2).ToArray())
         Assert.Equal(22, fields(fields.Length - 3).Split(";"c).Length)
         Assert.Equal("0", fields(fields.Length - 2))
@@ -100,38 +90,43 @@ Public Class SizerFilesTests
 
     <Fact>
     Public Sub AnOlderFileOpensWithItsVersionAndDate()
-        SaveProfile("1", "0.5", "0.5", "5", "10")
+        SaveProfile("5", "0.5", "1", "0.5", "10")
         Dim file = SaveProject()
         Dim fields = IO.File.ReadAllText(file).Split("|"c)
         fields(1) = "Version=2.1"
         fields(4) = "11-30-2024"
         IO.File.WriteAllText(file, String.Join("|", fields))
 
-        Invoke("openfile", file)
+        OpenFile(sizer, file)
         Assert.Equal("2.1", sizer.Version)
-        Assert.Equal(New Date(2024, 11, 30), Ctl(Of DateTimePicker)("CreatedDate_DateTimePicker").Value.Date)
-        Assert.Equal(fields(8), Profiles().Single())
+        Assert.Equal(New Date(2024, 11, 30), sizer.CreatedDate_DateTimePicker.Value.Date)
+        Assert.Equal(fields(8), Profiles(sizer).Single())
     End Sub
 
     <Fact>
     Public Sub SaveAsIsRefusedWhileAProfileIsUnsaved()
-        Dim messages = Click("ToolStripButton6", "SaveFileDialog1")
+        Dim messages = Click(sizer.ToolStripButton6, sizer.SaveFileDialog1)
         Assert.Contains(messages, Function(m) m.Contains("Please Save All Profiles first"))
         Assert.Empty(Directory.GetFiles(folder))
     End Sub
 
     <Fact>
-    Public Sub PdfReportHoldsTheSelectedMotor()
-        SaveProfile("1", "0.5", "0.5", "5", "10")
-        Assert.Contains(Click("ToolStripButton8", "SaveFileDialog2"), Function(m) m.Contains("Please Entry Custom Informatins"))
-        Ctl(Of TextBox)("CompanyName_TextBox").Text = "ACME"
-        Ctl(Of TextBox)("CustName_TextBox").Text = "Li"
-        Ctl(Of TextBox)("CustTitle_TextBox").Text = "Engineer"
-        Ctl(Of ComboBox)("ComboBox2").SelectedItem = "AJM1SN040"
-        Click("ToolStripButton8", "SaveFileDialog2")
+    Public Sub PdfReportHoldsTheOverallMotor()
+        SaveProfile("5", "0.5", "1", "0.5", "10")
+        Assert.Contains(Click(sizer.ToolStripButton8, sizer.SaveFileDialog2), Function(m) m.Contains("Please Entry Custom Informatins"))
+        sizer.CompanyName_TextBox.Text = "ACME"
+        sizer.CustName_TextBox.Text = "Li"
+        sizer.CustTitle_TextBox.Text = "Engineer"
+        DismissDialogs(Sub()
+                           GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(sizer.Label143, {EventArgs.Empty})
+                           sizer.cbIron_all.Checked = True
+                           sizer.ListBox_RecommendAll.SelectedIndex = 0
+                       End Sub)
+        Click(sizer.ToolStripButton8, sizer.SaveFileDialog2)
 
         Dim text = PdfText(Directory.GetFiles(folder, "*.pdf").Single())
-        Assert.Contains("AJM1SN040", text)
+        Assert.Contains(sizer.ComboBox2.Text, text)
+        Assert.Contains("Peak Force : " & sizer.PeakForceAll.Text & " N", text)
         Assert.Contains("ACME", text)
     End Sub
 
@@ -166,7 +161,7 @@ Public Class SizerFilesTests
 
     <Fact>
     Public Sub ScreenshotSavesTheWindowsContents()
-        Click("ToolStripButton10", "SaveFileDialog3")
+        Click(sizer.ToolStripButton10, sizer.SaveFileDialog3)
         Using shot As New System.Drawing.Bitmap(Directory.GetFiles(folder, "*.png").Single())
             Dim colours As New HashSet(Of Integer)
             For x = 0 To shot.Width - 1 Step 7
@@ -180,18 +175,17 @@ Public Class SizerFilesTests
 
     <Fact>
     Public Sub LanguageSwitchChangesCaptionsAndKeepsInputs()
-        Ctl(Of TextBox)("MachineName_TextBox").Text = "Gantry"
-        Ctl(Of TextBox)("Mass_TextBox").Text = "7"
-        Dim countries = Ctl(Of ComboBox)("CompanyCountry_ComboBox").Items.Count
-        Dim language = Ctl(Of ToolStrip)("ToolStrip1").Items("LanguageToolStripBtn")
+        sizer.MachineName_TextBox.Text = "Gantry"
+        sizer.Mass_TextBox.Text = "7"
+        Dim countries = sizer.CompanyCountry_ComboBox.Items.Count
 
-        language.PerformClick()
-        Assert.Equal("保存曲线", Ctl(Of Button)("save_Button").Text)
+        sizer.LanguageToolStripBtn.PerformClick()
+        Assert.Equal("保存曲线", sizer.save_Button.Text)
         Assert.EndsWith("V2.2", sizer.Text)
-        Assert.Equal({"Gantry", "7"}, {Ctl(Of TextBox)("MachineName_TextBox").Text, Ctl(Of TextBox)("Mass_TextBox").Text})
-        Assert.Equal(countries, Ctl(Of ComboBox)("CompanyCountry_ComboBox").Items.Count)
-        language.PerformClick()
-        Assert.Equal("Save Profile", Ctl(Of Button)("save_Button").Text)
-        Assert.StartsWith("Please Enter", Ctl(Of Label)("prompt").Text)
+        Assert.Equal({"Gantry", "7"}, {sizer.MachineName_TextBox.Text, sizer.Mass_TextBox.Text})
+        Assert.Equal(countries, sizer.CompanyCountry_ComboBox.Items.Count)
+        sizer.LanguageToolStripBtn.PerformClick()
+        Assert.Equal("Save Profile", sizer.save_Button.Text)
+        Assert.StartsWith("Please Enter", sizer.prompt.Text)
     End Sub
 End Class
