@@ -73,6 +73,10 @@ Public Class SizerOverallTests
         Assert.Equal("0.500", f.TravelDistAll_TextBox.Text)
         Assert.Equal("0.750", f.MaxVelAll_TextBox.Text)
         Assert.Equal("ACM2SN100 (Safety: 781%)", f.ListBox_RecommendAll.Items(0))
+        ' The upper limit keeps the motors less than 300 % above the need.
+        f.CheckBox17.Checked = True
+        Assert.True(f.WindowAll_ComboBox.Enabled)
+        Assert.Equal({"AJM1SN040 (Safety: 120%)", "AQM2SN070 (Safety: 376%)"}, f.ListBox_RecommendAll.Items.Cast(Of String)())
         Assert.Empty(messages)
         f.Close()
     End Sub
