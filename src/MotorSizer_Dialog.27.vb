@@ -232,7 +232,9 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
-            ' A motor picked before (selectedMotor_bool) is shown and checked again after calcAll.
+            ' A new family forgets the motor picked; the filters of the family (cooling, shapes,
+            ' safety factor) keep it and show it again after calcAll.
+            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
             ' The bound is inclusive because saveInfoLength is the last index, not the count. The
@@ -309,6 +311,7 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
 
@@ -386,6 +389,7 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
 
@@ -618,6 +622,7 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
+            selectedMotor_bool = False
             ' This has saveInfoLength + 1 slots, one for each stored profile, filled in the loop
             ' below.
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
@@ -682,6 +687,7 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
 
@@ -742,6 +748,7 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
 

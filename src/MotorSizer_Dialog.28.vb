@@ -24,6 +24,8 @@ Partial Public Class MotorSizer_Dialog
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.Clear_Text_Box_All()
+            ' This is reset before calcAll, so the test after it reflects only this recalculation.
+            selectedMotor_bool = False
             ' saveInfoLength is the last index, not a count. A value of 2 makes three slots and
             ' reads saveInfoArr(0) to saveInfoArr(2), so saveInfoArr needs at least saveInfoLength
             ' + 1 entries.
@@ -100,6 +102,7 @@ Partial Public Class MotorSizer_Dialog
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim saveInfoArr_all(0 To saveInfoLength) As ArrayList
             Me.ToolStripButton8.Enabled = True
             For replot As Integer = 0 To saveInfoLength
@@ -158,6 +161,7 @@ Partial Public Class MotorSizer_Dialog
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim saveInfoArr_all(0 To saveInfoLength) As ArrayList
             Me.ToolStripButton8.Enabled = True
             For replot As Integer = 0 To saveInfoLength
@@ -216,6 +220,7 @@ Partial Public Class MotorSizer_Dialog
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim saveInfoArr_all(0 To saveInfoLength) As ArrayList
             Me.ToolStripButton8.Enabled = True
             For replot As Integer = 0 To saveInfoLength

@@ -134,7 +134,7 @@ Public Class SizerOverallTests
     End Sub
 
     <Fact>
-    Public Sub PickedOverallMotorIsCheckedAgainstAllProfilesAndKeptAfterARecalculation()
+    Public Sub PickedOverallMotorIsCheckedAgainstAllProfilesAndKeptByTheFilters()
         Dim messages As New List(Of String)
         Dim f = Overall(TwoProfiles(messages), messages)
         messages.AddRange(DismissDialogs(Sub() f.ListBox_RecommendAll.SelectedIndex = 0))
@@ -153,6 +153,9 @@ Public Class SizerOverallTests
         messages.AddRange(DismissDialogs(Sub() f.cbConmomCool_all.Checked = True))
         Assert.Equal("ACM2SN100", f.ComboBox2.Text)
         Assert.Equal("0.45", f.IcAll_TextBox.Text)
+        ' Another family forgets it (a voice coil sheet has another layout).
+        messages.AddRange(DismissDialogs(Sub() f.cbVoice_all.Checked = True))
+        Assert.Equal("", f.IcAll_TextBox.Text)
         Assert.Empty(messages)
         f.Close()
     End Sub
