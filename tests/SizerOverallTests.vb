@@ -73,6 +73,10 @@ Public Class SizerOverallTests
         Assert.Equal("0.500", f.TravelDistAll_TextBox.Text)
         Assert.Equal("0.750", f.MaxVelAll_TextBox.Text)
         Assert.Equal("ACM2SN100 (Safety: 781%)", f.ListBox_RecommendAll.Items(0))
+        ' The upper limit keeps the motors less than 300 % above the need.
+        f.CheckBox17.Checked = True
+        Assert.True(f.WindowAll_ComboBox.Enabled)
+        Assert.Equal({"AJM1SN040 (Safety: 120%)", "AQM2SN070 (Safety: 376%)"}, f.ListBox_RecommendAll.Items.Cast(Of String)())
         Assert.Empty(messages)
         f.Close()
     End Sub
@@ -130,7 +134,7 @@ Public Class SizerOverallTests
     End Sub
 
     <Fact>
-    Public Sub PickedOverallMotorIsCheckedAgainstAllProfilesAndKeptAfterARecalculation()
+    Public Sub PickedOverallMotorIsCheckedAgainstAllProfilesAndKeptByTheFilters()
         Dim messages As New List(Of String)
         Dim f = Overall(TwoProfiles(messages), messages)
         messages.AddRange(DismissDialogs(Sub() f.ListBox_RecommendAll.SelectedIndex = 0))
@@ -149,6 +153,9 @@ Public Class SizerOverallTests
         messages.AddRange(DismissDialogs(Sub() f.cbConmomCool_all.Checked = True))
         Assert.Equal("ACM2SN100", f.ComboBox2.Text)
         Assert.Equal("0.45", f.IcAll_TextBox.Text)
+        ' Another family forgets it (a voice coil sheet has another layout).
+        messages.AddRange(DismissDialogs(Sub() f.cbVoice_all.Checked = True))
+        Assert.Equal("", f.IcAll_TextBox.Text)
         Assert.Empty(messages)
         f.Close()
     End Sub
