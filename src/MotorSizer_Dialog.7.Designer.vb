@@ -312,6 +312,7 @@ Partial Class MotorSizer_Dialog
         Me.ToolStrip1.AutoSize = False
         Me.ToolStrip1.BackColor = System.Drawing.Color.Transparent
         Me.ToolStrip1.Dock = System.Windows.Forms.DockStyle.None
+        Me.ToolStrip1.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right
         Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(20, 20)
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton7, Me.ToolStripSeparator1, Me.ToolStripButton6, Me.ToolStripSeparator2, Me.ToolStripButton8, Me.ToolStripSeparator3, Me.ToolStripButton10, Me.ToolStripSeparator4, Me.LanguageToolStripBtn, Me.ToolStripSeparator6, Me.tolBtnAddMotor, Me.ToolStripSeparator5, Me.btnRevise, Me.ToolStripSeparator7, Me.btnHelp})
         Me.ToolStrip1.Location = New System.Drawing.Point(634, 0)
