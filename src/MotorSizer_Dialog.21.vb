@@ -6,11 +6,9 @@ Partial Public Class MotorSizer_Dialog
     ''' Builds the text report for every saved profile and returns its parts through the ByRef
     ''' arguments. Report and overallSpecs are appended to and never cleared, so any text the caller
     ''' passes in stays at the front. OtherDescriptions is overwritten and SingleSpecs is
-    ''' reallocated only when MotorTypeAll_ComboBox.Text is "ALL", "AUM", "ACM", "VOICE" or "DDR".
-    ''' For any other text only the parsing and calcAll run, and all four arguments keep what the
-    ''' caller passed.
+    ''' reallocated. head returns the profiles in the form calcAll and calcSingle take.
     ''' </summary>
-    Private Sub genSimpleReport(Optional ByRef Report As String = "", Optional ByRef overallSpecs As String = "", Optional ByRef OtherDescriptions As String = "", Optional ByRef SingleSpecs As String() = Nothing)
+    Private Sub genSimpleReport(Optional ByRef Report As String = "", Optional ByRef overallSpecs As String = "", Optional ByRef OtherDescriptions As String = "", Optional ByRef SingleSpecs As String() = Nothing, Optional ByRef head As System.Collections.ArrayList() = Nothing)
         ' These outputs start as empty strings and are filled by reference by calcAll and
         ' calcSingle. The same variables are reused for every profile.
         Dim ctime As String = ""
@@ -44,7 +42,7 @@ Partial Public Class MotorSizer_Dialog
         ' VB array bounds are upper bounds, so this holds saveInfoLength + 1 lists, one per saved
         ' profile. saveInfoLength is therefore the last index, not a count. A value of -1 gives an
         ' empty array, and every loop below then runs zero times.
-        Dim head() As System.Collections.ArrayList = New System.Collections.ArrayList(saveInfoLength) {}
+        head = New System.Collections.ArrayList(saveInfoLength) {}
 
 
         'single delim()
@@ -95,9 +93,8 @@ Partial Public Class MotorSizer_Dialog
         If LanguageToolStripBtn.Text = "English Version" Then
 
             ' In this branch Report uses English labels, while overallSpecs and SingleSpecs use
-            ' Chinese labels. "ALL", "AUM" and "ACM" share one layout in newtons, metres and
-            ' seconds.
-            If MotorTypeAll_ComboBox.Text = "ALL" Or MotorTypeAll_ComboBox.Text = "AUM" Or MotorTypeAll_ComboBox.Text = "ACM" Then
+            ' Chinese labels. Every linear type shares one layout in newtons, metres and seconds.
+            If MotorTypeAll_ComboBox.Text <> "VOICE" And MotorTypeAll_ComboBox.Text <> "DDR" Then
                 Report += " Overall Profile" + System.Environment.NewLine + "==============" + System.Environment.NewLine + System.Environment.NewLine
                 Report += " peak force = " + PayloadSingleMotor + " N" + System.Environment.NewLine
                 Report += " continuous force = " + Ctorquesingle + " N" + System.Environment.NewLine
@@ -147,9 +144,7 @@ Partial Public Class MotorSizer_Dialog
                     Report += " Continuous Force = " + cdist + " N" + System.Environment.NewLine
                     Report += " Payload = " + temp9 + " kg" + System.Environment.NewLine
                     Report += " Acceleration = " + temp4 + " m/s^2" + System.Environment.NewLine
-                    ' Report takes max velocity from temp7, while SingleSpecs below takes it from
-                    ' temp3.
-                    Report += " Max Velocity = " + temp7 + " m/s" + System.Environment.NewLine
+                    Report += " Max Velocity = " + temp3 + " m/s" + System.Environment.NewLine
                     Report += " Total Distance = " + temp2 + " m" + System.Environment.NewLine
                     ' Total time is moving time plus dwell time, rounded to two decimals. For
                     ' example, 2.25 s moving and 1.25 s dwell give "3.50".
@@ -221,7 +216,7 @@ Partial Public Class MotorSizer_Dialog
                     Report += " Continuous Force = " + cdist + " N" + System.Environment.NewLine
                     Report += " Payload = " + temp9 + " kg" + System.Environment.NewLine
                     Report += " Acceleration = " + temp4 + " m/s^2" + System.Environment.NewLine
-                    Report += " Max Velocity = " + temp7 + " m/s" + System.Environment.NewLine
+                    Report += " Max Velocity = " + temp3 + " m/s" + System.Environment.NewLine
                     Report += " Total Distance = " + temp2 + " m" + System.Environment.NewLine
                     Report += " Total Time = " + (CDbl(temp1) + CDbl(temp8)).ToString("0.00") + " s" + System.Environment.NewLine
                     Report += " Travel/Moving Time = " + temp1 + " s" + System.Environment.NewLine
@@ -283,7 +278,7 @@ Partial Public Class MotorSizer_Dialog
                     Report += " Continuous Force = " + cdist + " Nm" + System.Environment.NewLine
                     Report += " Payload = " + temp9 + " kgm^2" + System.Environment.NewLine
                     Report += " Acceleration = " + temp4 + " rad/s^2" + System.Environment.NewLine
-                    Report += " Max Velocity = " + temp7 + " rad/s" + System.Environment.NewLine
+                    Report += " Max Velocity = " + temp3 + " rad/s" + System.Environment.NewLine
                     Report += " Total Distance = " + temp2 + " rad" + System.Environment.NewLine
                     Report += " Total Time = " + (CDbl(temp1) + CDbl(temp8)).ToString("0.00") + " s" + System.Environment.NewLine
                     Report += " Travel/Moving Time = " + temp1 + " s" + System.Environment.NewLine
@@ -315,7 +310,7 @@ Partial Public Class MotorSizer_Dialog
             ' This branch runs when the toolbar button shows any text other than "English
             ' Version". Report text is the same as in the branch above, but overallSpecs and
             ' SingleSpecs use English labels here.
-            If MotorTypeAll_ComboBox.Text = "ALL" Or MotorTypeAll_ComboBox.Text = "AUM" Or MotorTypeAll_ComboBox.Text = "ACM" Then
+            If MotorTypeAll_ComboBox.Text <> "VOICE" And MotorTypeAll_ComboBox.Text <> "DDR" Then
                 Report += " Overall Profile" + System.Environment.NewLine + "==============" + System.Environment.NewLine + System.Environment.NewLine
                 Report += " peak force = " + PayloadSingleMotor + " N" + System.Environment.NewLine
                 Report += " continuous force = " + Ctorquesingle + " N" + System.Environment.NewLine
@@ -350,7 +345,7 @@ Partial Public Class MotorSizer_Dialog
                     Report += " Continuous Force = " + cdist + " N" + System.Environment.NewLine
                     Report += " Payload = " + temp9 + " kg" + System.Environment.NewLine
                     Report += " Acceleration = " + temp4 + " m/s^2" + System.Environment.NewLine
-                    Report += " Max Velocity = " + temp7 + " m/s" + System.Environment.NewLine
+                    Report += " Max Velocity = " + temp3 + " m/s" + System.Environment.NewLine
                     Report += " Total Distance = " + temp2 + " m" + System.Environment.NewLine
                     Report += " Total Time = " + (CDbl(temp1) + CDbl(temp8)).ToString("0.00") + " s" + System.Environment.NewLine
                     Report += " Travel/Moving Time = " + temp1 + " s" + System.Environment.NewLine
@@ -415,7 +410,7 @@ Partial Public Class MotorSizer_Dialog
                     Report += " Continuous Force = " + cdist + " N" + System.Environment.NewLine
                     Report += " Payload = " + temp9 + " kg" + System.Environment.NewLine
                     Report += " Acceleration = " + temp4 + " m/s^2" + System.Environment.NewLine
-                    Report += " Max Velocity = " + temp7 + " m/s" + System.Environment.NewLine
+                    Report += " Max Velocity = " + temp3 + " m/s" + System.Environment.NewLine
                     Report += " Total Distance = " + temp2 + " m" + System.Environment.NewLine
                     Report += " Total Time = " + (CDbl(temp1) + CDbl(temp8)).ToString("0.00") + " s" + System.Environment.NewLine
                     Report += " Travel/Moving Time = " + temp1 + " s" + System.Environment.NewLine
@@ -472,7 +467,7 @@ Partial Public Class MotorSizer_Dialog
                     Report += " RMS Torque = " + cdist + " Nm" + System.Environment.NewLine
                     Report += " Payload = " + temp9 + " kgm^2" + System.Environment.NewLine
                     Report += " Acceleration = " + temp4 + " rad/s^2" + System.Environment.NewLine
-                    Report += " Max Velocity = " + temp7 + " rad/s" + System.Environment.NewLine
+                    Report += " Max Velocity = " + temp3 + " rad/s" + System.Environment.NewLine
                     Report += " Total Distance = " + temp2 + " rad" + System.Environment.NewLine
                     Report += " Total Time = " + (CDbl(temp1) + CDbl(temp8)).ToString("0.00") + " s" + System.Environment.NewLine
                     Report += " Travel/Moving Time = " + temp1 + " s" + System.Environment.NewLine

@@ -10,30 +10,25 @@ Imports iTextSharp.text.pdf
 Partial Public Class MotorSizer_Dialog
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Set by the first switch. From then on InitializeComponent_EN/_CN change the captions only
+    ''' and keep the inputs, which they set to their defaults at Load.
+    ''' </summary>
+    Private languageSwitched As Boolean
+
     Private Sub LanguageToolStripBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LanguageToolStripBtn.Click
+        languageSwitched = True
         ' The button text names the language to switch to. While it reads "English Version", the
         ' form is in Chinese.
         If LanguageToolStripBtn.Text = "English Version" Then
 
             InitializeComponent_EN()
-            ' The prompt is flipped based on its own current text, not on the button. This means
-            ' it always alternates between the two wordings, whichever layout is loaded.
-            If prompt.Text.StartsWith("请输入下列三个条件中的任意两项") Then
-                prompt.Text = "Please Enter any two of the following three." & vbCrLf & _
-                "1. Velocity" & vbCrLf & "2. Travel Distance" & vbCrLf & "3. Travel Time"
-            Else
-                prompt.Text = "请输入下列三个条件中的任意两项" & vbCrLf & "1. 速度" & vbCrLf & "2. 运动距离" & vbCrLf & "3. 运动时间" '用\r\n进行换行
-
-            End If
+            ' The prompt takes the language just switched to.
+            prompt.Text = "Please Enter any two of the following three." & vbCrLf & _
+            "1. Velocity" & vbCrLf & "2. Travel Distance" & vbCrLf & "3. Travel Time"
         Else
             InitializeComponent_CN()
-            If prompt.Text.StartsWith("请输入下列三个条件中的任意两项") Then
-                prompt.Text = "Please Enter any two of the following three." & vbCrLf & _
-                "1. Velocity" & vbCrLf & "2. Travel Distance" & vbCrLf & "3. Travel Time"
-            Else
-                prompt.Text = "请输入下列三个条件中的任意两项" & vbCrLf & "1. 速度" & vbCrLf & "2. 运动距离" & vbCrLf & "3. 运动时间" '用\r\n进行换行
-
-            End If
+            prompt.Text = "请输入下列三个条件中的任意两项" & vbCrLf & "1. 速度" & vbCrLf & "2. 运动距离" & vbCrLf & "3. 运动时间" '用\r\n进行换行
         End If
 
     End Sub
@@ -237,7 +232,9 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
-            ' A motor picked before (selectedMotor_bool) is shown and checked again after calcAll.
+            ' A new family forgets the motor picked; the filters of the family (cooling, shapes,
+            ' safety factor) keep it and show it again after calcAll.
+            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
             ' The bound is inclusive because saveInfoLength is the last index, not the count. The
@@ -314,6 +311,7 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
 
@@ -391,6 +389,7 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
 
@@ -623,6 +622,7 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
+            selectedMotor_bool = False
             ' This has saveInfoLength + 1 slots, one for each stored profile, filled in the loop
             ' below.
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
@@ -687,6 +687,7 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
 
@@ -747,6 +748,7 @@ Partial Public Class MotorSizer_Dialog
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim currProfInfoArrList(saveInfoLength) As ArrayList
             ToolStripButton8.Enabled = True
 

@@ -24,6 +24,8 @@ Partial Public Class MotorSizer_Dialog
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.Clear_Text_Box_All()
+            ' This is reset before calcAll, so the test after it reflects only this recalculation.
+            selectedMotor_bool = False
             ' saveInfoLength is the last index, not a count. A value of 2 makes three slots and
             ' reads saveInfoArr(0) to saveInfoArr(2), so saveInfoArr needs at least saveInfoLength
             ' + 1 entries.
@@ -100,6 +102,7 @@ Partial Public Class MotorSizer_Dialog
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim saveInfoArr_all(0 To saveInfoLength) As ArrayList
             Me.ToolStripButton8.Enabled = True
             For replot As Integer = 0 To saveInfoLength
@@ -158,6 +161,7 @@ Partial Public Class MotorSizer_Dialog
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim saveInfoArr_all(0 To saveInfoLength) As ArrayList
             Me.ToolStripButton8.Enabled = True
             For replot As Integer = 0 To saveInfoLength
@@ -216,6 +220,7 @@ Partial Public Class MotorSizer_Dialog
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.ComboBox2_initialization(MotorTypeAll_ComboBox.Text)
             Me.Clear_Text_Box_All()
+            selectedMotor_bool = False
             Dim saveInfoArr_all(0 To saveInfoLength) As ArrayList
             Me.ToolStripButton8.Enabled = True
             For replot As Integer = 0 To saveInfoLength
@@ -439,11 +444,16 @@ Partial Public Class MotorSizer_Dialog
     End Sub
 
     ''' <summary>
-    ''' Process.Start opens the .chm with its associated viewer. If the file is missing, it throws
-    ''' Win32Exception.
+    ''' Process.Start opens the .chm with its associated viewer. Mono opens no document itself and
+    ''' throws Win32Exception: there the desktop's opener, xdg-open, starts the CHM viewer.
     ''' </summary>
     Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
-        Process.Start(Application.StartupPath & "\\Fonts\\" & "Melletra Motor Sizer.chm")
+        Dim helpFile As String = IO.Path.Combine(Application.StartupPath, "Fonts", "Melletra Motor Sizer.chm")
+        Try
+            Process.Start(helpFile)
+        Catch ex As System.ComponentModel.Win32Exception
+            Process.Start("xdg-open", """" & helpFile & """")
+        End Try
     End Sub
 
     ''' <summary>

@@ -73,6 +73,10 @@ Public Class SizerOverallTests
         Assert.Equal("0.500", f.TravelDistAll_TextBox.Text)
         Assert.Equal("0.750", f.MaxVelAll_TextBox.Text)
         Assert.Equal("ACM2SN100 (Safety: 781%)", f.ListBox_RecommendAll.Items(0))
+        ' The upper limit keeps the motors less than 300 % above the need.
+        f.CheckBox17.Checked = True
+        Assert.True(f.WindowAll_ComboBox.Enabled)
+        Assert.Equal({"AJM1SN040 (Safety: 120%)", "AQM2SN070 (Safety: 376%)"}, f.ListBox_RecommendAll.Items.Cast(Of String)())
         Assert.Empty(messages)
         f.Close()
     End Sub
@@ -98,7 +102,39 @@ Public Class SizerOverallTests
     End Sub
 
     <Fact>
-    Public Sub PickedOverallMotorIsCheckedAgainstAllProfilesAndKeptAfterARecalculation()
+    Public Sub OverallChartOfMovesTooSlowToShowIsFlat()
+        Dim messages As New List(Of String)
+        Dim f As New MotorSizer_Dialog()
+        ' 10 µm in 1 s: the velocity rounds to 0.0000 m/s, the cycle still takes 1.5 s.
+        messages.AddRange(DismissDialogs(Sub()
+                                             f.Show()
+                                             Profile(f, "5", "0.00001", "1", "0.5")
+                                         End Sub))
+        Overall(f, messages)
+        Assert.Equal("0.000", f.MaxVelAll_TextBox.Text)
+        Assert.Equal("0.500", f.DwellTime_All.Text)
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OfProfilesEquallyFastTheLargerForceIsTheForceAtTopSpeed()
+        Dim messages As New List(Of String)
+        Dim f As New MotorSizer_Dialog()
+        messages.AddRange(DismissDialogs(Sub()
+                                             f.Show()
+                                             Profile(f, "10", "0.3", "0.6", "0")
+                                             f.new_Button.PerformClick()
+                                             Profile(f, "5", "0.3", "0.6", "0")
+                                         End Sub))
+        Overall(f, messages)
+        Assert.Equal("37.500", f.FpMaxVel_TextBox.Text)
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PickedOverallMotorIsCheckedAgainstAllProfilesAndKeptByTheFilters()
         Dim messages As New List(Of String)
         Dim f = Overall(TwoProfiles(messages), messages)
         messages.AddRange(DismissDialogs(Sub() f.ListBox_RecommendAll.SelectedIndex = 0))
@@ -117,6 +153,9 @@ Public Class SizerOverallTests
         messages.AddRange(DismissDialogs(Sub() f.cbConmomCool_all.Checked = True))
         Assert.Equal("ACM2SN100", f.ComboBox2.Text)
         Assert.Equal("0.45", f.IcAll_TextBox.Text)
+        ' Another family forgets it (a voice coil sheet has another layout).
+        messages.AddRange(DismissDialogs(Sub() f.cbVoice_all.Checked = True))
+        Assert.Equal("", f.IcAll_TextBox.Text)
         Assert.Empty(messages)
         f.Close()
     End Sub
@@ -129,6 +168,7 @@ Public Class SizerOverallTests
         ' The first drive of each file with 1.2 times the currents and bus voltage, of type 2.
         Assert.Equal({"DX20-10", "HAR-10", "SOLWHI-20"}, f.SelectedDrive_ComboBox.Items.Cast(Of String)())
         Assert.Equal("230VAC", f.Drive_Supply.Text)
+        Assert.Equal("DX20-10", f.txtDriveer.Text)
         Assert.Equal("manual_DX20.pdf", f.Drive_URLManual_LinkLabel.Text)
         f.SelectedDrive_ComboBox.SelectedIndex = 2
         Assert.Equal("20", f.Drive_ContCurrent.Text)
