@@ -1,5 +1,5 @@
 ''' <summary>
-''' Adds a motor to the sizer's library, or deletes one: each page writes Motors\&lt;Model&gt;.txt
+''' Adds a motor to the sizer's library: each page writes Motors\&lt;Model&gt;.txt
 ''' in the Key = Value line layout that the sizer, the S-curve tool and the linear catalogue read,
 ''' and the model's lines in the Combolist and Forcelist files of its families.
 ''' </summary>
@@ -16,11 +16,6 @@ Public Class FormAddMotor
         ' Fixed 1x1 tab headers hide the tabs, so the tree is the only way to switch pages.
         TabControl1.SizeMode = TabSizeMode.Fixed
         TabControl1.ItemSize = New Size(1, 1)
-        ' The designer hides the Delete buttons, and places the linear one outside its page.
-        btnLinearDelete.Location = New Point(btnDDRDelete.Left, btnLinearAdd.Top)
-        btnLinearDelete.Visible = True
-        btnDDRDelete.Visible = True
-        btnVoiceDelete.Visible = True
     End Sub
 
     Private Sub TreeView1_NodeMouseClick(sender As System.Object, e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseClick
@@ -41,7 +36,7 @@ Public Class FormAddMotor
     ''' </summary>
     Private Sub btnLinearAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnLinearAdd.Click
         Dim Model As String = txtModelName.Text
-        If Not CheckInput(Model, " *|-", PeakForce, ContinuousForce, TextBox11, PeakCurrent, ContinuousCurrent, ForceConstant, BackEMFConstant, PhaseResistance, PhaseInductance, TextBox13) Then Exit Sub
+        If Not CheckInput(Model, " *", PeakForce, ContinuousForce, TextBox11, PeakCurrent, ContinuousCurrent, ForceConstant, BackEMFConstant, PhaseResistance, PhaseInductance, TextBox13) Then Exit Sub
         Dim LIB_TEXT As String
 
         LIB_TEXT = "Motor Type = L" & vbNewLine
@@ -75,16 +70,6 @@ Public Class FormAddMotor
         UpdateLists(LinearFamilies(Model), Model, Model & " " & PeakForce.Text & " " & ContinuousForce.Text)
     End Sub
 
-    Private Sub btnLinearDelete_Click(sender As System.Object, e As System.EventArgs) Handles btnLinearDelete.Click
-        Dim Model As String = txtModelName.Text
-        If Not DeleteSheet(Model) Then Exit Sub
-        If My.Computer.FileSystem.FileExists(CurrentDirectory & "\lib\" & Model & ".txt") Then
-            My.Computer.FileSystem.DeleteFile(CurrentDirectory & "\lib\" & Model & ".txt")
-        End If
-        UpdateList(CurrentDirectory & "\Combolist_EX.txt", Model, Nothing, True)
-        UpdateLists(LinearFamilies(Model), Model, Nothing)
-    End Sub
-
     ''' <summary>
     ''' The standard layout with torques in Nm. No box: Peak Power (computed as for a linear
     ''' motor), the rotor inertia on line 12, which the sizer adds to the moving mass (0 adds
@@ -92,7 +77,7 @@ Public Class FormAddMotor
     ''' </summary>
     Private Sub btnDDRAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnDDRAdd.Click
         Dim Model As String = Txb_DDRModel.Text
-        If Not CheckInput(Model, " *|", TextBox18, TextBox17, TextBox27, TextBox26, TextBox25, TextBox19, TextBox20, TextBox22, TextBox23, TextBox29) Then Exit Sub
+        If Not CheckInput(Model, " *", TextBox18, TextBox17, TextBox27, TextBox26, TextBox25, TextBox19, TextBox20, TextBox22, TextBox23, TextBox29) Then Exit Sub
         Dim LIB_TEXT As String
 
         LIB_TEXT = "Motor Type = R" & vbNewLine
@@ -120,10 +105,6 @@ Public Class FormAddMotor
         UpdateLists(New String() {"DDR"}, Model, Model & " " & TextBox18.Text & " " & TextBox17.Text)
     End Sub
 
-    Private Sub btnDDRDelete_Click(sender As System.Object, e As System.EventArgs) Handles btnDDRDelete.Click
-        If DeleteSheet(Txb_DDRModel.Text) Then UpdateLists(New String() {"DDR"}, Txb_DDRModel.Text, Nothing)
-    End Sub
-
     ''' <summary>
     ''' The voice coil layout, lines 0 to 20. No box: Peak Power (computed as for a linear motor),
     ''' the voice coil inner diameter (16) and height (18), shown by the sizer, and the unread
@@ -131,7 +112,7 @@ Public Class FormAddMotor
     ''' </summary>
     Private Sub btnVoiceAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnVoiceAdd.Click
         Dim Model As String = Txb_VCModel.Text
-        If Not CheckInput(Model, " *|", TextBox35, TextBox34, TextBox44, TextBox43, TextBox42, TextBox36, TextBox37, TextBox39, TextBox40, TextBox46, TextBox33) Then Exit Sub
+        If Not CheckInput(Model, " *", TextBox35, TextBox34, TextBox44, TextBox43, TextBox42, TextBox36, TextBox37, TextBox39, TextBox40, TextBox46, TextBox33) Then Exit Sub
         Dim LIB_TEXT As String
 
         LIB_TEXT = "Motor Type = V" & vbNewLine
@@ -164,10 +145,6 @@ Public Class FormAddMotor
         UpdateLists(New String() {"VOICE"}, Model, Model & " " & TextBox35.Text & " " & TextBox34.Text & " " & TextBox33.Text)
     End Sub
 
-    Private Sub btnVoiceDelete_Click(sender As System.Object, e As System.EventArgs) Handles btnVoiceDelete.Click
-        If DeleteSheet(Txb_VCModel.Text) Then UpdateLists(New String() {"VOICE"}, Txb_VCModel.Text, Nothing)
-    End Sub
-
     ''' <summary>
     ''' A linear motor is listed under ALL, its series (the first three letters) and the series'
     ''' group, as the sizer groups them; a model of another series only under ALL.
@@ -183,17 +160,12 @@ Public Class FormAddMotor
     End Function
 
     ''' <summary>
-    ''' The model must be new and a single word of at least three characters without the
-    ''' characters the list readers split on (BadChars); every box a reader converts must hold a
-    ''' number.
+    ''' The model must not hold the characters the list readers split on (BadChars); every box a
+    ''' reader converts must hold a number.
     ''' </summary>
     Private Function CheckInput(ByVal Model As String, ByVal BadChars As String, ByVal ParamArray Boxes() As TextBox) As Boolean
-        If Model.Length < 3 Or Model.IndexOfAny(BadChars.ToCharArray) >= 0 Then
-            MsgBox("Please input a model name of at least 3 characters, without """ & BadChars & """")
-            Return False
-        End If
-        If My.Computer.FileSystem.FileExists(CurrentDirectory & "\Motors\" & Model & ".txt") Then
-            MsgBox(Model & " is already in the library")
+        If Model.IndexOfAny(BadChars.ToCharArray) >= 0 Then
+            MsgBox("Please input a model name without """ & BadChars & """")
             Return False
         End If
         For Each Box As TextBox In Boxes
@@ -214,35 +186,25 @@ Public Class FormAddMotor
         Return (1 / CDbl(Box.Text)).ToString("0.####")
     End Function
 
-    Private Function DeleteSheet(ByVal Model As String) As Boolean
-        If Not My.Computer.FileSystem.FileExists(CurrentDirectory & "\Motors\" & Model & ".txt") Then
-            MsgBox("ERROR FILENAME!!!")
-            Return False
-        End If
-        My.Computer.FileSystem.DeleteFile(CurrentDirectory & "\Motors\" & Model & ".txt")
-        Return True
-    End Function
-
     ''' <summary>
-    ''' Adds ForceLine to the force list and Model to the model list of each family, or with
-    ''' ForceLine Nothing takes the model's lines out. A model list starts with its count.
+    ''' Adds ForceLine to the force list and Model to the model list of each family, in place of
+    ''' the model's old lines. A model list starts with its count.
     ''' </summary>
     Private Sub UpdateLists(ByVal Families() As String, ByVal Model As String, ByVal ForceLine As String)
         For Each T As String In Families
             UpdateList(CurrentDirectory & "\Forcelist\MotorForceList_" & T & ".txt", Model, ForceLine, False)
-            UpdateList(CurrentDirectory & "\Combolist\Combolist_" & T & ".txt", Model, If(ForceLine Is Nothing, Nothing, Model), True)
+            UpdateList(CurrentDirectory & "\Combolist\Combolist_" & T & ".txt", Model, Model, True)
         Next
-        MsgBox(Model & If(ForceLine Is Nothing, " deleted", " added"))
+        MsgBox(Model & " added")
     End Sub
 
     Private Sub UpdateList(ByVal ListName As String, ByVal Model As String, ByVal Line As String, ByVal Counted As Boolean)
         Dim Lines As New List(Of String)(My.Computer.FileSystem.ReadAllText(ListName).Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries))
         ' A record's first word is its model.
         Lines.RemoveAll(Function(L) L.Split(" "c)(0) = Model)
-        If Line IsNot Nothing Then Lines.Add(Line)
+        Lines.Add(Line)
         If Counted Then Lines(0) = (Lines.Count - 1).ToString
-        ' CR LF after every line, no byte order mark: a Delete leaves the file as it was before
-        ' the Add.
+        ' CR LF after every line, no byte order mark.
         IO.File.WriteAllText(ListName, String.Join(vbCrLf, Lines) & vbCrLf)
     End Sub
 End Class

@@ -1,5 +1,3 @@
-Imports System.IO
-
 Module ImageData
     ''' <summary>
     ''' The image encoded in the given format, as the bytes iTextSharp's Image.GetInstance takes.

@@ -81,8 +81,8 @@ Partial Public Class MotorSizer_Dialog
         ElseIf SFactor_ComboBox.Text.EndsWith("%") Then
             Safety_Factor_var = 1 + Val(SFactor_ComboBox.Text) / 100
         Else
-            ' Any text not in the list, including an empty box, falls back to 1.5, the same as
-            ' "50%". Each listed entry maps to 1 + percent/100, so "30%" gives 1.3.
+            ' Any other text not ending in "%", including an empty box, falls back to 1.5, the same
+            ' as "50%". Every text ending in "%" maps to 1 + percent/100, so "30%" gives 1.3.
             Safety_Factor_var = 1.5
         End If
 

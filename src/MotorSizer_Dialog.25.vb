@@ -402,7 +402,7 @@ Partial Public Class MotorSizer_Dialog
     End Sub
     ''' <summary>
     ''' Loads Motors\&lt;name&gt;.txt under CurrentDirectory, shows its values, copies them into
-    ''' selectedMotorAll (indices 0 to 21 are written, so that array needs at least 22 slots), then
+    ''' selectedMotorAll (indices 0 to 22 are written, so that array needs at least 23 slots), then
     ''' selects the motor in ComboBox2.
     ''' </summary>
     Private Sub ShowSelectedMotorAll(ByVal selectedMotor As String)
@@ -469,6 +469,7 @@ Partial Public Class MotorSizer_Dialog
                 ' Continuous power divided by 100: 250 gives "2.50".
                 selectedMotorAll(16) = (costCalc / 100).ToString("0.00")
                 selectedMotorAll(17) = selectedMotorAll1(16)
+                selectedMotor_bool = True
             Else
                 MsgBox("The Library Selected does not have enough data!!!")
             End If
@@ -553,7 +554,6 @@ Partial Public Class MotorSizer_Dialog
         selectedMotorAll(20) = VBusAll_TextBox.Text
         selectedMotorAll(21) = CoilTempAll_TextBox.Text
         selectedMotorAll(22) = selectedMotor
-        selectedMotor_bool = True
         ' ComboBox2 is rebuilt for the motor type before the search. The first item matching the
         ' name is selected, which raises its SelectedIndexChanged if the index changes. If nothing
         ' matches, the selection is left as rebuilt. The drive is sized for the motor in ComboBox2.

@@ -1,15 +1,11 @@
-Imports System.IO
-Imports GarbeNor.My
-
 ''' <summary>
 ''' The Add Motor window on the data the build copies beside the tests (its paths are the program
-''' folder's): what each Add writes, and that Delete takes it out again. Files are put back after
-''' each test.
+''' folder's): what each Add writes. Files are put back after each test.
 ''' </summary>
 Public Class AddMotorTests
     Private Shared ReadOnly Folder As String = Windows.Forms.Application.StartupPath
 
-    ''' <summary>The files Add and Delete write, by path; Latin-1 keeps every byte.</summary>
+    ''' <summary>The files Add writes, by path; Latin-1 keeps every byte.</summary>
     Private Shared Function DataFiles() As Dictionary(Of String, String)
         Return {"Motors", "lib", "Combolist", "Forcelist"}.SelectMany(Function(d) Directory.GetFiles(Path.Combine(Folder, d))) _
             .Concat(Directory.GetFiles(Folder, "*.txt")).ToDictionary(Function(f) f, Function(f) File.ReadAllText(f, Text.Encoding.GetEncoding(28591)))
@@ -52,7 +48,7 @@ Public Class AddMotorTests
     ''' <summary>
     ''' Through the sizer's Add Motor button and its password, a linear motor is added while the
     ''' ironless family is shown: on closing, the sizer recommends it and loads the values typed;
-    ''' the linear catalogue lists it; Delete leaves the files as before.
+    ''' the linear catalogue lists it.
     ''' </summary>
     <Fact>
     Public Sub LinearMotorAddedFromTheSizerIsRecommendedAndCatalogued()
@@ -92,18 +88,11 @@ Public Class AddMotorTests
                         cat.ComboBox1.SelectedItem = "AUM3SN099"
                         Assert.Equal({"420", "960", "0.7", "0"}, {cat.PeakForce.Text, cat.PeakPower.Text, cat.CoilWeightB.Text, cat.CoilWeightA.Text})
                         cat.Close()
-
-                        Dim add As New FormAddMotor
-                        add.Show()
-                        add.txtModelName.Text = "AUM3SN099"
-                        DismissDialogs(Sub() add.btnLinearDelete.PerformClick())
-                        add.Close()
-                        Assert.Equal(before, DataFiles())
                     End Sub)
     End Sub
 
     <Fact>
-    Public Sub DDRAndVoiceCoilAddThenDelete()
+    Public Sub DDRAndVoiceCoilAdd()
         KeepingData(Sub(before)
                         Dim add As New FormAddMotor
                         add.Show()
@@ -134,19 +123,13 @@ Public Class AddMotorTests
                         sizer.ComboBox1.SelectedItem = "AVM30S20"
                         Assert.Equal({"40", "0", "20"}, {sizer.PeakForce.Text, sizer.CoilWeightB.Text, sizer.CoilLengthA.Text})
                         sizer.Close()
-
-                        DismissDialogs(Sub() add.btnVoiceDelete.PerformClick())
-                        Pick(add, "DDR Motor")
-                        Assert.EndsWith("ADR135-A05 deleted", DismissDialogs(Sub() add.btnDDRDelete.PerformClick()).Single())
                         add.Close()
-                        Assert.Equal(before, DataFiles())
                     End Sub)
     End Sub
 
     ''' <summary>
-    ''' Add refuses a name the lists cannot hold (a space splits a record, the linear catalogue's
-    ''' list splits on "-"), a model already in the library, and a number box left blank; Delete
-    ''' refuses a model that is not there. Nothing is written.
+    ''' Add refuses a name the lists cannot hold (a space splits a record) and a number box left
+    ''' blank. Nothing is written.
     ''' </summary>
     <Fact>
     Public Sub AddRefusesBadNamesAndNumbers()
@@ -156,16 +139,12 @@ Public Class AddMotorTests
                         Fill(add, "PeakForce 420", "ContinuousForce 105", "TextBox11 60", "PeakCurrent 12", "ContinuousCurrent 3", "ForceConstant 35",
                              "BackEMFConstant 28.58", "PhaseResistance 4", "PhaseInductance 1.3", "TextBox13 0.8")
                         Dim messages As New List(Of String)
-                        For Each name In {"AUM3 SN099", "AUM3-SN099", "AUM3SN060"}
-                            add.txtModelName.Text = name
-                            messages.AddRange(DismissDialogs(Sub() add.btnLinearAdd.PerformClick()))
-                        Next
+                        add.txtModelName.Text = "AUM3 SN099"
+                        messages.AddRange(DismissDialogs(Sub() add.btnLinearAdd.PerformClick()))
                         Fill(add, "txtModelName AUM3SN099", "PhaseInductance")
                         messages.AddRange(DismissDialogs(Sub() add.btnLinearAdd.PerformClick()))
-                        messages.AddRange(DismissDialogs(Sub() add.btnLinearDelete.PerformClick()))
                         add.Close()
-                        Dim refusal = "Please input a model name of at least 3 characters, without "" *|-"""
-                        Assert.Equal({refusal, refusal, "AUM3SN060 is already in the library", "Please input a number", "ERROR FILENAME!!!"},
+                        Assert.Equal({"Please input a model name without "" *""", "Please input a number"},
                                      messages.Select(Function(m) m.Split({": "}, 2, StringSplitOptions.None)(1)))
                         Assert.Equal(before, DataFiles())
                     End Sub)

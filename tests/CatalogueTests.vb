@@ -1,6 +1,3 @@
-Imports System.IO
-Imports GarbeNor.My
-
 ''' <summary>
 ''' The jobs of the linear and rotary catalogues, on the default windows MainMenu opens and on the
 ''' data the build copies beside the tests. Files a job writes are put back afterwards.
@@ -80,6 +77,7 @@ Public Class CatalogueTests
     Public Sub LinearAddThenDelete()
         RestoringData(Sub()
                           Dim added = Sheet("ACM4-S2-Y46", "lib/ACM2SN100.txt", "Peak Force = 600", "Peak Force = 900")
+                          Dim list = File.ReadAllText(Path.Combine(Folder, "Combolist_EX.txt"))
                           Dim cat = MyProject.Forms.Catalogue
                           cat.Show()
                           cat.OpenFileDialog1.FileName = added
@@ -97,7 +95,7 @@ Public Class CatalogueTests
                           Assert.Equal("ACM4-S2-Y46 library has been deleted!!", messages.Last().Split({": "}, 2, StringSplitOptions.None)(1))
                           cat.Cancel_Button.PerformClick()
                           Assert.False(File.Exists(Path.Combine(Folder, "lib", "ACM4-S2-Y46.txt")))
-                          Assert.Equal(File.ReadAllText(Path.Combine(Folder, "Combolist", "Combolist_ALL.txt")), File.ReadAllText(Path.Combine(Folder, "Combolist_EX.txt")))
+                          Assert.Equal(list, File.ReadAllText(Path.Combine(Folder, "Combolist_EX.txt")))
                       End Sub)
     End Sub
 

@@ -1,5 +1,3 @@
-Imports GarbeNor.My
-
 Public Class MainMenuTests
     <Fact>
     Public Sub EachButtonOpensItsWindow()

@@ -1,9 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports System.Text.RegularExpressions
-Imports GarbeNor
-Imports iTextSharp.text.pdf
-
 ''' <summary>
 ''' The sizer's files and reports, from its toolbar: Save As and Open (.akb), PDF, screenshot and
 ''' the language switch. File dialogs are answered by clicking their Save button in a temp folder.

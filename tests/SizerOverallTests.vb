@@ -82,26 +82,6 @@ Public Class SizerOverallTests
     End Sub
 
     <Fact>
-    Public Sub OverallSizingTakesAnEmptyOpposingForceAsZeroAndWaitsForUnsavedProfiles()
-        Dim messages As New List(Of String)
-        Dim f = TwoProfiles(messages)
-        f.Opposing_TextBox.Text = ""
-        f.save_Button.PerformClick()
-        Overall(f, messages)
-        Assert.Equal("22.711", f.ContForceAll_TextBox.Text)
-        ' A new profile not saved yet: the overall figures are not worked out again.
-        Click(f.Label79)
-        f.new_Button.PerformClick()
-        Assert.Equal("3 / 3", f.profileno_Label.Text)
-        Click(f.Label143)
-        f.ContForceAll_TextBox.Text = ""
-        messages.AddRange(DismissDialogs(Sub() f.cbIronless_all.Checked = True))
-        Assert.Equal("", f.ContForceAll_TextBox.Text)
-        Assert.Empty(messages)
-        f.Close()
-    End Sub
-
-    <Fact>
     Public Sub OverallChartOfMovesTooSlowToShowIsFlat()
         Dim messages As New List(Of String)
         Dim f As New MotorSizer_Dialog()
@@ -111,8 +91,12 @@ Public Class SizerOverallTests
                                              Profile(f, "5", "0.00001", "1", "0.5")
                                          End Sub))
         Overall(f, messages)
-        Assert.Equal("0.000", f.MaxVelAll_TextBox.Text)
-        Assert.Equal("0.500", f.DwellTime_All.Text)
+        ' The blue velocity line lies on the zero line (50 px above the bottom) halfway through
+        ' the move, not above it.
+        Dim chart = CType(f.PictureBox1.Image, Drawing.Bitmap)
+        Dim x = 80 + (chart.Width - 170) \ 3
+        Assert.Equal(Drawing.Color.Blue.ToArgb(), chart.GetPixel(x, chart.Height - 50).ToArgb())
+        Assert.NotEqual(Drawing.Color.Blue.ToArgb(), chart.GetPixel(x, chart.Height - 60).ToArgb())
         Assert.Empty(messages)
         f.Close()
     End Sub

@@ -1,5 +1,3 @@
-Imports GarbeNor.My
-
 ''' <summary>
 ''' The sizer's tool windows: the S-curve tool, the moment-of-inertia tool and the revision history.
 ''' </summary>
