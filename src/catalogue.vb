@@ -373,12 +373,8 @@ Public Class Catalogue
 
         LIST_TEXT = LIST_TEXT & vbNewLine
 
-        ' DX writes Combolist.txt; any other type writes Combolist_EX.txt.
-        If Motor_Type_ComboBox.Text = "DX" Then
-            ComboListName = CurrentDirectory & "/Combolist.txt"
-        Else
-            ComboListName = CurrentDirectory & "/Combolist_EX.txt"
-        End If
+        ' Combolist_EX.txt is the list the window opens with and the one DX reads.
+        ComboListName = CurrentDirectory & "/Combolist_EX.txt"
 
         My.Computer.FileSystem.WriteAllText(ComboListName, LIST_TEXT, False)
     End Sub
@@ -398,13 +394,8 @@ Public Class Catalogue
         Dim MotorForceListNae As String
 
         LIST_TEXT = ""
-        If Motor_Type_ComboBox.Text = "DX" Then
-            ComboListName = CurrentDirectory & "/Combolist.txt"
-            MotorForceListNae = CurrentDirectory & "\MotorForceList.txt"
-        Else
-            ComboListName = CurrentDirectory & "/Combolist_EX.txt"
-            MotorForceListNae = CurrentDirectory & "\MotorForceList_EX.txt"
-        End If
+        ComboListName = CurrentDirectory & "/Combolist_EX.txt"
+        MotorForceListNae = CurrentDirectory & "\MotorForceList_EX.txt"
 
         MotorName = CurrentDirectory & "/lib/"
 

@@ -164,4 +164,24 @@ Public Class CatalogueTests
                           Assert.Equal("1" & vbCrLf & "ADR220-B20" & vbCrLf, File.ReadAllText(Path.Combine(Folder, "RMotorList.txt")))
                       End Sub)
     End Sub
+
+    ''' <summary>With type DX picked, OK saves the lists DX reads: reopened, the added motor is listed, the deleted not.</summary>
+    <Fact>
+    Public Sub LinearDXKeepsAddAndDelete()
+        RestoringData(Sub()
+                          Dim cat = MyProject.Forms.Catalogue
+                          cat.Show()
+                          cat.Motor_Type_ComboBox.SelectedItem = "DX"
+                          cat.OpenFileDialog1.FileName = Sheet("AXM1SN010", "lib/AJM1SN040.txt", "Peak Force = 150", "Peak Force = 160")
+                          DismissDialogs(Sub() cat.AddButton.PerformClick(), "Open")
+                          cat.ComboBox1.SelectedItem = "AQM2SN070"
+                          DismissDialogs(Sub() cat.Delete_Button.PerformClick(), "Yes")
+                          cat.OK_Button.PerformClick()
+                          Assert.Contains("AXM1SN010 160 50" & vbCrLf, File.ReadAllText(Path.Combine(Folder, "MotorForceList_EX.txt")))
+                          cat = MyProject.Forms.Catalogue
+                          cat.Show()
+                          cat.Motor_Type_ComboBox.SelectedItem = "DX"
+                          Assert.Equal({"ACM2SN100", "AHM2SN050", "AJM1SN040", "AKM3SN150", "AUM3SN060", "AWM2SN080", "AXM1SN010"}, cat.ComboBox1.Items.Cast(Of String)())
+                      End Sub)
+    End Sub
 End Class
