@@ -570,6 +570,8 @@ Public Class Rotary_Catalog
 
         End If
 
+        ' Under Mono, setting the index the loop left after an insert would keep the old text shown.
+        ComboBox1.SelectedIndex = -1
         ComboBox1.SelectedIndex = earlyindex
 
     End Sub

@@ -477,9 +477,9 @@ Public Class Catalogue
                         addn = check
                         check = numitems
                     ElseIf StrComp(checkpp, addpp) = 0 Then
-                        ' On a duplicate nothing is added and addn stays 0, so the first entry
-                        ' ends up selected.
+                        ' On a duplicate nothing is added and the matching entry is selected.
                         found = 1
+                        addn = check
                         check = numitems
                     End If
                 End If
@@ -493,6 +493,8 @@ Public Class Catalogue
             numitems = numitems + 1
             addn = numitems - 1
         End If
+        ' Under Mono, setting the index the loop left after an insert would keep the old text shown.
+        ComboBox1.SelectedIndex = -1
         ComboBox1.SelectedIndex = addn
     End Sub
 

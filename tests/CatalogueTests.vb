@@ -184,4 +184,24 @@ Public Class CatalogueTests
                           Assert.Equal({"ACM2SN100", "AHM2SN050", "AJM1SN040", "AKM3SN150", "AUM3SN060", "AWM2SN080", "AXM1SN010"}, cat.ComboBox1.Items.Cast(Of String)())
                       End Sub)
     End Sub
+
+    ''' <summary>After Add, the new or re-added motor is the one selected and shown, in both catalogues.</summary>
+    <Fact>
+    Public Sub AddShowsTheAddedMotorSelected()
+        RestoringData(Sub()
+                          Dim cat = MyProject.Forms.Catalogue
+                          cat.Show()
+                          cat.OpenFileDialog1.FileName = Sheet("ACM4-S2-Y46", "lib/ACM2SN100.txt", "Peak Force = 600", "Peak Force = 900")
+                          DismissDialogs(Sub() cat.AddButton.PerformClick(), "Open")
+                          Assert.Equal("ACM4-S2-Y46", cat.ComboBox1.Text)
+                          cat.OpenFileDialog1.FileName = Sheet("AUM3SN060", "lib/AUM3SN060.txt", "Peak Force", "Peak Force")
+                          DismissDialogs(Sub() cat.AddButton.PerformClick(), "Open")
+                          Assert.Equal("AUM3SN060", cat.ComboBox1.Text)
+                          Dim rot = MyProject.Forms.Rotary_Catalog
+                          rot.Show()
+                          rot.OpenFileDialog1.FileName = Sheet("ADR175-A10", "Moters/ADR220-B20.txt", "Peak Torque = 60", "Peak Torque = 30")
+                          DismissDialogs(Sub() rot.AddButton.PerformClick(), "Open")
+                          Assert.Equal("ADR175-A10", rot.ComboBox1.Text)
+                      End Sub)
+    End Sub
 End Class
