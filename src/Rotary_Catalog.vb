@@ -595,7 +595,9 @@ Public Class Rotary_Catalog
                 filename = CurrentDirectory + "\Moters\" + filename + ".txt"
                 ' The entry is removed and the list saved before the file is checked, so the list
                 ' changes even when no file exists.
+                ComboBoxEnable = 0
                 ComboBox1.Items.RemoveAt(Library_index)
+                ComboBoxEnable = 1
                 Save_Combolist()
 
                 If System.IO.File.Exists(filename) = True Then

@@ -515,7 +515,9 @@ Public Class Catalogue
                 selectname = CurrentDirectory & "\lib\" & selectname & ".txt"
                 ' The entry is removed and the list saved before the file is deleted. The entry is
                 ' gone even when no file exists, in which case no message is shown.
+                ComboBoxEnable = 0
                 ComboBox1.Items.RemoveAt(index)
+                ComboBoxEnable = 1
                 Save_Combolist()
                 If System.IO.File.Exists(selectname) Then
                     System.IO.File.Delete(selectname)

@@ -204,4 +204,22 @@ Public Class CatalogueTests
                           Assert.Equal("ADR175-A10", rot.ComboBox1.Text)
                       End Sub)
     End Sub
+
+    ''' <summary>A confirmed Delete tells only that the motor has been deleted, in both catalogues.</summary>
+    <Fact>
+    Public Sub DeleteShowsNoFileError()
+        RestoringData(Sub()
+                          Dim cat = MyProject.Forms.Catalogue
+                          cat.Show()
+                          cat.ComboBox1.SelectedItem = "AQM2SN070"
+                          Dim messages = DismissDialogs(Sub() cat.Delete_Button.PerformClick(), "Yes")
+                          Assert.EndsWith("AQM2SN070 library has been deleted!!", messages.Last())
+                          Dim rot = MyProject.Forms.Rotary_Catalog
+                          rot.Show()
+                          rot.ComboBox1.SelectedItem = "ADR220-B20"
+                          messages.AddRange(DismissDialogs(Sub() rot.Delete_Button.PerformClick(), "Yes"))
+                          Assert.EndsWith("ADR220-B20 library has been deleted!!", messages.Last())
+                          Assert.DoesNotContain(messages, Function(m) m.EndsWith("ERROR ComboboxFILENAME!!!"))
+                      End Sub)
+    End Sub
 End Class
