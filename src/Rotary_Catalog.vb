@@ -524,14 +524,6 @@ Public Class Rotary_Catalog
         Dim match As Integer = 0
         Dim combo_str As String
         Dim k As Integer
-        Dim NewFileName As String
-
-        NewFileName = filename
-
-        If NewFileName.Length < 10 Then
-            NewFileName = NewFileName.Insert(7, "0")
-
-        End If
 
         size = ComboBox1.Items.Count
         k = size

@@ -222,4 +222,17 @@ Public Class CatalogueTests
                           Assert.DoesNotContain(messages, Function(m) m.EndsWith("ERROR ComboboxFILENAME!!!"))
                       End Sub)
     End Sub
+
+    ''' <summary>The rotary catalogue adds a sheet whose name is shorter than seven characters.</summary>
+    <Fact>
+    Public Sub RotaryAddsAShortName()
+        RestoringData(Sub()
+                          Dim cat = MyProject.Forms.Rotary_Catalog
+                          cat.Show()
+                          cat.OpenFileDialog1.FileName = Sheet("DDR90", "Moters/ADR220-B20.txt", "Peak Torque = 60", "Peak Torque = 90")
+                          DismissDialogs(Sub() cat.AddButton.PerformClick(), "Open")
+                          Assert.Equal({"ADR220-B20", "DDR90"}, cat.ComboBox1.Items.Cast(Of String)())
+                          Assert.True(File.Exists(Path.Combine(Folder, "Moters", "DDR90.txt")))
+                      End Sub)
+    End Sub
 End Class
