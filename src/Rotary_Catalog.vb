@@ -524,14 +524,6 @@ Public Class Rotary_Catalog
         Dim match As Integer = 0
         Dim combo_str As String
         Dim k As Integer
-        Dim NewFileName As String
-
-        NewFileName = filename
-
-        If NewFileName.Length < 10 Then
-            NewFileName = NewFileName.Insert(7, "0")
-
-        End If
 
         size = ComboBox1.Items.Count
         k = size
@@ -570,6 +562,8 @@ Public Class Rotary_Catalog
 
         End If
 
+        ' Under Mono, setting the index the loop left after an insert would keep the old text shown.
+        ComboBox1.SelectedIndex = -1
         ComboBox1.SelectedIndex = earlyindex
 
     End Sub
@@ -593,7 +587,9 @@ Public Class Rotary_Catalog
                 filename = CurrentDirectory + "\Moters\" + filename + ".txt"
                 ' The entry is removed and the list saved before the file is checked, so the list
                 ' changes even when no file exists.
+                ComboBoxEnable = 0
                 ComboBox1.Items.RemoveAt(Library_index)
+                ComboBoxEnable = 1
                 Save_Combolist()
 
                 If System.IO.File.Exists(filename) = True Then

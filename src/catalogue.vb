@@ -373,12 +373,8 @@ Public Class Catalogue
 
         LIST_TEXT = LIST_TEXT & vbNewLine
 
-        ' DX writes Combolist.txt; any other type writes Combolist_EX.txt.
-        If Motor_Type_ComboBox.Text = "DX" Then
-            ComboListName = CurrentDirectory & "/Combolist.txt"
-        Else
-            ComboListName = CurrentDirectory & "/Combolist_EX.txt"
-        End If
+        ' Combolist_EX.txt is the list the window opens with and the one DX reads.
+        ComboListName = CurrentDirectory & "/Combolist_EX.txt"
 
         My.Computer.FileSystem.WriteAllText(ComboListName, LIST_TEXT, False)
     End Sub
@@ -398,13 +394,8 @@ Public Class Catalogue
         Dim MotorForceListNae As String
 
         LIST_TEXT = ""
-        If Motor_Type_ComboBox.Text = "DX" Then
-            ComboListName = CurrentDirectory & "/Combolist.txt"
-            MotorForceListNae = CurrentDirectory & "\MotorForceList.txt"
-        Else
-            ComboListName = CurrentDirectory & "/Combolist_EX.txt"
-            MotorForceListNae = CurrentDirectory & "\MotorForceList_EX.txt"
-        End If
+        ComboListName = CurrentDirectory & "/Combolist_EX.txt"
+        MotorForceListNae = CurrentDirectory & "\MotorForceList_EX.txt"
 
         MotorName = CurrentDirectory & "/lib/"
 
@@ -486,9 +477,9 @@ Public Class Catalogue
                         addn = check
                         check = numitems
                     ElseIf StrComp(checkpp, addpp) = 0 Then
-                        ' On a duplicate nothing is added and addn stays 0, so the first entry
-                        ' ends up selected.
+                        ' On a duplicate nothing is added and the matching entry is selected.
                         found = 1
+                        addn = check
                         check = numitems
                     End If
                 End If
@@ -502,6 +493,8 @@ Public Class Catalogue
             numitems = numitems + 1
             addn = numitems - 1
         End If
+        ' Under Mono, setting the index the loop left after an insert would keep the old text shown.
+        ComboBox1.SelectedIndex = -1
         ComboBox1.SelectedIndex = addn
     End Sub
 
@@ -522,7 +515,9 @@ Public Class Catalogue
                 selectname = CurrentDirectory & "\lib\" & selectname & ".txt"
                 ' The entry is removed and the list saved before the file is deleted. The entry is
                 ' gone even when no file exists, in which case no message is shown.
+                ComboBoxEnable = 0
                 ComboBox1.Items.RemoveAt(index)
+                ComboBoxEnable = 1
                 Save_Combolist()
                 If System.IO.File.Exists(selectname) Then
                     System.IO.File.Delete(selectname)

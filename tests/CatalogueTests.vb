@@ -162,4 +162,75 @@ Public Class CatalogueTests
                           Assert.Equal("1" & vbCrLf & "ADR220-B20" & vbCrLf, File.ReadAllText(Path.Combine(Folder, "RMotorList.txt")))
                       End Sub)
     End Sub
+
+    ''' <summary>With type DX picked, OK saves the lists DX reads: reopened, the added motor is listed, the deleted not.</summary>
+    <Fact>
+    Public Sub LinearDXKeepsAddAndDelete()
+        RestoringData(Sub()
+                          Dim cat = MyProject.Forms.Catalogue
+                          cat.Show()
+                          cat.Motor_Type_ComboBox.SelectedItem = "DX"
+                          cat.OpenFileDialog1.FileName = Sheet("AXM1SN010", "lib/AJM1SN040.txt", "Peak Force = 150", "Peak Force = 160")
+                          DismissDialogs(Sub() cat.AddButton.PerformClick(), "Open")
+                          cat.ComboBox1.SelectedItem = "AQM2SN070"
+                          DismissDialogs(Sub() cat.Delete_Button.PerformClick(), "Yes")
+                          cat.OK_Button.PerformClick()
+                          Assert.Contains("AXM1SN010 160 50" & vbCrLf, File.ReadAllText(Path.Combine(Folder, "MotorForceList_EX.txt")))
+                          cat = MyProject.Forms.Catalogue
+                          cat.Show()
+                          cat.Motor_Type_ComboBox.SelectedItem = "DX"
+                          Assert.Equal({"ACM2SN100", "AHM2SN050", "AJM1SN040", "AKM3SN150", "AUM3SN060", "AWM2SN080", "AXM1SN010"}, cat.ComboBox1.Items.Cast(Of String)())
+                      End Sub)
+    End Sub
+
+    ''' <summary>After Add, the new or re-added motor is the one selected and shown, in both catalogues.</summary>
+    <Fact>
+    Public Sub AddShowsTheAddedMotorSelected()
+        RestoringData(Sub()
+                          Dim cat = MyProject.Forms.Catalogue
+                          cat.Show()
+                          cat.OpenFileDialog1.FileName = Sheet("ACM4-S2-Y46", "lib/ACM2SN100.txt", "Peak Force = 600", "Peak Force = 900")
+                          DismissDialogs(Sub() cat.AddButton.PerformClick(), "Open")
+                          Assert.Equal("ACM4-S2-Y46", cat.ComboBox1.Text)
+                          cat.OpenFileDialog1.FileName = Sheet("AUM3SN060", "lib/AUM3SN060.txt", "Peak Force", "Peak Force")
+                          DismissDialogs(Sub() cat.AddButton.PerformClick(), "Open")
+                          Assert.Equal("AUM3SN060", cat.ComboBox1.Text)
+                          Dim rot = MyProject.Forms.Rotary_Catalog
+                          rot.Show()
+                          rot.OpenFileDialog1.FileName = Sheet("ADR175-A10", "Moters/ADR220-B20.txt", "Peak Torque = 60", "Peak Torque = 30")
+                          DismissDialogs(Sub() rot.AddButton.PerformClick(), "Open")
+                          Assert.Equal("ADR175-A10", rot.ComboBox1.Text)
+                      End Sub)
+    End Sub
+
+    ''' <summary>A confirmed Delete tells only that the motor has been deleted, in both catalogues.</summary>
+    <Fact>
+    Public Sub DeleteShowsNoFileError()
+        RestoringData(Sub()
+                          Dim cat = MyProject.Forms.Catalogue
+                          cat.Show()
+                          cat.ComboBox1.SelectedItem = "AQM2SN070"
+                          Dim messages = DismissDialogs(Sub() cat.Delete_Button.PerformClick(), "Yes")
+                          Assert.EndsWith("AQM2SN070 library has been deleted!!", messages.Last())
+                          Dim rot = MyProject.Forms.Rotary_Catalog
+                          rot.Show()
+                          rot.ComboBox1.SelectedItem = "ADR220-B20"
+                          messages.AddRange(DismissDialogs(Sub() rot.Delete_Button.PerformClick(), "Yes"))
+                          Assert.EndsWith("ADR220-B20 library has been deleted!!", messages.Last())
+                          Assert.DoesNotContain(messages, Function(m) m.EndsWith("ERROR ComboboxFILENAME!!!"))
+                      End Sub)
+    End Sub
+
+    ''' <summary>The rotary catalogue adds a sheet whose name is shorter than seven characters.</summary>
+    <Fact>
+    Public Sub RotaryAddsAShortName()
+        RestoringData(Sub()
+                          Dim cat = MyProject.Forms.Rotary_Catalog
+                          cat.Show()
+                          cat.OpenFileDialog1.FileName = Sheet("DDR90", "Moters/ADR220-B20.txt", "Peak Torque = 60", "Peak Torque = 90")
+                          DismissDialogs(Sub() cat.AddButton.PerformClick(), "Open")
+                          Assert.Equal({"ADR220-B20", "DDR90"}, cat.ComboBox1.Items.Cast(Of String)())
+                          Assert.True(File.Exists(Path.Combine(Folder, "Moters", "DDR90.txt")))
+                      End Sub)
+    End Sub
 End Class
