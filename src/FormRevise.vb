@@ -40,6 +40,10 @@ Public Class FormRevise
         Me.DataGridView1.Rows(5).Cells(1).Value = "developer@company.example"
         Me.DataGridView1.Rows(5).Cells(2).Value = "2019/08/02"
         Me.DataGridView1.Rows(5).Cells(4).Value = "Update AXD400-155 Motor Data ！"
+
+        ' EditOnEnter may already be editing cell (0,0), begun by Rows.Add before the values were
+        ' set: show the cell's value in its editing box, or leaving the cell writes "" back.
+        Me.DataGridView1.RefreshEdit()
     End Sub
 
 End Class

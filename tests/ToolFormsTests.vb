@@ -196,4 +196,18 @@ Public Class ToolFormsTests
         revise.Close()
         sizer.Close()
     End Sub
+
+    <Fact>
+    Public Sub RevisionHistoryKeepsItsFirstVersionWhenTheUserMovesOn()
+        Dim sizer = MyProject.Forms.MotorSizer_Dialog
+        sizer.Show()
+        sizer.btnRevise.PerformClick()
+        Dim revise = Application.OpenForms.OfType(Of FormRevise)().Single()
+        ' The grid edits on enter: its first cell opens in edit mode, and leaving it commits the editing box.
+        Assert.Equal("V2.11", revise.DataGridView1.EditingControl.Text)
+        revise.DataGridView1.CurrentCell = revise.DataGridView1.Rows(1).Cells(0)
+        Assert.Equal("V2.11", revise.DataGridView1.Rows(0).Cells(0).Value)
+        revise.Close()
+        sizer.Close()
+    End Sub
 End Class
