@@ -4,7 +4,7 @@ Public Class FrmMomentOfInertia
     ''' </summary>
     Private PI As Double = 3.1415926
     ''' <summary>
-    ''' This holds the block's inputs after the 0.01 scaling, plus the derived volume, mass and J
+    ''' This holds the block's inputs in metres (mm x 0.001), plus the derived volume, mass and J
     ''' for the next Add.
     ''' </summary>
     Private Structure SquareStruct
@@ -18,8 +18,8 @@ Public Class FrmMomentOfInertia
         Public j As Double
     End Structure
     ''' <summary>
-    ''' This holds the tube's outer diameter, inner diameter and length after the 0.01 scaling, plus
-    ''' the derived values for the next Add.
+    ''' This holds the tube's outer diameter, inner diameter and length in metres (mm x 0.001),
+    ''' plus the derived values for the next Add.
     ''' </summary>
     Private Structure PerpendicularStruct
         Public ExDiameter As Double
@@ -186,10 +186,10 @@ Public Class FrmMomentOfInertia
                 density = 2700.0
             End If
 
-            ' Both sizes are scaled by 0.01. With d=10 and h=2 you get 0.1 and 0.02. Mass is
-            ' 3.1415926*0.05^2*0.02*7800, about 1.2252, and J = m*r^2/2, about 0.0015315.
-            d = Convert.ToDouble(d_Diameter_nm.Text) * 0.01
-            h = Convert.ToDouble(h_Thickness_nm.Text) * 0.01
+            ' Both sizes are mm, scaled by 0.001. With d=100 and h=20 you get 0.1 and 0.02. Mass
+            ' is 3.1415926*0.05^2*0.02*7800, about 1.2252, and J = m*r^2/2, about 0.0015315.
+            d = Convert.ToDouble(d_Diameter_nm.Text) * 0.001
+            h = Convert.ToDouble(h_Thickness_nm.Text) * 0.001
 
 
             sectionArea = PI * (d / 2) * (d / 2) * h
@@ -221,8 +221,8 @@ Public Class FrmMomentOfInertia
                 density = 2700.0
             End If
 
-            d = Convert.ToDouble(d_Diameter_nm.Text) * 0.01
-            h = Convert.ToDouble(h_Thickness_nm.Text) * 0.01
+            d = Convert.ToDouble(d_Diameter_nm.Text) * 0.001
+            h = Convert.ToDouble(h_Thickness_nm.Text) * 0.001
 
 
             sectionArea = PI * (d / 2) * (d / 2) * h
@@ -254,8 +254,8 @@ Public Class FrmMomentOfInertia
                 density = 2700.0
             End If
 
-            d = Convert.ToDouble(d_Diameter_nm.Text) * 0.01
-            h = Convert.ToDouble(h_Thickness_nm.Text) * 0.01
+            d = Convert.ToDouble(d_Diameter_nm.Text) * 0.001
+            h = Convert.ToDouble(h_Thickness_nm.Text) * 0.001
 
 
             sectionArea = PI * (d / 2) * (d / 2) * h
@@ -373,9 +373,9 @@ Public Class FrmMomentOfInertia
         Try
             ' The text is multiplied by a Double through implicit conversion. Text that is not a
             ' number throws, and the empty Catch then leaves the struct with its last good values.
-            m_Perpendicular.ExDiameter = txtExDiameter.Text.Trim() * 0.01
-            m_Perpendicular.InDiameter = txtInDiameter.Text.Trim() * 0.01
-            m_Perpendicular.Length = txtLength.Text.Trim() * 0.01
+            m_Perpendicular.ExDiameter = txtExDiameter.Text.Trim() * 0.001
+            m_Perpendicular.InDiameter = txtInDiameter.Text.Trim() * 0.001
+            m_Perpendicular.Length = txtLength.Text.Trim() * 0.001
 
             ' Density is read only when one of these boxes changes. Toggling the material
             ' afterwards leaves the stored mass as it was.
@@ -386,8 +386,8 @@ Public Class FrmMomentOfInertia
             End If
 
 
-            ' This is the tube volume L*pi*(d0^2-d1^2)/4. With 10, 5 and 20 it becomes 0.1, 0.05
-            ' and 0.2, so the volume is about 0.0011781, the steel mass about 9.189, and J =
+            ' This is the tube volume L*pi*(d0^2-d1^2)/4. With 100, 50 and 200 mm it becomes 0.1,
+            ' 0.05 and 0.2, so the volume is about 0.0011781, the steel mass about 9.189, and J =
             ' m*L^2/12 about 0.03063.
             m_Perpendicular.Volume = m_Perpendicular.Length * Math.PI * (m_Perpendicular.ExDiameter * m_Perpendicular.ExDiameter - m_Perpendicular.InDiameter * m_Perpendicular.InDiameter) / 4
             m_Perpendicular.Mass = m_Perpendicular.Density * m_Perpendicular.Volume
@@ -405,9 +405,9 @@ Public Class FrmMomentOfInertia
 
 
         Try
-            m_square.X = txtxLength.Text.Trim() * 0.01
-            m_square.Y = txtyWidth.Text.Trim() * 0.01
-            m_square.Z = txtzHeight.Text.Trim() * 0.01
+            m_square.X = txtxLength.Text.Trim() * 0.001
+            m_square.Y = txtyWidth.Text.Trim() * 0.001
+            m_square.Z = txtzHeight.Text.Trim() * 0.001
 
             If rdbSteel.Checked = True Then
                 m_square.Density = 7800.0

@@ -123,32 +123,32 @@ Public Class ToolFormsTests
     Public Sub InertiaOfEachPartKind()
         Dim form As New FrmMomentOfInertia()
         form.Show()
-        ' Sizes are taken × 0.01. Steel disc d 10, h 2: m = π·0.05²·0.02·7800, J = m·0.05²/2.
-        EnterPart(form, 0, "10", "2")
+        ' Sizes are in mm. Steel disc d 100, h 20: m = π·0.05²·0.02·7800, J = m·0.05²/2.
+        EnterPart(form, 0, "100", "20")
         Assert.Equal("1.22522", form.lblm1.Text)
         Assert.Equal("0.00153", form.lblJ1.Text)
-        ' Steel tube d0 10, d1 5, L 20: m = 7800·0.2·π·(0.1² − 0.05²)/4, J = m·0.2²/12.
-        EnterPart(form, 2, "10", "5", "20")
+        ' Steel tube d0 100, d1 50, L 200: m = 7800·0.2·π·(0.1² − 0.05²)/4, J = m·0.2²/12.
+        EnterPart(form, 2, "100", "50", "200")
         Assert.Equal(9.189158, CDbl(form.lblm1.Text), 5)
         Assert.Equal(0.0306305, CDbl(form.lblJ1.Text), 7)
-        ' Aluminium block x 10, y 5, z 2: m = 0.1·0.05·0.02·2700, J = m·0.1²/12.
+        ' Aluminium block x 100, y 50, z 20: m = 0.1·0.05·0.02·2700, J = m·0.1²/12.
         form.rdbAlu.Checked = True
-        EnterPart(form, 1, "10", "5", "2")
+        EnterPart(form, 1, "100", "50", "20")
         Assert.Equal(0.27, CDbl(form.lblm1.Text), 6)
         Assert.Equal(0.000225, CDbl(form.lblJ1.Text), 8)
         form.Close()
     End Sub
 
-    ' Opens the tool from the sizer's button, adds the steel disc d 10, h 2 and, if asked, the steel
-    ' block 10 × 5 × 2, and sends the totals back with OK.
+    ' Opens the tool from the sizer's button, adds the steel disc d 100, h 20 and, if asked, the steel
+    ' block 100 × 50 × 20 (mm), and sends the totals back with OK.
     Private Function InertiaFromSizer(ByVal sizer As MotorSizer_Dialog, ByVal withBlock As Boolean) As List(Of String)
         Return DismissDialogs(Sub()
                                   sizer.btnRotaryInertia.PerformClick()
                                   Dim tool = MyProject.Forms.FrmMomentOfInertia
-                                  EnterPart(tool, 0, "10", "2")
+                                  EnterPart(tool, 0, "100", "20")
                                   tool.btnAdd.PerformClick()
                                   If withBlock Then
-                                      EnterPart(tool, 1, "10", "5", "2")
+                                      EnterPart(tool, 1, "100", "50", "20")
                                       tool.btnAdd.PerformClick()
                                       ' Disc 1.225221 kg, 0.00153153 kg·m²; block 0.78 kg, 0.00065 kg·m².
                                       Assert.Equal(2.005221, CDbl(tool.lblMassSum.Text), 6)
@@ -209,5 +209,23 @@ Public Class ToolFormsTests
         Assert.Equal("V2.11", revise.DataGridView1.Rows(0).Cells(0).Value)
         revise.Close()
         sizer.Close()
+    End Sub
+
+    <Fact>
+    Public Sub InertiaToolTakesSizesInMillimetres()
+        Dim sizer = MyProject.Forms.MotorSizer_Dialog
+        sizer.Show()
+        Dim messages = DismissDialogs(Sub()
+                                          sizer.btnRotaryInertia.PerformClick()
+                                          Dim tool = MyProject.Forms.FrmMomentOfInertia
+                                          ' Steel disc d 20 mm, h 3 mm: m = π·0.01²·0.003·7800 = 0.00735 kg.
+                                          EnterPart(tool, 0, "20", "3")
+                                          tool.btnAdd.PerformClick()
+                                          tool.btnOk.PerformClick()
+                                      End Sub)
+        ' OK writes the tool's mass total into the sizer's Moving Mass.
+        Assert.Equal(0.00735, CDbl(sizer.Mass_TextBox.Text), 5)
+        sizer.Close()
+        Assert.Empty(messages)
     End Sub
 End Class
