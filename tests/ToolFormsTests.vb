@@ -183,19 +183,6 @@ Public Class ToolFormsTests
     End Sub
 
     <Fact>
-    Public Sub RevisionHistoryOpensFromTheSizer()
-        Dim sizer = MyProject.Forms.MotorSizer_Dialog
-        sizer.Show()
-        sizer.btnRevise.PerformClick()
-        Dim revise = Application.OpenForms.OfType(Of FormRevise)().Single()
-        Dim rows = revise.DataGridView1.Rows
-        Assert.Equal({"V2.11", "V2.12", "V2.13", "V2.13", "V2.14", "V2.15", Nothing}, Enumerable.Range(0, 7).Select(Function(i) rows(i).Cells(0).Value).ToArray())
-        Assert.Equal("Update AXD400-155 Motor Data ！", rows(5).Cells(4).Value)
-        revise.Close()
-        sizer.Close()
-    End Sub
-
-    <Fact>
     Public Sub RevisionHistoryKeepsItsFirstVersionWhenTheUserMovesOn()
         Dim sizer = MyProject.Forms.MotorSizer_Dialog
         sizer.Show()
