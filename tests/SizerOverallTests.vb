@@ -1,5 +1,3 @@
-Imports GarbeNor.My
-
 ''' <summary>
 ''' The sizer's pages beyond the single profile: going to a profile, the overall sizing of the
 ''' saved profiles, the overall motor and its drive, the RFQ panel, the page switches and the
