@@ -306,7 +306,8 @@ Partial Public Class MotorSizer_Dialog
 
     ''' <summary>
     ''' Shows the panel of each product ticked for the quotation and hides the others, and sets
-    ''' the pictures the report takes. Called at Load with Nothing, so it ignores its arguments.
+    ''' the pictures the report takes. Called at Load and for each overall pick with Nothing, so it
+    ''' ignores its arguments.
     ''' </summary>
     Private Sub RFQrefresh_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RFQMotor_CheckBox.CheckedChanged, RFQServodrive_CheckBox.CheckedChanged, RFQEncoder_CheckBox.CheckedChanged, RFQMC_CheckBox.CheckedChanged, RFQres2_RadioButton.CheckedChanged
         Panel6.Visible = RFQEncoder_CheckBox.Checked

@@ -564,6 +564,7 @@ Partial Public Class MotorSizer_Dialog
                 Exit For
             End If
         Next
+        RFQrefresh_Button_Click(Nothing, Nothing)
         SizeDrive()
     End Sub
 

@@ -262,4 +262,20 @@ Public Class SizerOverallTests
         Assert.Empty(messages)
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub RfqPageFollowsANewOverallPick()
+        Dim messages As New List(Of String)
+        Dim f = Overall(TwoProfiles(messages), messages)
+        messages.AddRange(DismissDialogs(Sub()
+                                             f.ListBox_RecommendAll.SelectedIndex = 0
+                                             f.RFQMotor_CheckBox.Checked = True
+                                             f.ListBox_RecommendAll.SelectedIndex = 1
+                                         End Sub))
+        Assert.Equal("AJM1SN040", f.ComboBox2.Text)
+        Assert.Equal("AJM1SN040", f.TextBox1.Text)
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
 End Class
