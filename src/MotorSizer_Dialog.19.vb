@@ -289,6 +289,7 @@ Partial Public Class MotorSizer_Dialog
             Drive_PeakCurrent.Text = "" ' Clears peak current
             Drive_ContCurrent.Text = "" ' Clears continuous current
             Drive_PictureBox.Image = Nothing '  Clears picture
+            txtDriveer.Text = "" ' Clears the RFQ driver
 
             If Not CoilTempAll_TextBox.Text.Contains("undersized") And Not IpAll_TextBox.Text.Contains("undersized") And Not IcAll_TextBox.Text.Contains("undersized") And Not VBusAll_TextBox.Text.Contains("Warning") Then
                 ' Compares text with 0 through late-bound conversion. Non-numeric text throws into

@@ -278,4 +278,18 @@ Public Class SizerOverallTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub UndersizedOverallPickEmptiesTheRfqDriver()
+        Dim messages As New List(Of String)
+        ' 40 kg, 150 N peak: ACM2SN100 gets drives, AJM1SN040 is undersized.
+        Dim f = Overall(TwoProfiles(messages, "40"), messages)
+        messages.AddRange(DismissDialogs(Sub() f.ComboBox2.SelectedItem = "ACM2SN100"))
+        Assert.Equal("DX20-10", f.txtDriveer.Text)
+        messages.AddRange(DismissDialogs(Sub() f.ComboBox2.SelectedItem = "AJM1SN040"))
+        Assert.Empty(f.SelectedDrive_ComboBox.Items)
+        Assert.Equal("", f.txtDriveer.Text)
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
+
 End Class
