@@ -234,12 +234,12 @@ Partial Public Class MotorSizer_Dialog
             start_y = start_boundary.Y + 12
             start_x = secpx(StartTime + TravelTime + DwellTime, TotalTime) - 5
 
-            ' With no dwell, the travel-end label is skipped and the total-time label takes its
+            ' With no dwell, the travel-end label is skipped and the cycle-end label takes its
             ' place, so it gets the same 8 px lift when crowded.
             If (TotalTime - TravelTime) / TotalTime < 0.0001 And start_x - temp_x < 25 Then
                 start_y = start_y - 8
             End If
-            g_force.DrawString(TotalTime.ToString("0.000"), Vfont, fontBrush, start_x, start_y)
+            g_force.DrawString((StartTime + TravelTime + DwellTime).ToString("0.000"), Vfont, fontBrush, start_x, start_y)
 
         Else
             Draw_ForceDefault()

@@ -292,4 +292,24 @@ Public Class SizerOverallTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub OverallChartLabelsEachProfileEndWithItsOwnTime()
+        Dim messages As New List(Of String)
+        Dim f = Overall(TwoProfiles(messages), messages)
+        ' Profile 1 ends at 0.7 s of the 1.3 s: its label stands 5 px left of that tick, 12 px
+        ' below the plot (80 px from the left, 90 from the right, 50 from the bottom). The chart
+        ' is a bitmap, so the label is compared with "0.700" drawn alike on white.
+        Dim chart = CType(f.PictureBox2.Image, Drawing.Bitmap)
+        Dim x = CInt(80 + (chart.Width - 170) * 0.7 / 1.3) - 5
+        Dim y = chart.Height - 38
+        Dim label As New Drawing.Bitmap(chart.Width, chart.Height)
+        Using g = Drawing.Graphics.FromImage(label), font As New Drawing.Font("Verdana", 6, Drawing.FontStyle.Bold)
+            g.Clear(Drawing.Color.White)
+            g.DrawString("0.700", font, Drawing.Brushes.Red, x, y)
+        End Using
+        Dim pixels = Function(b As Drawing.Bitmap) Enumerable.Range(0, 30 * 12).Select(Function(n) b.GetPixel(x + n \ 12, y + n Mod 12).ToArgb()).ToArray()
+        Assert.Equal(pixels(label), pixels(chart))
+        Assert.Empty(messages)
+        f.Close()
+    End Sub
 End Class
