@@ -36,7 +36,7 @@ Public Class FormAddMotor
     ''' </summary>
     Private Sub btnLinearAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnLinearAdd.Click
         Dim Model As String = txtModelName.Text
-        If Not CheckInput(Model, " *", PeakForce, ContinuousForce, TextBox11, PeakCurrent, ContinuousCurrent, ForceConstant, BackEMFConstant, PhaseResistance, PhaseInductance, TextBox13) Then Exit Sub
+        If Not CheckInput(Model, PeakForce, ContinuousForce, TextBox11, PeakCurrent, ContinuousCurrent, ForceConstant, BackEMFConstant, PhaseResistance, PhaseInductance, TextBox13) Then Exit Sub
         Dim LIB_TEXT As String
 
         LIB_TEXT = "Motor Type = L" & vbNewLine
@@ -77,7 +77,7 @@ Public Class FormAddMotor
     ''' </summary>
     Private Sub btnDDRAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnDDRAdd.Click
         Dim Model As String = Txb_DDRModel.Text
-        If Not CheckInput(Model, " *", TextBox18, TextBox17, TextBox27, TextBox26, TextBox25, TextBox19, TextBox20, TextBox22, TextBox23, TextBox29) Then Exit Sub
+        If Not CheckInput(Model, TextBox18, TextBox17, TextBox27, TextBox26, TextBox25, TextBox19, TextBox20, TextBox22, TextBox23, TextBox29) Then Exit Sub
         Dim LIB_TEXT As String
 
         LIB_TEXT = "Motor Type = R" & vbNewLine
@@ -112,7 +112,7 @@ Public Class FormAddMotor
     ''' </summary>
     Private Sub btnVoiceAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnVoiceAdd.Click
         Dim Model As String = Txb_VCModel.Text
-        If Not CheckInput(Model, " *", TextBox35, TextBox34, TextBox44, TextBox43, TextBox42, TextBox36, TextBox37, TextBox39, TextBox40, TextBox46, TextBox33) Then Exit Sub
+        If Not CheckInput(Model, TextBox35, TextBox34, TextBox44, TextBox43, TextBox42, TextBox36, TextBox37, TextBox39, TextBox40, TextBox46, TextBox33) Then Exit Sub
         Dim LIB_TEXT As String
 
         LIB_TEXT = "Motor Type = V" & vbNewLine
@@ -160,12 +160,12 @@ Public Class FormAddMotor
     End Function
 
     ''' <summary>
-    ''' The model must not hold the characters the list readers split on (BadChars); every box a
-    ''' reader converts must hold a number.
+    ''' The model must not hold the characters the list readers split on (a space splits a record,
+    ''' "*" the model lists); every box a reader converts must hold a number.
     ''' </summary>
-    Private Function CheckInput(ByVal Model As String, ByVal BadChars As String, ByVal ParamArray Boxes() As TextBox) As Boolean
-        If Model.IndexOfAny(BadChars.ToCharArray) >= 0 Then
-            MsgBox("Please input a model name without """ & BadChars & """")
+    Private Function CheckInput(ByVal Model As String, ByVal ParamArray Boxes() As TextBox) As Boolean
+        If Model.IndexOfAny(" *".ToCharArray) >= 0 Then
+            MsgBox("Please input a model name without "" *""")
             Return False
         End If
         For Each Box As TextBox In Boxes
