@@ -199,9 +199,13 @@ Partial Public Class FrmSCurve
         ' Rows 0-2 are read below, so at least four rows must exist before indexing.
         If dgvAxisDesign.Rows.Count > 3 Then
             ' CDbl turns an empty cell (Nothing) into 0 but throws on text that is not a number.
-            m_loadParam.loadMass = CDbl(dgvAxisDesign.Rows(0).Cells(1).Value)
-            m_loadParam.loadFriction = CDbl(dgvAxisDesign.Rows(1).Cells(1).Value)
-            m_loadParam.loadAPPAngle = CDbl(dgvAxisDesign.Rows(2).Cells(1).Value)
+            Try
+                m_loadParam.loadMass = CDbl(dgvAxisDesign.Rows(0).Cells(1).Value)
+                m_loadParam.loadFriction = CDbl(dgvAxisDesign.Rows(1).Cells(1).Value)
+                m_loadParam.loadAPPAngle = CDbl(dgvAxisDesign.Rows(2).Cells(1).Value)
+            Catch ex As InvalidCastException
+
+            End Try
         End If
     End Sub
 End Class
