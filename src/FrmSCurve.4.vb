@@ -624,10 +624,10 @@ Partial Public Class FrmSCurve
             dgvVelocityProfile2.Rows(2).Cells(2).Value = m_loadParam.loadAccTime
             dgvVelocityProfile2.Rows(3).Cells(2).Value = m_loadParam.loadAcc
             If cbVelocityTriangularProfile.SelectedIndex = 0 Then
-                ' Under the thirds split, each ramp covers a quarter of the distance and the
-                ' cruise covers half. Example: d 4 gives 1, 2 and 1. A triangular move splits the
+                ' Each ramp covers half its time at full velocity, and the cruise covers its time
+                ' at full velocity. Example: d 4, v 2, T 3 gives 1, 2 and 1. A triangular move splits the
                 ' distance into halves with no cruise.
-                dgvVelocityProfile2.Rows(4).Cells(2).Value = m_loadParam.loadDistance / 4
+                dgvVelocityProfile2.Rows(4).Cells(2).Value = 0.5 * m_loadParam.loadVelocity * m_loadParam.loadAccTime
             Else
                 dgvVelocityProfile2.Rows(4).Cells(2).Value = m_loadParam.loadDistance / 2
             End If
@@ -639,7 +639,7 @@ Partial Public Class FrmSCurve
             dgvVelocityProfile2.Rows(9).Cells(2).Value = (m_loadParam.loadTravelTime - 2 * m_loadParam.loadAccTime)
             dgvVelocityProfile2.Rows(10).Cells(2).Value = 0
             If cbVelocityTriangularProfile.SelectedIndex = 0 Then
-                dgvVelocityProfile2.Rows(11).Cells(2).Value = (m_loadParam.loadDistance / 2)
+                dgvVelocityProfile2.Rows(11).Cells(2).Value = m_loadParam.loadVelocity * (m_loadParam.loadTravelTime - 2 * m_loadParam.loadAccTime)
             Else
                 dgvVelocityProfile2.Rows(11).Cells(2).Value = 0
             End If
@@ -649,7 +649,7 @@ Partial Public Class FrmSCurve
             dgvVelocityProfile2.Rows(16).Cells(2).Value = m_loadParam.loadDecTime
             dgvVelocityProfile2.Rows(17).Cells(2).Value = m_loadParam.loadDec
             If cbVelocityTriangularProfile.SelectedIndex = 0 Then
-                dgvVelocityProfile2.Rows(18).Cells(2).Value = (m_loadParam.loadDistance / 4)
+                dgvVelocityProfile2.Rows(18).Cells(2).Value = 0.5 * m_loadParam.loadVelocity * m_loadParam.loadDecTime
             Else
                 dgvVelocityProfile2.Rows(18).Cells(2).Value = (m_loadParam.loadDistance / 2)
             End If
