@@ -51,7 +51,7 @@ Partial Public Class FrmSCurve
             Next
 
             For ii = 201 To 250
-                pntDataPPentic(ii).X = (ii) * (m_loadParam.loadAccTime / 100)
+                pntDataPPentic(ii).X = m_loadParam.loadTravelTime - m_loadParam.loadAccTime + (ii - 200) * (m_loadParam.loadAccTime / 100)
                 ' (300 - ii) counts the time left to standstill in hundredths of loadAccTime,
                 ' mirroring the acceleration ramp.
                 pntDataPPentic(ii).Y = m_loadParam.loadVelocity - dVelJerk * (m_loadParam.loadAccTime - (300 - ii) * (m_loadParam.loadAccTime / 100)) * (m_loadParam.loadAccTime - (300 - ii) * (m_loadParam.loadAccTime / 100))
@@ -59,7 +59,7 @@ Partial Public Class FrmSCurve
             Next
 
             For ii = 251 To 300
-                pntDataPPentic(ii).X = (ii) * (m_loadParam.loadAccTime / 100)
+                pntDataPPentic(ii).X = m_loadParam.loadTravelTime - m_loadParam.loadAccTime + (ii - 200) * (m_loadParam.loadAccTime / 100)
                 pntDataPPentic(ii).Y = dVelJerk * ((300 - ii) * (m_loadParam.loadAccTime / 100)) * ((300 - ii) * (m_loadParam.loadAccTime / 100))
                 list.Add(pntDataPPentic(ii).X, pntDataPPentic(ii).Y)
             Next
@@ -114,7 +114,7 @@ Partial Public Class FrmSCurve
             Next
 
             For ii = 200 To 250
-                pntDataPPentic(ii).X = m_loadParam.loadTravelTime + (ii - 200) * m_loadParam.loadDwellTime / 100
+                pntDataPPentic(ii).X = m_loadParam.loadTravelTime + (ii - 200) * m_loadParam.loadDwellTime / 50
                 pntDataPPentic(ii).Y = 0
                 list.Add(pntDataPPentic(ii).X, pntDataPPentic(ii).Y)
             Next
@@ -175,14 +175,14 @@ Partial Public Class FrmSCurve
             Next
 
             For ii = 201 To 250
-                pntDataPPentic(ii).X = ii * (m_loadParam.loadAccTime / 100)
+                pntDataPPentic(ii).X = m_loadParam.loadTravelTime - m_loadParam.loadAccTime + (ii - 200) * (m_loadParam.loadAccTime / 100)
                 ' Deceleration force is the negative mirror of the acceleration triangle.
                 pntDataPPentic(ii).Y = -m_loadParam.loadMass * m_loadParam.loadJerk * (ii - 200) * (m_loadParam.loadAccTime / 100)
                 list.Add(pntDataPPentic(ii).X, pntDataPPentic(ii).Y)
             Next
 
             For ii = 251 To 300
-                pntDataPPentic(ii).X = ii * (m_loadParam.loadAccTime / 100)
+                pntDataPPentic(ii).X = m_loadParam.loadTravelTime - m_loadParam.loadAccTime + (ii - 200) * (m_loadParam.loadAccTime / 100)
                 pntDataPPentic(ii).Y = -m_loadParam.loadMass * m_loadParam.loadJerk * (300 - ii) * (m_loadParam.loadAccTime / 100)
                 list.Add(pntDataPPentic(ii).X, pntDataPPentic(ii).Y)
             Next
@@ -233,7 +233,7 @@ Partial Public Class FrmSCurve
             Next
 
             For ii = 200 To 250
-                pntDataPPentic(ii).X = m_loadParam.loadTravelTime + (ii - 200) * m_loadParam.loadDwellTime / 100
+                pntDataPPentic(ii).X = m_loadParam.loadTravelTime + (ii - 200) * m_loadParam.loadDwellTime / 50
                 pntDataPPentic(ii).Y = 0
                 list.Add(pntDataPPentic(ii).X, pntDataPPentic(ii).Y)
             Next
@@ -337,8 +337,8 @@ Partial Public Class FrmSCurve
             dgvMotorList.Columns.Item(2).Width = 200
             dgvMotorList.Columns.Item(3).Width = 200
             dgvMotorList.Rows.Clear()
-            ' An unparsable number or a short final triple throws, and the empty Catch ends the
-            ' listing with the rows already added kept.
+            ' An unparsable number or a short final triple throws, and the Catch reports it and ends
+            ' the listing with the rows already added kept.
             While i < strMotorEntry.Length - 1
                 sTemp1 = strMotorEntry(i)
                 sTemp2 = strMotorEntry(i + 1)
@@ -365,7 +365,7 @@ Partial Public Class FrmSCurve
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -390,7 +390,7 @@ Partial Public Class FrmSCurve
         sPath = CurrentDirectory & "\Motors\" & sTemp & ".txt"
         If My.Computer.FileSystem.FileExists(sPath) Then
             Call FileRead(sPath, sMotorCode, j)
-            If j > 15 Then
+            If j > 16 Then
                 Me.PeakForce.Text = sMotorCode(1)
                 Me.ContinuousForce.Text = sMotorCode(2)
                 Me.PeakPower.Text = sMotorCode(3)
