@@ -81,8 +81,8 @@ Partial Public Class FrmSCurve
         Dim Specs As String = "    "
 
         '--------------------------------------------------- S Curve images -----------------------------------------------------------------
-        Dim pic2 As New Bitmap(ZedGraphControl_Vel.Width, ZedGraphControl_Vel.Height)
-        Dim pic1 As New Bitmap(ZedGraphControl_Force.Width, ZedGraphControl_Force.Height)
+        Dim pic2 As Bitmap
+        Dim pic1 As Bitmap
         ' GetImage captures each graph at the control's current on-screen size, so the PDF matches
         ' what the form shows when the report is built.
         pic2 = ZedGraphControl_Vel.GetImage
@@ -91,6 +91,8 @@ Partial Public Class FrmSCurve
         ' as VelocityPlot. The four numbers after the bitmaps are not read, so only width 590 and
         ' height 1600 shape the output.
         template_AllProfile(document, Specs, pic1, pic2, 2, 2, 590, 1600, 2, 2)
+        pic1.Dispose()
+        pic2.Dispose()
         template_OtherDescriptions(document, " ")
         template_OtherDescriptions(document, " ")
 
@@ -501,7 +503,9 @@ Partial Public Class FrmSCurve
         ' Relative widths: the specs cell takes 200 of 420 parts, about 48%.
         table2.SetWidths(New Single() {110, 200, 110})
 
+        table2.AddCell(emptySpace)
         table2.AddCell(subTubeTitleCell2)
+        table2.AddCell(emptySpace)
         ' Halving width gives two equal relative columns, 295 and 295 for the default 590. Only
         ' the first column holds content; the second holds emptySpace.
         table.SetWidths(New Single() {width / 2, width / 2})
