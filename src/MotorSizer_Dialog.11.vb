@@ -448,6 +448,7 @@ Partial Public Class MotorSizer_Dialog
                         End If
                     Else
                         Velocity = 2 * Distance / TravelTime
+                        ConstTime = 0
                         CheckTime6 = 2 * Velocity / Acceleration
                         If Math.Abs(TravelTime - CheckTime6) > 0.00005 Then
                             If LanguageToolStripBtn.Text = "Chinese Version" Then
@@ -465,6 +466,11 @@ Partial Public Class MotorSizer_Dialog
                             Velocity = 0
                             TravelTime = 0
                             DwellTime = 0
+                        Else
+                            AccTime = (TravelTime - ConstTime) / 2
+                            DecTime = AccTime
+                            Acceleration = Velocity / AccTime
+                            Deceleration = -Velocity / DecTime
                         End If
                     End If
                 End If
@@ -560,7 +566,7 @@ Partial Public Class MotorSizer_Dialog
                         ' match the entered time within 0.00005 s.
                         CalcTime = Distance / Velocity + AccTime
                         ConstTime = TravelTime - 2 * AccTime
-                        If Math.Abs(CalcTime - TravelTime) > 0.00005 Then
+                        If Math.Abs(CalcTime - TravelTime) > 0.00005 Or ConstTime < 0 Then
                             If LanguageToolStripBtn.Text = "Chinese Version" Then
                                 prompt.Text = "The entered distance is not consistent with entered velocity and entered time." & vbCrLf & "Pleae Enter Either two of the following" & vbCrLf & "1. Velocity" & vbCrLf & "2. Travel Time" & vbCrLf & "3. Travel Distance"
                             Else
@@ -744,12 +750,18 @@ Partial Public Class MotorSizer_Dialog
         ' top, so the charts accumulate within this call.
         graphicsH = Graphics.FromImage(allForcePlot)
         With graphicsH
-            .FillRegion(Brushes.White, New Region(New RectangleF(0, 0, PictureBox1.Width, PictureBox1.Height)))
+            Using whiteRegion As New Region(New RectangleF(0, 0, PictureBox1.Width, PictureBox1.Height))
+                .FillRegion(Brushes.White, whiteRegion)
+            End Using
         End With
+        graphicsH.Dispose()
         graphicsH = Graphics.FromImage(allVelocityPlot)
         With graphicsH
-            .FillRegion(Brushes.White, New Region(New RectangleF(0, 0, PictureBox1.Width, PictureBox1.Height)))
+            Using whiteRegion As New Region(New RectangleF(0, 0, PictureBox1.Width, PictureBox1.Height))
+                .FillRegion(Brushes.White, whiteRegion)
+            End Using
         End With
+        graphicsH.Dispose()
 
         For x = 0 To saveInfoLength
             ' Velocity_Arr.Max and PeakForce_Arr.Max give every profile the same vertical scale on
