@@ -208,13 +208,13 @@ Partial Public Class MotorSizer_Dialog
             ReDim S(20)
             i = 0
             Do While i <= 9
-                S(i).X = x + i * deltaX
-                S(i).Y = accel * S(i).X * S(i).X / 2
+                S(i).X = x + (new_x - x) * i / 20
+                S(i).Y = y + (new_y - y) * 2 * (i / 20) * (i / 20)
                 i += 1
             Loop
-            Do While i <= 19
-                S(i).X = x + i * deltaX
-                S(i).Y = new_y - accel * (scale - S(i).X) * (scale - S(i).X) / 2
+            Do While i <= 20
+                S(i).X = x + (new_x - x) * i / 20
+                S(i).Y = new_y - (new_y - y) * 2 * ((20 - i) / 20) * ((20 - i) / 20)
                 i += 1
             Loop
 
@@ -534,7 +534,7 @@ Partial Public Class MotorSizer_Dialog
             End If
 
             y = start_boundary.Y + 12
-            x = start_boundary.X + (end_boundary.X - start_boundary.X + StartTime) - 7
+            x = start_boundary.X + (end_boundary.X - start_boundary.X) - 7
             If ((TotalTime - TravelTime) / TotalTime < 0.0001 And x - label_x < 25) Then
                 y -= 8
             End If
@@ -608,10 +608,8 @@ Partial Public Class MotorSizer_Dialog
         pic_gr.DrawString("0", font_x, horizontal_brush, start_boundary.X - 10, start_boundary.Y + 5)
         pic_gr.DrawString("Time(s)", graph_font, horizontal_brush, end_boundary.X / 2, start_boundary.Y + 30)
 
-        If (g_bitmap Is Nothing) Then
-            pic_gr.Dispose()
-            pic_gr_1.Dispose()
-        End If
+        pic_gr.Dispose()
+        pic_gr_1.Dispose()
 
         font_x.Dispose()
         black_brush.Dispose()
