@@ -307,7 +307,7 @@ Partial Class MotorSizer_Dialog
         Me.ToolStripButton5.Text = "ToolStripButton5"
 
         Me.MechMicrons_RadioButton.Text = "微米"
-        Me.MechMils_RadioButton.Text = "毫米"
+        Me.MechMils_RadioButton.Text = "密耳"
 
         Me.Text = "示例科技-直驱电机选型软件 " & versionNumber
         Me.delete_Button.Text = "删除曲线"

@@ -273,7 +273,7 @@ Partial Public Class MotorSizer_Dialog
         Me.ToolStripButton5.Text = "ToolStripButton5"
         'Mechanics Part
         Me.MechMicrons_RadioButton.Text = "Micon"
-        Me.MechMils_RadioButton.Text = "mm"
+        Me.MechMils_RadioButton.Text = "mils"
         'Form Name
         Me.Text = "Melletra-Direct Drive Motor Sizer " + versionNumber
         Me.delete_Button.Text = "Delete Profile"

@@ -480,7 +480,7 @@ Partial Class MotorSizer_Dialog
         Me.MechMils_RadioButton.Name = "MechMils_RadioButton"
         Me.MechMils_RadioButton.Size = New System.Drawing.Size(58, 19)
         Me.MechMils_RadioButton.TabIndex = 1
-        Me.MechMils_RadioButton.Text = "毫米"
+        Me.MechMils_RadioButton.Text = "密耳"
         Me.MechMils_RadioButton.UseVisualStyleBackColor = True
         '
         'ToolTip1
