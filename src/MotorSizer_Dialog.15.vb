@@ -97,9 +97,9 @@ Partial Public Class MotorSizer_Dialog
             FileRead(filename, MotorInfo, line_index)
 
 
-            ' Both branches need more than 15 entries, but the VOICE layout also reads entries 18
-            ' and 20.
-            If line_index > 15 Then
+            ' This branch reads entries up to 16, so it needs more than 16. The VOICE layout
+            ' below reads entries 18 and 20, so it needs more than 20.
+            If line_index > 16 Then
 
                 PeakForce.Text = MotorInfo(1)
                 ContinuousForce.Text = MotorInfo(2)
@@ -160,7 +160,7 @@ Partial Public Class MotorSizer_Dialog
 
             FileRead(filename, MotorInfo, line_index)
 
-            If line_index > 15 Then
+            If line_index > 20 Then
 
                 PeakForce.Text = MotorInfo(1)
                 ContinuousForce.Text = MotorInfo(2)
