@@ -11,8 +11,8 @@ Partial Public Class MotorSizer_Dialog
     ''' Builds the recommendation list for the family chosen in Motor_Type_ComboBox. Each record in
     ''' the catalogue file is a name, a peak force and a continuous force (VOICE adds a stroke). A
     ''' motor is listed when both forces reach the required forces times Safety_Factor_var, and the
-    ''' optional window and name filters also pass. Any exception ends the method silently at the
-    ''' point of failure, and the list keeps whatever had been added by then.
+    ''' optional window and name filters also pass. Any exception ends the method at the point of
+    ''' failure and its message is shown, and the list keeps whatever had been added by then.
     ''' </summary>
     Private Sub Recommend_Motor_L()             ''推荐电机
         Try
@@ -826,6 +826,7 @@ Partial Public Class MotorSizer_Dialog
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
