@@ -9,8 +9,8 @@ Partial Public Class MotorSizer_Dialog
     ''' <summary>
     ''' Fills ListBox_RecommendAll with the models of the family chosen in MotorTypeAll_ComboBox
     ''' whose peak and continuous ratings reach Peak and RMS times the safety factor, each tagged
-    ''' with its margin. The whole body sits in a Try with an empty Catch, so a missing file, a
-    ''' malformed record or an overflow ends the run without any message.
+    ''' with its margin. The whole body sits in a Try whose Catch shows the exception message, so
+    ''' a missing file, a malformed record or an overflow ends the run with that message.
     ''' </summary>
     Private Sub Recommend_Motor_L(ByVal Peak As Double, ByVal RMS As Double, ByVal MaxVelAll As Double, ByVal IpmaxVel As Double)
         Try
@@ -126,10 +126,10 @@ Partial Public Class MotorSizer_Dialog
                     ' so the file's decimal separator must match that format.
                     Model_Char = tempArray(i + 1)
                     Force_Char = tempArray(i + 2)
-                    Force = tempArray(3)
+                    Force = If(tempArray.Length > 3, tempArray(3), "")
                     Current_Char = tempArray(0)
 
-                    If Force > tempArray(i + 3) Then
+                    If i + 3 < tempArray.Length AndAlso Force > tempArray(i + 3) Then
                         Force = tempArray(i + 3)
                         Current_Char = tempArray(i)
                     End If
@@ -843,6 +843,7 @@ Partial Public Class MotorSizer_Dialog
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
