@@ -132,8 +132,9 @@ Partial Public Class MotorSizer_Dialog
                     Vbus_Norm = I_Norm * Rr + Kt * W_e
                     VBus_TextBox.Text = Vbus_Norm.ToString("0.00")
                 ElseIf rbSuperSonic.Checked = True Then ' Supersonic Inchworm
-                    ' This leaves before the result check, so lblResultInfo keeps whatever it
-                    ' showed before.
+                    ' This leaves before the result check, so lblResultInfo is cleared here.
+                    lblResultInfo.BackColor = System.Drawing.Color.Transparent
+                    lblResultInfo.Text = ""
                     Exit Sub
                 ElseIf curMotor = 1 Then
 
@@ -318,7 +319,9 @@ Partial Public Class MotorSizer_Dialog
                     Vbus_Norm = I_Norm * Rr + Kt * W_e
                     VBus_TextBox.Text = Vbus_Norm.ToString("0.00")
                 ElseIf rbSuperSonic.Checked = True Then ' Supersonic Inchworm
-                    ' This skips the result check, so lblResultInfo keeps its earlier text.
+                    ' This skips the result check, so lblResultInfo is cleared here.
+                    lblResultInfo.BackColor = System.Drawing.Color.Transparent
+                    lblResultInfo.Text = ""
                     Exit Sub
                 ElseIf curMotor = 1 Then
 
