@@ -83,7 +83,7 @@ Partial Public Class MotorSizer_Dialog
 
                     ' With too few entries a message is shown and every field keeps its previous
                     ' value.
-                    If Data_Pnt > 15 Then
+                    If Data_Pnt > 16 Then
                         PeakForce.Text = Data(1)
                         ContinuousForce.Text = Data(2)
                         PeakPower.Text = Data(3)
@@ -152,7 +152,7 @@ Partial Public Class MotorSizer_Dialog
 
                     Call FileRead(CommandFileToRead, Data, Data_Pnt)
 
-                    If Data_Pnt > 15 Then
+                    If Data_Pnt > 20 Then
                         PeakForce.Text = Data(1)
                         ContinuousForce.Text = Data(2)
                         PeakPower.Text = Data(3)
