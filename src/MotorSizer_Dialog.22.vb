@@ -330,6 +330,7 @@ Partial Public Class MotorSizer_Dialog
 
         Dim image As iTextSharp.text.Image = Nothing
 
+        If Drive_PictureBox.Image IsNot Nothing Then Drive_PictureBox.Image.Dispose()
         If RFQServodrive_CheckBox.Checked = True Then
             ' Image.FromFile throws if the file is missing under picPath, and that exception is
             ' not caught here. The loaded image also replaces what the PictureBox shows on the
@@ -363,6 +364,7 @@ Partial Public Class MotorSizer_Dialog
 
         Dim image As iTextSharp.text.Image = Nothing
 
+        If Encoder_PictureBox.Image IsNot Nothing Then Encoder_PictureBox.Image.Dispose()
         If RFQEncoder_CheckBox.Checked = True Then
             Encoder_PictureBox.Image = System.Drawing.Image.FromFile((picPath & "\encoder.png").Replace("\", "/"))
         Else
@@ -388,6 +390,7 @@ Partial Public Class MotorSizer_Dialog
 
         Dim image As iTextSharp.text.Image = Nothing
 
+        If Controler_PictureBox.Image IsNot Nothing Then Controler_PictureBox.Image.Dispose()
         If RFQMC_CheckBox.Checked = True Then
             Controler_PictureBox.Image = System.Drawing.Image.FromFile((picPath & "\CI.png").Replace("\", "/"))
         Else
