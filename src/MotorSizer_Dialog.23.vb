@@ -507,6 +507,7 @@ Partial Public Class MotorSizer_Dialog
         'next row
         Table.AddCell(emptycell)
         Table.AddCell(emptycell)
+        Table.AddCell(emptycell)
 
         Dim w = New Single() {12, 400, 12}
         Table.SetWidths(w)
