@@ -527,7 +527,12 @@ Partial Public Class MotorSizer_Dialog
 
         ' Drawing the arrow
         g.DrawLine(Pen1, CSng(Radius + OffSet / 2), CSng(Radius + OffSet / 2), CSng(Radius + (OffSet / 2) + Math.Cos(Angle / 180 * Math.PI) * Radius), CSng(Radius + OffSet / 2 + Math.Sin(Angle / 180 * Math.PI) * Radius))
+        g.Dispose()
+        Pen1.Dispose()
+        Pen2.Dispose()
+        Dim oldImage As Image = Arrow_PictureBox.Image
         Arrow_PictureBox.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Me.Refresh()
     End Sub
 
@@ -660,9 +665,9 @@ Partial Public Class MotorSizer_Dialog
                 multiProfileParamArr(i).Add(spliteParam(7))
                 multiProfileParamArr(i).Add(spliteParam(8))
                 multiProfileParamArr(i).Add(Convert.ToInt16(spliteParam(9)))
-                multiProfileParamArr(i).Add(Convert.ToInt16(spliteParam(10)))
+                multiProfileParamArr(i).Add(Convert.ToBoolean(spliteParam(10)))
                 multiProfileParamArr(i).Add(Convert.ToBoolean(spliteParam(11)))
-                multiProfileParamArr(i).Add(Convert.ToBoolean(spliteParam(12)))
+                multiProfileParamArr(i).Add(Convert.ToInt16(spliteParam(12)))
                 multiProfileParamArr(i).Add(Convert.ToInt16(spliteParam(13)))
                 multiProfileParamArr(i).Add(Convert.ToInt16(spliteParam(14)))
             Next
@@ -706,9 +711,9 @@ Partial Public Class MotorSizer_Dialog
                 multiProfileParamArr(i).Add(spliteParam(7))
                 multiProfileParamArr(i).Add(spliteParam(8))
                 multiProfileParamArr(i).Add(Convert.ToInt16(spliteParam(9)))
-                multiProfileParamArr(i).Add(Convert.ToInt16(spliteParam(10)))
+                multiProfileParamArr(i).Add(Convert.ToBoolean(spliteParam(10)))
                 multiProfileParamArr(i).Add(Convert.ToBoolean(spliteParam(11)))
-                multiProfileParamArr(i).Add(Convert.ToBoolean(spliteParam(12)))
+                multiProfileParamArr(i).Add(Convert.ToInt16(spliteParam(12)))
                 multiProfileParamArr(i).Add(Convert.ToInt16(spliteParam(13)))
                 multiProfileParamArr(i).Add(Convert.ToInt16(spliteParam(14)))
             Next
