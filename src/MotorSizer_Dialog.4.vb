@@ -206,6 +206,19 @@ Partial Public Class MotorSizer_Dialog
             ' Motor_Type_ComboBox text exactly to reach this branch, or the ALL list is loaded
             ' instead.
             ComboFileName = "Combolist_IRONLESS.txt"
+            If LanguageToolStripBtn.Text = "English Version" Then
+                Label45.Text = "持续推力："
+                Label46.Text = "峰值推力："
+                Label47.Text = "电机常数："
+                Label48.Text = "推力常数："
+                Label49.Text = "反电动势常数："
+            Else
+                Label45.Text = "RMS Force"
+                Label46.Text = "Peak Force"
+                Label47.Text = "Motor Constant"
+                Label48.Text = "Force Constant"
+                Label49.Text = "Back EMF Constant"
+            End If
             CoilWeightA_Label.Visible = False
             CoilLengthA_Label.Visible = False
             CoilWeightAUnit_Label.Visible = False
@@ -330,6 +343,19 @@ Partial Public Class MotorSizer_Dialog
             Clear_Text_Box()
             ' ACM, AKM, AJM, AQM and IRON all share this one list file.
             ComboFileName = "Combolist_IRON.txt"
+            If LanguageToolStripBtn.Text = "English Version" Then
+                Label45.Text = "持续推力："
+                Label46.Text = "峰值推力："
+                Label47.Text = "电机常数："
+                Label48.Text = "推力常数："
+                Label49.Text = "反电动势常数："
+            Else
+                Label45.Text = "RMS Force"
+                Label46.Text = "Peak Force"
+                Label47.Text = "Motor Constant"
+                Label48.Text = "Force Constant"
+                Label49.Text = "Back EMF Constant"
+            End If
 
             CoilWeightA_Label.Visible = False
             CoilLengthA_Label.Visible = False
@@ -454,6 +480,19 @@ Partial Public Class MotorSizer_Dialog
             End If
             Clear_Text_Box()
             ComboFileName = "Combolist_VOICE.txt"
+            If LanguageToolStripBtn.Text = "English Version" Then
+                Label45.Text = "持续推力："
+                Label46.Text = "峰值推力："
+                Label47.Text = "电机常数："
+                Label48.Text = "推力常数："
+                Label49.Text = "反电动势常数："
+            Else
+                Label45.Text = "RMS Force"
+                Label46.Text = "Peak Force"
+                Label47.Text = "Motor Constant"
+                Label48.Text = "Force Constant"
+                Label49.Text = "Back EMF Constant"
+            End If
             ' VOICE is the only family that uses the A coil fields. CoilWeightA takes the coil
             ' weight and CoilLengthA the travel distance, and both are re-enabled after the other
             ' branches disabled them.
@@ -653,7 +692,7 @@ Partial Public Class MotorSizer_Dialog
                 CoilLengthBAll_Label.Text = "Motor Size"
             End If
             CoilLengthBAll_Label.Visible = False
-            CoilWeightBUnitAll_Label.Text = "kgm^     2"
+            CoilWeightBUnitAll_Label.Text = "kgm^2"
             StrokeAll_Label.Visible = False
             StrokeAll_TextBox.Visible = False
             StrokeUnitAll_Label.Visible = False
@@ -677,7 +716,7 @@ Partial Public Class MotorSizer_Dialog
             Label25.Text = "Nm"
             Label59.Text = "Nm"
             Label60.Text = "Nm/ SqRt(W)"
-            Label61.Text = "N/Arms"
+            Label61.Text = "Nm/Arms"
             Label62.Text = "V/(rad/s)"
             Label178.Text = "Nm"
             Label179.Text = "Nm"
