@@ -511,8 +511,9 @@ Partial Public Class MotorSizer_Dialog
             If Accele = 0 Then
 
                 If trapezoid = 1 Then
-                    If MotionType = 2 And TextBox8.Text <> "" Then
-                        Dwell_Time = Time * (1 - 2 / Convert.ToDouble(TextBox8.Text))
+                    Dim Ratio As Double
+                    If MotionType = 2 AndAlso Double.TryParse(TextBox8.Text, Ratio) AndAlso Ratio <> 0 Then
+                        Dwell_Time = Time * (1 - 2 / Ratio)
                     Else
                         Dwell_Time = Time / 3
                     End If
@@ -709,7 +710,7 @@ Partial Public Class MotorSizer_Dialog
                     Dim CalDistance As Double = Distance / Veloc + AccelerationTime
                     Dwell_Time = Time - 2 * AccelerationTime
 
-                    If (Math.Abs(CalDistance - Time) > 0.00005) Then
+                    If ((Math.Abs(CalDistance - Time) > 0.00005) Or (Dwell_Time < 0)) Then
                         If LanguageToolStripBtn.Text = "Chinese Version" Then
                             prompt.Text = "The entered distance is not consistent with entered velocity and entered time." & Chr(13) & Chr(10) _
                                                     & "Pleae Enter Either two of the following" & Chr(13) & Chr(10) _
