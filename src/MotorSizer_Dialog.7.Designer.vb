@@ -29,7 +29,7 @@ Partial Class MotorSizer_Dialog
         '
         'SaveFileDialog_main
         '
-        Me.SaveFileDialog_main.CheckFileExists = True
+        Me.SaveFileDialog_main.CheckFileExists = False
         Me.SaveFileDialog_main.CheckPathExists = False
         '
         'OpenFileDialog_main
@@ -113,11 +113,11 @@ Partial Class MotorSizer_Dialog
         '
         'SaveFileDialog2
         '
-        Me.SaveFileDialog2.CheckFileExists = True
+        Me.SaveFileDialog2.CheckFileExists = False
         '
         'SaveFileDialog3
         '
-        Me.SaveFileDialog3.CheckFileExists = True
+        Me.SaveFileDialog3.CheckFileExists = False
         '
         'ToolStripButton1
         '
