@@ -227,8 +227,9 @@ Partial Public Class MotorSizer_Dialog
 
                 If Given_Sections = 1 Then
 
-                    If (MotionType = 2) And TextBox8.Text <> "" Then
-                        Cruise_Time = Time_Travel_Total * (1 - 2 / Convert.ToDouble(TextBox8.Text))
+                    Dim Ratio As Double
+                    If MotionType = 2 AndAlso Double.TryParse(TextBox8.Text, Ratio) AndAlso Ratio <> 0 Then
+                        Cruise_Time = Time_Travel_Total * (1 - 2 / Ratio)
                     Else
                         ' By default the move is split into thirds: accel, cruise and decel each
                         ' take T/3.
@@ -415,8 +416,9 @@ Partial Public Class MotorSizer_Dialog
             If (Acceleration = 0) Then
 
                 If Given_Sections = 1 Then
-                    If (MotionType = 2) And TextBox8.Text <> "" Then
-                        Cruise_Time = Time_Travel_Total * (1 - 2 / Convert.ToDouble(TextBox8.Text))
+                    Dim Ratio As Double
+                    If MotionType = 2 AndAlso Double.TryParse(TextBox8.Text, Ratio) AndAlso Ratio <> 0 Then
+                        Cruise_Time = Time_Travel_Total * (1 - 2 / Ratio)
                     Else
                         Cruise_Time = Time_Travel_Total / 3
                     End If
@@ -487,7 +489,7 @@ Partial Public Class MotorSizer_Dialog
 
                 Else
                     ' For a triangle with no cruise, D = V·T/2, so V = 2D/T. The entered
-                    ' acceleration is then only checked, not used.
+                    ' acceleration is then only checked, and each ramp takes T/2.
                     Velocity = (2 * totalDistance) / Time_Travel_Total
 
                     Dim Time_possible As Double
@@ -512,6 +514,9 @@ Partial Public Class MotorSizer_Dialog
                         Velocity = 0
                         Time_Travel_Total = 0
                         Dwell_Time = 0
+                    Else
+                        timeforward = Time_Travel_Total / 2
+                        timereverse = timeforward
                     End If
 
                 End If
@@ -634,7 +639,7 @@ Partial Public Class MotorSizer_Dialog
                     Cruise_Time = (Time_Travel_Total) - 2 * (timeforward)
                     ' Time, distance and velocity are all given here, so the trapezoid time D/V +
                     ' V/A must match T within 0.00005.
-                    If Abs(totaltime_possible - (Time_Travel_Total)) > 0.00005 Then
+                    If Abs(totaltime_possible - (Time_Travel_Total)) > 0.00005 Or (Cruise_Time < 0) Then
                         If LanguageToolStripBtn.Text = "Chinese Version" Then
 
                             prompt.Text = "The entered distance is not consistent with entered velocity and entered time." & ControlChars.NewLine & "Pleae Enter Either two of the following" & ControlChars.NewLine & "1. Velocity" & ControlChars.NewLine & "2. Travel Time" & ControlChars.NewLine & "3. Travel Distance"
