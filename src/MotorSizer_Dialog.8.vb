@@ -29,7 +29,6 @@ Partial Public Class MotorSizer_Dialog
         Dim Camin5 As Double
         Dim Test_Sol1 As Double
         Dim Test_Sol2 As Double
-        Dim Camin_Round As Integer
         Dim Distance_Calc As Double
         Dim Vel_Calc As Double
 
@@ -215,8 +214,9 @@ Partial Public Class MotorSizer_Dialog
         ElseIf Check = 3 Then
             If Travel_Time = 0 Then
                 If SecondVel_check = 1 Then
-                    If MotionType = 2 And TextBox8.Text <> "" Then
-                        SecondVel = Vel_max2 * (1 - 2 / Convert.ToDouble(TextBox8.Text))
+                    Dim Ratio As Double
+                    If MotionType = 2 AndAlso Double.TryParse(TextBox8.Text, Ratio) AndAlso Ratio <> 0 Then
+                        SecondVel = Vel_max2 * (1 - 2 / Ratio)
                     Else : SecondVel = Vel_max2 / 3
                     End If
 
@@ -369,8 +369,9 @@ Partial Public Class MotorSizer_Dialog
         ElseIf Check = 6 Then
             If Travel_Time = 0 Then
                 If SecondVel_check = 1 Then
-                    If MotionType = 2 And TextBox8.Text <> "" Then
-                        SecondVel = Vel_max2 * (1 - 2 / Convert.ToDouble(TextBox8.Text))
+                    Dim Ratio As Double
+                    If MotionType = 2 AndAlso Double.TryParse(TextBox8.Text, Ratio) AndAlso Ratio <> 0 Then
+                        SecondVel = Vel_max2 * (1 - 2 / Ratio)
                     Else : SecondVel = Vel_max2 / 3
                     End If
 
@@ -431,8 +432,8 @@ Partial Public Class MotorSizer_Dialog
                 Else
                     ' For a triangle, v = 2d/T.
                     Travel_Distance = 2 * SrvoMtr_Moment / (Vel_max2)
-                    Camin_Round = CInt(2 * Travel_Distance / Travel_Time)
-                    If Math.Abs(Vel_max2 - Camin_Round) > 5.0E-05 Then
+                    Camin = 2 * Travel_Distance / Travel_Time
+                    If Math.Abs(Vel_max2 - Camin) > 5.0E-05 Then
                         If LanguageToolStripBtn.Text = "Chinese Version" Then
                             prompt.Text = "The entered acceleration is not consistent with entered velocity and entered time." + vbCrLf + "Pleae Enter Either two of the following" + vbCrLf + "1. Velocity" + vbCrLf + "2. Travel Time" + vbCrLf + "3. Travel Distance" + vbCrLf + "4. Acceleration"
                         Else : prompt.Text = "您所输入的’加速度‘与您所输入的’速度‘和’时间‘不一致." + vbCrLf + "请输入下列条件中的任意两项" + vbCrLf + "1. 速度" + vbCrLf + "2. 运动时间" + vbCrLf + "3. 运动距离" + vbCrLf + "4. 加速度"
@@ -448,6 +449,9 @@ Partial Public Class MotorSizer_Dialog
                         Travel_Distance = 0
                         Vel_max2 = 0
                         Milling_Time = 0
+                    Else
+                        Diff_Acceleration1 = Vel_max2 / 2
+                        Diff_Acceleration2 = Diff_Acceleration1
                     End If
                 End If
 
@@ -554,7 +558,7 @@ Partial Public Class MotorSizer_Dialog
                     ' must match the entered T within 5e-5.
                     Camin = (SrvoMtr_Moment / Travel_Distance) + Diff_Acceleration1
                     SecondVel = Vel_max2 - (2 * Diff_Acceleration1)
-                    If Math.Abs(Camin - Vel_max2) > 5.0E-05 Then
+                    If Math.Abs(Camin - Vel_max2) > 5.0E-05 Or SecondVel < 0 Then
                         If LanguageToolStripBtn.Text = "Chinese Version" Then
                             prompt.Text = "The entered distance is not consistent with entered velocity and entered time." + vbCrLf + "Pleae Enter Either two of the following" + vbCrLf + "1. Velocity" + vbCrLf + "2. Travel Time" + vbCrLf + "3. Travel Distance"
                         Else : prompt.Text = "您所输入的’运动距离‘与您所输入的’速度‘和’时间‘不一致." + vbCrLf + "请输入下列条件中的任意两项" + vbCrLf + "1. 速度" + vbCrLf + "2. 运动时间" + vbCrLf + "3. 运动距离"
