@@ -44,7 +44,6 @@ Partial Public Class MotorSizer_Dialog
         Dim Calc_Distance As Double
         Dim Calc_Time As Double
         Dim Check_Time As Double
-        Dim Round_Time As Integer
         Dim Jerk As Double
 
         Dim Accel_Force As Double
@@ -220,8 +219,9 @@ Partial Public Class MotorSizer_Dialog
         ElseIf data_kase = 3 Then     'Case 3
             If Accel = 0 Then
                 If trapezoid = 1 Then
-                    If MotionType = 2 And TextBox8.Text <> "" Then
-                        Max_Velo_Time = Travel_Time * (1 - 2 / Convert.ToDouble(TextBox8.Text))
+                    Dim Ratio As Double
+                    If MotionType = 2 AndAlso Double.TryParse(TextBox8.Text, Ratio) AndAlso Ratio <> 0 Then
+                        Max_Velo_Time = Travel_Time * (1 - 2 / Ratio)
                     Else
                         Max_Velo_Time = Travel_Time / 3
                     End If
@@ -346,6 +346,8 @@ Partial Public Class MotorSizer_Dialog
                         Velo = 0
                         Travel_Time = 0
                         Dwell_Time = 0
+                    Else
+                        Decel = -Accel
                     End If
                 Else
                     Max_Velo_Time = 0
@@ -390,8 +392,9 @@ Partial Public Class MotorSizer_Dialog
         ElseIf data_kase = 6 Then     'Case 6
             If Accel = 0 Then
                 If trapezoid = 1 Then
-                    If MotionType = 2 And TextBox8.Text <> "" Then
-                        Max_Velo_Time = Travel_Time * (1 - 2 / Convert.ToDouble(TextBox8.Text))
+                    Dim Ratio As Double
+                    If MotionType = 2 AndAlso Double.TryParse(TextBox8.Text, Ratio) AndAlso Ratio <> 0 Then
+                        Max_Velo_Time = Travel_Time * (1 - 2 / Ratio)
                     Else
                         Max_Velo_Time = Travel_Time / 3
                     End If
@@ -449,10 +452,9 @@ Partial Public Class MotorSizer_Dialog
 
                 Else
                     Velo = 2 * Distance / Travel_Time
-                    ' CInt rounds to a whole number, so this check passes only when Travel_Time is
-                    ' within 0.00005 of an integer equal to the rounded 2V/A.
-                    Round_Time = CInt(2 * Velo / Accel)
-                    If Abs(Travel_Time - Round_Time) > 0.00005 Then
+                    ' A triangular move needs Travel_Time to equal 2V/A within 0.00005.
+                    Check_Time = 2 * Velo / Accel
+                    If Abs(Travel_Time - Check_Time) > 0.00005 Then
                         If LanguageToolStripBtn.Text = "Chinese Version" Then
                             prompt.Text = "The entered acceleration is not consistent with entered velocity and entered time." & vbNewLine & _
                             "Pleae Enter Either two of the following" & vbNewLine & _
@@ -479,6 +481,12 @@ Partial Public Class MotorSizer_Dialog
                         Velo = 0
                         Travel_Time = 0
                         Dwell_Time = 0
+                    Else
+                        Max_Velo_Time = 0
+                        Accel_Time = (Travel_Time - Max_Velo_Time) / 2
+                        Decel_Time = Accel_Time
+                        Accel = Velo / Accel_Time
+                        Decel = -Velo / Decel_Time
                     End If
                 End If
             End If
@@ -546,6 +554,7 @@ Partial Public Class MotorSizer_Dialog
                     Decel_Time = Accel_Time
                     Calc_Distance = 0.5 * Velo * (Max_Velo_Time + Travel_Time)
                     Accel = Velo / Accel_Time
+                    Decel = -Velo / Decel_Time
 
                     ' For the trapezoid, Tc above makes the distance match by construction, so
                     ' this check catches Tc > T (a negative ramp time). For the triangle it
@@ -612,7 +621,7 @@ Partial Public Class MotorSizer_Dialog
                     Calc_Time = Distance / Velo + Accel_Time
                     Max_Velo_Time = Travel_Time - 2 * Accel_Time
 
-                    If Abs(Calc_Time - Travel_Time) > 0.00005 Then
+                    If Abs(Calc_Time - Travel_Time) > 0.00005 Or Max_Velo_Time < 0 Then
                         If LanguageToolStripBtn.Text = "Chinese Version" Then
                             prompt.Text = "The entered distance is not consistent with entered velocity and entered time." & vbNewLine & _
                             "Pleae Enter Either two of the following" & vbNewLine & _
