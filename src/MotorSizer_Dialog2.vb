@@ -496,6 +496,11 @@ Partial Public Class MotorSizer_Dialog
                         Velocity = 0
                         TravelTime = 0
                         DwellTime = 0
+                    Else
+                        AccelerationTime = (TravelTime - MaxVelocityTime) / 2
+                        DecelerationTime = AccelerationTime
+                        Acceleration = Velocity / AccelerationTime
+                        Deceleration = -Velocity / DecelerationTime
                     End If
                 End If
             End If
@@ -635,9 +640,9 @@ Partial Public Class MotorSizer_Dialog
                     DecelerationTime = AccelerationTime
                     Dim temp = Distance / Velocity + AccelerationTime
                     MaxVelocityTime = TravelTime - (2 * AccelerationTime)
-                    ' Only the time implied by D/V + V/A is checked against TravelTime. Distance
-                    ' is then rewritten from the profile.
-                    If Math.Abs(temp - TravelTime) > 0.00005 Then
+                    ' The time implied by D/V + V/A is checked against TravelTime, and the ramps
+                    ' must leave no negative cruise. Distance is then rewritten from the profile.
+                    If Math.Abs(temp - TravelTime) > 0.00005 Or MaxVelocityTime < 0 Then
                         If (Me.LanguageToolStripBtn.Text = "Chinese Version") Then
                             Me.prompt.Text = "The entered distance is not consistent with entered velocity and entered time." & vbCrLf &
                         "Pleae Enter Either two of the following" & vbCrLf &
