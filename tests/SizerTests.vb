@@ -71,6 +71,20 @@ Public Class SizerTests
     End Sub
 
     <Fact>
+    Public Sub TriangleFromTimeDistanceAndAMatchingAcceleration()
+        WithSizer(Sub(sizer)
+                      EnterMove(sizer, velocity:="0", distance:="0.25", acceleration:="16")
+                      sizer.Triangle_RadioButton.Checked = True
+                      ' 0.25 m in 0.25 s is a triangle up to 2 m/s, so 16 m/s² matches: 0.125 s
+                      ' ramps of 5·16 + 10 = 90 N and -80 + 10 = -70 N, then 0.5 s of dwell.
+                      ' RMS = sqrt((90² + 70²)·0.125 / 0.75) = 46.5475 N.
+                      sizer.TravelTime_TextBox.Text = "0.25"
+                      Assert.Equal("90.00000", sizer.CalPeakForce_TextBox.Text)
+                      Assert.Equal("46.54750", sizer.CalRMSForce_TextBox.Text)
+                  End Sub)
+    End Sub
+
+    <Fact>
     Public Sub UnitsAreConvertedToMetres()
         WithSizer(Sub(sizer)
                       sizer.Label5.SelectedItem = "mm"

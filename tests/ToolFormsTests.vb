@@ -50,6 +50,28 @@ Public Class ToolFormsTests
     End Sub
 
     <Fact>
+    Public Sub SCurveTrapezoidWithALongCruise()
+        Dim form As New FrmSCurve()
+        Dim messages = DismissDialogs(Sub()
+                                          form.Show()
+                                          TypeCell(form.dgvAxisDesign, 0, "10")
+                                          form.TabControl1.SelectedIndex = 1
+                                          form.cbVelocityTriangularProfile.SelectedIndex = 0
+                                          TypeCell(form.dgvVelocityProfile1, 0, "1")
+                                          TypeCell(form.dgvVelocityProfile1, 1, "3")
+                                          TypeCell(form.dgvVelocityProfile1, 2, "2.5")
+                                      End Sub)
+        ' 2.5 m at 1 m/s in 3 s: 0.5 s ramps of 0.25 m each and a 2 s cruise of 2 m.
+        Assert.Equal({0.25, 2.0, 0.25}, {4, 11, 18}.Select(Function(r) CDbl(form.dgvVelocityProfile2.Rows(r).Cells(2).Value)).ToArray())
+        ' The velocity curve runs forward in time: braking follows the cruise.
+        Dim times = form.ZedGraphControl_Vel.GraphPane.CurveList(0).Points
+        Dim backwards = Enumerable.Range(352, times.Count - 352).Where(Function(i) times(i).X < times(i - 1).X).ToArray()
+        Assert.Empty(backwards)
+        Assert.Empty(messages)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub SCurveBoxOpensTheToolOnceAndClears()
         Dim sizer = MyProject.Forms.MotorSizer_Dialog
         sizer.Show()
