@@ -486,6 +486,10 @@ Partial Public Class MotorSizer_Dialog
                             velocity_var = 0
                             time_var = 0
                             Dwell_Time_var = 0
+                        Else
+                            Acc_Time_var = time_var / 2
+                            Dec_Time_var = Acc_Time_var
+                            ConstVel_Time_var = 0
                         End If
                     End If
                 End If
@@ -582,7 +586,7 @@ Partial Public Class MotorSizer_Dialog
                         time_temp = distance_var / velocity_var + Acc_Time_var
                         ConstVel_Time_var = time_var - 2 * Acc_Time_var
                         ' The entered time must match d/v + v/a within 0.00005 s.
-                        If Abs(time_temp - time_var) > (0.00005) Then
+                        If Abs(time_temp - time_var) > (0.00005) Or (ConstVel_Time_var < 0) Then
                             If LanguageToolStripBtn.Text = "Chinese Version" Then
                                 prompt.Text = "The entered distance is not consistent with entered velocity and entered time." + Chr(13) + Chr(10) + "Pleae Enter Either two of the following" + Chr(13) + Chr(10) + "1. Velocity" + Chr(13) + Chr(10) + "2. Travel Time" + Chr(13) + Chr(10) + "3. Travel Distance"
                             Else
