@@ -522,6 +522,10 @@ Partial Public Class MotorSizer_Dialog
                             tias_var = 0
                             tc_trav = 0
                             dwell_trav = 0
+                        Else
+                            vel_var = tc_trav / 2
+                            dac_var = vel_var
+                            vel2_var = 0
                         End If
                     End If
                 End If
@@ -623,7 +627,7 @@ Partial Public Class MotorSizer_Dialog
                         ' Entered time must match d / v + v / a within 0.00005.
                         Dim tc_calc As Double = dis_var / tias_var + vel_var
                         vel2_var = tc_trav - 2 * vel_var
-                        If (Abs(tc_calc - tc_trav) > 0.00005) Then
+                        If (Abs(tc_calc - tc_trav) > 0.00005 Or vel2_var < 0) Then
                             If LanguageToolStripBtn.Text = "Chinese Version" Then
                                 prompt.Text = "The entered distance is not consistent with entered velocity and entered time." & vbNewLine & "Pleae Enter Either two of the following" & vbNewLine & "1. Velocity" & vbNewLine & "2. Travel Time" & vbNewLine & "3. Travel Distance"
                             Else
