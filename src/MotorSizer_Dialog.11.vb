@@ -12,26 +12,26 @@ Partial Public Class MotorSizer_Dialog
 
         notcommand3 = False
 
-        Dim Acceleration, AccTime, JerkValue As Double
+        Dim Acceleration, AccTime, Ambient As Double
         Dim ThirdRule As Boolean
         Dim Deceleration As Double
-        Dim ExtraFlag2 As Boolean
+        Dim Direction As Boolean
         Dim Distance, DwellTime, DecForce, FrictionForce, LoadMass, MaxVelocity As Double
         Dim MaxVelocityIndex As Integer
-        Dim ConstTime, ExtraValue As Double
+        Dim ConstTime, MotorType As Double
         Dim ProfileOption As Integer
         Dim Angle, ExternalForce As Double
         Dim RatioEnabled As Boolean
         Dim AccelRatio, SumDistance, SumDwell, SumForceSq, AllTotalTime As Double
         Dim Trapezoidal As Boolean
         Dim TravelTime As Double
-        Dim ExtraFlag1 As Boolean
+        Dim Triangle As Boolean
         Dim LargeRoot, SmallRoot, Velocity As Double
 
         Dim QuadA As Double
         Dim Acc_Arr() As Double
         Dim AccForce As Double
-        Dim AccTime_Arr(), Jerk_Arr() As Double
+        Dim AccTime_Arr(), Ambient_Arr() As Double
         Dim QuadB, QuadC, CalcDistance, CalcTime As Double
         Dim checker As Integer = 0
         Dim ConstForce, DecForce2, DecTime As Double
@@ -50,7 +50,7 @@ Partial Public Class MotorSizer_Dialog
         Dim ExtForce_Arr(saveInfoLength) As Double
         Dim PeakForce As Double
         Dim PeakForce_Arr(saveInfoLength) As Double
-        ReDim Jerk_Arr(saveInfoLength)
+        ReDim Ambient_Arr(saveInfoLength)
         Dim RmsForce As Double
         Dim graphicsH As Graphics
         Dim TotalTime As Double
@@ -96,7 +96,7 @@ Partial Public Class MotorSizer_Dialog
         ' extra input.
         For i = 0 To saveInfoLength
 
-            Get_TextBox_Data(Velocity, TravelTime, Distance, Acceleration, Deceleration, DwellTime, LoadMass, FrictionForce, JerkValue, ProfileOption, Trapezoidal, ExtraFlag1, Angle, AccelRatio, ExtraValue, ExtraFlag2, ThirdRule, RatioEnabled, ExternalForce, param(i))
+            Get_TextBox_Data(Velocity, TravelTime, Distance, Acceleration, Deceleration, DwellTime, LoadMass, FrictionForce, Ambient, ProfileOption, Trapezoidal, Triangle, Angle, AccelRatio, MotorType, Direction, ThirdRule, RatioEnabled, ExternalForce, param(i))
             Check_TextBox(checker, param(i))
 
             If checker = 1 Then
@@ -701,8 +701,9 @@ Partial Public Class MotorSizer_Dialog
                 FrictionForce = 0
             End If
 
-            ' Rounding to four decimals (three for jerk) happens only after the forces are
-            ' computed, so forces come from unrounded values while the arrays hold rounded ones.
+            ' Rounding to four decimals (three for the ambient temperature) happens only after the
+            ' forces are computed, so forces come from unrounded values while the arrays hold
+            ' rounded ones.
             ' DecTime is reset to the rounded AccTime so the two stay equal.
             TravelTime = Math.Round(TravelTime, 4)
             Distance = Math.Round(Distance, 4)
@@ -717,7 +718,7 @@ Partial Public Class MotorSizer_Dialog
             PeakForce = Math.Round(PeakForce, 4)
             RmsForce = Math.Round(RmsForce, 4)
             TotalTime = Math.Round(TotalTime, 4)
-            JerkValue = Math.Round(JerkValue, 3)
+            Ambient = Math.Round(Ambient, 3)
             ExternalForce = Math.Round(ExternalForce, 4)
 
             Mass_Arr(i) = LoadMass
@@ -732,7 +733,7 @@ Partial Public Class MotorSizer_Dialog
             PeakForce_Arr(i) = PeakForce
             Distance_Arr(i) = Distance
             GravityForce_Arr(i) = GravityForce
-            Jerk_Arr(i) = JerkValue
+            Ambient_Arr(i) = Ambient
             DecForce_Arr(i) = DecForce
             ExtForce_Arr(i) = ExternalForce
 

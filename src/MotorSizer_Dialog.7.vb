@@ -39,8 +39,8 @@ Partial Public Class MotorSizer_Dialog
         Dim acceldecel As Boolean
         Dim Accdec_given As Boolean
         Dim prelints_given As Boolean
-        Dim Velocity1 As Double
-        Dim acceleration1 As Double
+        Dim AccelRatio As Double
+        Dim MotorType As Double
 
         'Calculated internally by program
         Dim peakforce As Double
@@ -54,7 +54,7 @@ Partial Public Class MotorSizer_Dialog
         Dim avgFrictionacc As Double
         Dim Given_Sections As Integer
 
-        Get_TextBox_Data(Velocity, Time_Travel_Total, totalDistance, Acceleration, Deceleration, Dwell_Time, Mass, Friction, Ambient, Part, acceldecel, Accdec_given, Inclination, Velocity1, acceleration1, VertLift, reverse_bool, prelints_given, Opposing, param)
+        Get_TextBox_Data(Velocity, Time_Travel_Total, totalDistance, Acceleration, Deceleration, Dwell_Time, Mass, Friction, Ambient, Part, acceldecel, Accdec_given, Inclination, AccelRatio, MotorType, VertLift, reverse_bool, prelints_given, Opposing, param)
 
         ' Inclination is formatted before any validation, so it is reported even when the other
         ' inputs are rejected.

@@ -42,7 +42,7 @@ Partial Public Class MotorSizer_Dialog
         NullTextBoxToZero()
 
         Dim Test As Integer = 0
-        Dim Opposing_force As Double = 0
+        Dim Incline_Force As Double = 0
 
         Dim Velocity As Double
         Dim MaxVelocityTime As Double
@@ -60,12 +60,12 @@ Partial Public Class MotorSizer_Dialog
         Dim AccDece_Dist As Double
 
         Dim Mass As Double
-        Dim Ambient_Temp As Double
-        Dim Efficiency As Double
+        Dim Opposing As Double
+        Dim Ambient As Double
         Dim MountingAngle As Double
         Dim Friction As Double
 
-        Get_TextBox_Data(Velocity, TravelTime, Distance, Acceleration, Deceleration, DwellTime, Mass, Friction, Efficiency, MountingAngle, Ambient_Temp)
+        Get_TextBox_Data(Velocity, TravelTime, Distance, Acceleration, Deceleration, DwellTime, Mass, Friction, Ambient, MountingAngle, Opposing)
 
         Check_TextBox(Test)
         Dim Forcedown As Double
@@ -764,19 +764,19 @@ Partial Public Class MotorSizer_Dialog
         TotalTime = TravelTime + DwellTime
         ' This is the gravity component along the axis, with MountingAngle in degrees: 0 gives
         ' none and 90 the full weight. Example: 10 kg at 30 degrees gives 10*9.81*0.5 = 49.05.
-        Opposing_force = Mass * 9.81 * Math.Sin((MountingAngle Mod 360) / 360 * 2 * Math.PI)
+        Incline_Force = Mass * 9.81 * Math.Sin((MountingAngle Mod 360) / 360 * 2 * Math.PI)
 
 
         If Velocity <> 0 And trapezoid = 1 Then
 
             ' Forceup acts while accelerating and Forcedown while decelerating. Friction,
-            ' Opposing_force and Ambient_Temp add to both, and the peak is the larger magnitude.
-            Forceup = Mass * Acceleration + Friction + Opposing_force + Ambient_Temp
-            Forcedown = -Mass * Acceleration + Friction + Opposing_force + Ambient_Temp
+            ' Incline_Force and Opposing add to both, and the peak is the larger magnitude.
+            Forceup = Mass * Acceleration + Friction + Incline_Force + Opposing
+            Forcedown = -Mass * Acceleration + Friction + Incline_Force + Opposing
             PeakCurrent_Down_Stroke = Forcedown   '' for Ball Screw Pre-load of friction
             PeakCurrent = Math.Max(Math.Abs(Forceup), Math.Abs(PeakCurrent_Down_Stroke))
-            Force_Constant = Friction + Opposing_force + Ambient_Temp
-            Force_Dwell = Opposing_force + Ambient_Temp
+            Force_Constant = Friction + Incline_Force + Opposing
+            Force_Dwell = Incline_Force + Opposing
             ' RMS weights each phase's squared force by its duration. Deceleration uses
             ' AccelerationTime because the ramps are equal, and the dwell force leaves out
             ' friction. Example: m=10, A=10, Friction=5, the rest 0, and each phase 0.1. Then
@@ -784,10 +784,10 @@ Partial Public Class MotorSizer_Dialog
             ' sqrt((11025+25+9025)*0.1/0.4), about 70.84, and the peak is 105.
             Force_RMS = Math.Sqrt((Forceup * Forceup * AccelerationTime + Force_Constant * Force_Constant * MaxVelocityTime + PeakCurrent_Down_Stroke * PeakCurrent_Down_Stroke * AccelerationTime + Force_Dwell * Force_Dwell * DwellTime) / TotalTime)
         ElseIf Velocity <> 0 And trapezoid = 0 Then
-            Forceup = Mass * Acceleration + Friction + Opposing_force + Ambient_Temp
-            Forcedown = -Mass * Acceleration + Friction + Opposing_force + Ambient_Temp
+            Forceup = Mass * Acceleration + Friction + Incline_Force + Opposing
+            Forcedown = -Mass * Acceleration + Friction + Incline_Force + Opposing
             PeakCurrent_Down_Stroke = Forcedown   '' for Ball Screw Pre-load of friction
-            Force_Dwell = Opposing_force + Ambient_Temp
+            Force_Dwell = Incline_Force + Opposing
             PeakCurrent = Math.Max(Math.Abs(Forceup), Math.Abs(PeakCurrent_Down_Stroke))
             ' This matches the trapezoid case without the cruise term, since cruise time is zero.
             Force_RMS = Math.Sqrt((Forceup * Forceup * AccelerationTime + PeakCurrent_Down_Stroke * PeakCurrent_Down_Stroke * AccelerationTime + Force_Dwell * Force_Dwell * DwellTime) / TotalTime)
@@ -816,12 +816,12 @@ Partial Public Class MotorSizer_Dialog
         DwellTime = Math.Round(DwellTime, 4)
         Mass = Math.Round(Mass, 4)
         Friction = Math.Round(Friction, 4)
-        Ambient_Temp = Math.Round(Ambient_Temp, 4)
+        Opposing = Math.Round(Opposing, 4)
         PeakCurrent = Math.Round(PeakCurrent, 4)
         Force_RMS = Math.Round(Force_RMS, 4)
         TotalTime = Math.Round(TotalTime, 4)
 
-        Efficiency = Math.Round(Efficiency, 3)
+        Ambient = Math.Round(Ambient, 3)
 
         If Me.Motor_Type_ComboBox.Text = "DDR" Then
             ' For DDR, Distance is taken as radians: the distance box shows degrees and TextBox2
@@ -846,11 +846,9 @@ Partial Public Class MotorSizer_Dialog
         Me.CalPeakForce_TextBox.Text = PeakCurrent.ToString("0.00000")
         Me.CalRMSForce_TextBox.Text = Force_RMS.ToString("0.00000")
         Me.CalTotalTime_TextBox.Text = TotalTime.ToString("0.00000")
-        ' CalAmbient_TextBox receives Efficiency, and CalOpposing_TextBox below receives
-        ' Ambient_Temp.
-        Me.CalAmbient_TextBox.Text = Efficiency.ToString("0.00000")
+        Me.CalAmbient_TextBox.Text = Ambient.ToString("0.00000")
         Me.CalStroke_TextBox.Text = Stroke_TextBox.Text
-        Me.CalOpposing_TextBox.Text = Ambient_Temp.ToString("0.00000")
+        Me.CalOpposing_TextBox.Text = Opposing.ToString("0.00000")
 
         If Me.notcommand2 Then
             ' currProf must be a valid index into saveStateArr, or the ArrayList indexer throws
@@ -885,7 +883,7 @@ Partial Public Class MotorSizer_Dialog
         D2evice.Clear(myColor)
         D2evice.Dispose()        'Free Resoureces
 
-        Draw_ForcePic(Mass, Acceleration, Friction, Ambient_Temp, AccelerationTime, MaxVelocityTime, TravelTime, TotalTime, PeakCurrent, Forcedown, Opposing_force)
+        Draw_ForcePic(Mass, Acceleration, Friction, Opposing, AccelerationTime, MaxVelocityTime, TravelTime, TotalTime, PeakCurrent, Forcedown, Incline_Force)
 
         notcommand = True
 
