@@ -11,7 +11,7 @@ Partial Public Class FrmSCurve
     ''' again (Mono raises it even for an unchanged value), so only an input cell recalculates.
     ''' </summary>
     Private Sub dgvVelocityProfile1_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvVelocityProfile1.CellValueChanged, dgvVelocityProfile2.CellValueChanged
-        Dim timeCal, totalDistanc, cycleTimeCal, distance, velocity, accel_time, decel_time, dwellTime, enteredDwellTime, accel_distance, dwell_distance, acceleration, deceleration, APPAngle, load_mass As Double
+        Dim timeCal, calcTime, cycleTimeCal, distance, velocity, accel_time, decel_time, cruiseTime, enteredDwellTime, accel_distance, dwell_distance, acceleration, deceleration, APPAngle, load_mass As Double
         Dim case1 As New Integer
         Dim No_of_Variables_entered As Integer
         Dim Solve_Eq_A, Solve_Eq_B, Solve_Eq_C, Solution_X1, Solution_X2, Soln As Double
@@ -84,7 +84,7 @@ Partial Public Class FrmSCurve
                     prompt.BackColor = Color.FromArgb(192, 255, 255)
                     accel_time = 0
                     decel_time = 0
-                    dwellTime = 0
+                    cruiseTime = 0
                     accel_distance = 0
                     acceleration = 0
                     deceleration = 0
@@ -96,7 +96,7 @@ Partial Public Class FrmSCurve
                     timeCal = 2 * velocity / acceleration
                     accel_time = timeCal / 2
                     decel_time = accel_time
-                    dwellTime = 0
+                    cruiseTime = 0
                     distance = 0.5 * velocity * timeCal
                     prompt.Text = ""
                     prompt.BackColor = Color.White
@@ -105,7 +105,7 @@ Partial Public Class FrmSCurve
                     prompt.BackColor = Color.FromArgb(192, 255, 255)
                     accel_time = 0
                     decel_time = 0
-                    dwellTime = 0
+                    cruiseTime = 0
                     accel_distance = 0
                     acceleration = 0
                     deceleration = 0
@@ -120,7 +120,7 @@ Partial Public Class FrmSCurve
                     prompt.BackColor = Color.FromArgb(192, 255, 255)
                     accel_time = 0
                     decel_time = 0
-                    dwellTime = 0
+                    cruiseTime = 0
                     accel_distance = 0
                     acceleration = 0
                     deceleration = 0
@@ -132,7 +132,7 @@ Partial Public Class FrmSCurve
                     velocity = acceleration * timeCal / 2
                     accel_time = timeCal / 2
                     decel_time = accel_time
-                    dwellTime = 0
+                    cruiseTime = 0
                     distance = 0.5 * velocity * timeCal
                     prompt.Text = ""
                     prompt.BackColor = Color.White
@@ -141,7 +141,7 @@ Partial Public Class FrmSCurve
                     prompt.BackColor = Color.FromArgb(192, 255, 255)
                     accel_time = 0
                     decel_time = 0
-                    dwellTime = 0
+                    cruiseTime = 0
                     accel_distance = 0
                     acceleration = 0
                     deceleration = 0
@@ -156,7 +156,7 @@ Partial Public Class FrmSCurve
                     prompt.BackColor = Color.FromArgb(192, 255, 255)
                     accel_time = 0
                     decel_time = 0
-                    dwellTime = 0
+                    cruiseTime = 0
                     accel_distance = 0
                     acceleration = 0
                     deceleration = 0
@@ -170,7 +170,7 @@ Partial Public Class FrmSCurve
                     timeCal = 2 * velocity / acceleration
                     accel_time = timeCal / 2
                     decel_time = accel_time
-                    dwellTime = 0
+                    cruiseTime = 0
                     prompt.Text = ""
                     prompt.BackColor = Color.White
                 Else
@@ -178,7 +178,7 @@ Partial Public Class FrmSCurve
                     prompt.BackColor = Color.FromArgb(192, 255, 255)
                     accel_time = 0
                     decel_time = 0
-                    dwellTime = 0
+                    cruiseTime = 0
                     accel_distance = 0
                     acceleration = 0
                     deceleration = 0
@@ -190,20 +190,20 @@ Partial Public Class FrmSCurve
             Case 3
                 If acceleration = 0 Then
                     If No_of_Variables_entered = 1 Then
-                        ' Index 0 splits the move into equal thirds: dwell T/3 and accel and decel
-                        ' time T/3 each. Example: T 3, v 2 gives dwell 1, accel time 1,
+                        ' Index 0 splits the move into equal thirds: cruise T/3 and accel and decel
+                        ' time T/3 each. Example: T 3, v 2 gives cruise 1, accel time 1,
                         ' acceleration 2 and distance 0.5 * 2 * (1 + 3) = 4.
-                        dwellTime = timeCal / 3
+                        cruiseTime = timeCal / 3
                     ElseIf No_of_Variables_entered = 0 Then
-                        ' Any other index gives a triangular move with no dwell, so accel time is
+                        ' Any other index gives a triangular move with no cruise, so accel time is
                         ' T/2 and distance is 0.5 * v * T.
-                        dwellTime = 0
+                        cruiseTime = 0
                     End If
-                    accel_time = (timeCal - dwellTime) / 2
+                    accel_time = (timeCal - cruiseTime) / 2
                     decel_time = accel_time
                     acceleration = velocity / accel_time
                     deceleration = -velocity / decel_time
-                    distance = 0.5 * velocity * (dwellTime + timeCal)
+                    distance = 0.5 * velocity * (cruiseTime + timeCal)
                     prompt.Text = ""
                     prompt.BackColor = Color.White
                 Else
@@ -211,15 +211,15 @@ Partial Public Class FrmSCurve
                         accel_time = velocity / acceleration
                         decel_time = accel_time
                         ' Here the accel time is fixed by v/a, and whatever travel time remains
-                        ' becomes dwell. Example: v 2, a 1, T 3 gives accel time 2 and dwell -1,
+                        ' becomes cruise. Example: v 2, a 1, T 3 gives accel time 2 and cruise -1,
                         ' so the velocity cannot be reached within T.
-                        dwellTime = timeCal - (accel_time + decel_time)
-                        If (dwellTime < 0) Then
+                        cruiseTime = timeCal - (accel_time + decel_time)
+                        If (cruiseTime < 0) Then
                             prompt.Text = "The entered velocity can't be achieved with entered acceleration."
                             prompt.BackColor = Color.FromArgb(192, 255, 255)
                             accel_time = 0
                             decel_time = 0
-                            dwellTime = 0
+                            cruiseTime = 0
                             accel_distance = 0
                             acceleration = 0
                             deceleration = 0
@@ -229,10 +229,10 @@ Partial Public Class FrmSCurve
                             enteredDwellTime = 0
                         Else
                             deceleration = -acceleration
-                            distance = 0.5 * velocity * (dwellTime + timeCal)
+                            distance = 0.5 * velocity * (cruiseTime + timeCal)
                         End If
                     Else
-                        dwellTime = 0
+                        cruiseTime = 0
                         distance = 0.5 * velocity * timeCal
                         cycleTimeCal = 2 * velocity / acceleration
                         ' For a triangular move with a given acceleration, T must equal 2v/a
@@ -242,7 +242,7 @@ Partial Public Class FrmSCurve
                             prompt.BackColor = Color.FromArgb(192, 255, 255)
                             accel_time = 0
                             decel_time = 0
-                            dwellTime = 0
+                            cruiseTime = 0
                             accel_distance = 0
                             acceleration = 0
                             deceleration = 0
@@ -251,7 +251,7 @@ Partial Public Class FrmSCurve
                             timeCal = 0
                             enteredDwellTime = 0
                         Else
-                            accel_time = (timeCal - dwellTime) / 2
+                            accel_time = (timeCal - cruiseTime) / 2
                             decel_time = accel_time
                             acceleration = velocity / accel_time
                             deceleration = -velocity / decel_time
@@ -265,14 +265,14 @@ Partial Public Class FrmSCurve
                 If acceleration = 0 Then
                     If No_of_Variables_entered = 1 Then
                         ' With the thirds split, d = v * 2T/3, so T = 1.5 * d/v. Example: d 4, v 2
-                        ' gives T 3 and dwell 1.
+                        ' gives T 3 and cruise 1.
                         timeCal = 1.5 * distance / velocity
-                        dwellTime = timeCal / 3
+                        cruiseTime = timeCal / 3
                     Else
                         timeCal = 2 * distance / velocity
-                        dwellTime = 0
+                        cruiseTime = 0
                     End If
-                    accel_time = (timeCal - dwellTime) / 2
+                    accel_time = (timeCal - cruiseTime) / 2
                     decel_time = accel_time
                     acceleration = velocity / accel_time
                     deceleration = -velocity / decel_time
@@ -285,14 +285,14 @@ Partial Public Class FrmSCurve
                         ' The travel time that fits the distance is d/v + ta, because the two
                         ' ramps together lose one accel time's worth of full-speed travel.
                         timeCal = distance / velocity + accel_time
-                        dwellTime = timeCal - 2 * accel_time
+                        cruiseTime = timeCal - 2 * accel_time
 
-                        If (dwellTime < 0) Then
+                        If (cruiseTime < 0) Then
                             prompt.Text = "The entered velocity can't be achieved with entered acceleration."
                             prompt.BackColor = Color.FromArgb(192, 255, 255)
                             accel_time = 0
                             decel_time = 0
-                            dwellTime = 0
+                            cruiseTime = 0
                             accel_distance = 0
                             acceleration = 0
                             deceleration = 0
@@ -302,7 +302,7 @@ Partial Public Class FrmSCurve
                             enteredDwellTime = 0
                         End If
                     Else
-                        dwellTime = 0
+                        cruiseTime = 0
                         timeCal = 2 * distance / velocity
                         cycleTimeCal = 2 * velocity / acceleration
                         If Math.Abs(timeCal - cycleTimeCal) > 0.00005 Then
@@ -310,7 +310,7 @@ Partial Public Class FrmSCurve
                             prompt.BackColor = Color.FromArgb(192, 255, 255)
                             accel_time = 0
                             decel_time = 0
-                            dwellTime = 0
+                            cruiseTime = 0
                             accel_distance = 0
                             acceleration = 0
                             deceleration = 0
@@ -319,7 +319,7 @@ Partial Public Class FrmSCurve
                             timeCal = 0
                             enteredDwellTime = 0
                         Else
-                            accel_time = (timeCal - dwellTime) / 2
+                            accel_time = (timeCal - cruiseTime) / 2
                             decel_time = accel_time
 
                             acceleration = velocity / accel_time
@@ -332,15 +332,15 @@ Partial Public Class FrmSCurve
             Case 6
                 If acceleration = 0 Then
                     If No_of_Variables_entered = 1 Then
-                        dwellTime = timeCal / 3
+                        cruiseTime = timeCal / 3
                     Else
-                        dwellTime = 0
+                        cruiseTime = 0
                     End If
-                    accel_time = (timeCal - dwellTime) / 2
+                    accel_time = (timeCal - cruiseTime) / 2
                     decel_time = accel_time
-                    ' This inverts d = 0.5 * v * (dwell + T). Example: d 4, T 3 with thirds gives
-                    ' dwell 1 and v = 8/4 = 2.
-                    velocity = (2 * distance) / (dwellTime + timeCal)
+                    ' This inverts d = 0.5 * v * (cruise + T). Example: d 4, T 3 with thirds gives
+                    ' cruise 1 and v = 8/4 = 2.
+                    velocity = (2 * distance) / (cruiseTime + timeCal)
                     acceleration = velocity / accel_time
                     deceleration = -velocity / decel_time
                     prompt.Text = ""
@@ -368,13 +368,13 @@ Partial Public Class FrmSCurve
                             velocity = Solution_X2
                             accel_time = Soln2
                         Else
-                            ' When both roots are usable, the first root is kept unless its dwell
+                            ' When both roots are usable, the first root is kept unless its cruise
                             ' T - 2*ta comes out negative. In that case the second root is used.
-                            dwellTime = timeCal - 2 * Soln
+                            cruiseTime = timeCal - 2 * Soln
                             velocity = Solution_X1
                             accel_time = Soln
-                            If (dwellTime < 0) Then
-                                dwellTime = timeCal - 2 * Soln2
+                            If (cruiseTime < 0) Then
+                                cruiseTime = timeCal - 2 * Soln2
                                 velocity = Solution_X2
                                 accel_time = Soln2
                             End If
@@ -391,7 +391,7 @@ Partial Public Class FrmSCurve
                             prompt.BackColor = Color.FromArgb(192, 255, 255)
                             accel_time = 0
                             decel_time = 0
-                            dwellTime = 0
+                            cruiseTime = 0
                             accel_distance = 0
                             acceleration = 0
                             deceleration = 0
@@ -409,7 +409,7 @@ Partial Public Class FrmSCurve
                     prompt.BackColor = Color.FromArgb(192, 255, 255)
                     accel_time = 0
                     decel_time = 0
-                    dwellTime = 0
+                    cruiseTime = 0
                     accel_distance = 0
                     acceleration = 0
                     deceleration = 0
@@ -422,7 +422,7 @@ Partial Public Class FrmSCurve
                     prompt.BackColor = Color.FromArgb(192, 255, 255)
                     accel_time = 0
                     decel_time = 0
-                    dwellTime = 0
+                    cruiseTime = 0
                     accel_distance = 0
                     acceleration = 0
                     deceleration = 0
@@ -434,18 +434,18 @@ Partial Public Class FrmSCurve
             Case 7
                 If acceleration = 0 Then 'only velocity, distance and time are available. Hence acceleration need to be calcuated
                     If No_of_Variables_entered = 1 Then
-                        ' From d = 0.5 * v * (dwell + T), dwell = 2d/v - T. Example: d 4, v 2, T 3
-                        ' gives dwell 1 and accel time 1. A negative result means the distance
+                        ' From d = 0.5 * v * (cruise + T), cruise = 2d/v - T. Example: d 4, v 2, T 3
+                        ' gives cruise 1 and accel time 1. A negative result means the distance
                         ' cannot be covered at that velocity within T.
-                        dwellTime = (2 * distance / velocity) - timeCal 'take this step to calculate the t2
+                        cruiseTime = (2 * distance / velocity) - timeCal 'take this step to calculate the t2
                     Else
-                        dwellTime = 0
+                        cruiseTime = 0
                     End If
 
-                    If dwellTime >= 0 Then
-                        accel_time = (timeCal - dwellTime) / 2
+                    If cruiseTime >= 0 Then
+                        accel_time = (timeCal - cruiseTime) / 2
                         decel_time = accel_time
-                        accel_distance = 0.5 * velocity * (dwellTime + timeCal)
+                        accel_distance = 0.5 * velocity * (cruiseTime + timeCal)
                         'Solve for initial acceleration
                         acceleration = velocity / accel_time
 
@@ -454,7 +454,7 @@ Partial Public Class FrmSCurve
                             prompt.BackColor = Color.FromArgb(192, 255, 255)
                             accel_time = 0
                             decel_time = 0
-                            dwellTime = 0
+                            cruiseTime = 0
                             accel_distance = 0
                             acceleration = 0
                             deceleration = 0
@@ -469,7 +469,7 @@ Partial Public Class FrmSCurve
                         prompt.BackColor = Color.FromArgb(192, 255, 255)
                         accel_time = 0
                         decel_time = 0
-                        dwellTime = 0
+                        cruiseTime = 0
                         accel_distance = 0
                         acceleration = 0
                         deceleration = 0
@@ -482,18 +482,18 @@ Partial Public Class FrmSCurve
                     If No_of_Variables_entered = 1 Then
                         accel_time = velocity / acceleration
                         decel_time = accel_time
-                        ' totalDistanc holds a time here, not a distance. From d = v * (T - ta),
+                        ' From d = v * (T - ta),
                         ' the travel time that fits is d/v + ta, and this is compared with the
                         ' entered travel time.
-                        totalDistanc = distance / velocity + accel_time
-                        dwellTime = timeCal - 2 * accel_time
+                        calcTime = distance / velocity + accel_time
+                        cruiseTime = timeCal - 2 * accel_time
 
-                        If (Math.Abs(totalDistanc - timeCal) > 0.00005) Then
+                        If (Math.Abs(calcTime - timeCal) > 0.00005) Then
                             prompt.Text = "The entered distance is not consistent with entered velocity and entered time." + vbCrLf + "Pleae Enter Either two of the following" + vbCrLf + "1. Velocity" + vbCrLf + "2. Travel Time" + vbCrLf + "3. Travel Distance"
                             prompt.BackColor = Color.FromArgb(192, 255, 255)
                             accel_time = 0
                             decel_time = 0
-                            dwellTime = 0
+                            cruiseTime = 0
                             accel_distance = 0
                             acceleration = 0
                             deceleration = 0
@@ -503,12 +503,12 @@ Partial Public Class FrmSCurve
                             enteredDwellTime = 0
                         Else
                             deceleration = -acceleration
-                            distance = 0.5 * velocity * (dwellTime + timeCal)
+                            distance = 0.5 * velocity * (cruiseTime + timeCal)
                             prompt.Text = ""
                             prompt.BackColor = Color.White
                         End If
                     Else
-                        dwellTime = 0
+                        cruiseTime = 0
                         Dim total_distance As Double = (0.5 * velocity * timeCal)
                         cycleTimeCal = 2 * velocity / acceleration
                         If Math.Abs(timeCal - cycleTimeCal) > 0.00005 Or Math.Abs(total_distance - distance) > 0.00005 Then
@@ -516,7 +516,7 @@ Partial Public Class FrmSCurve
                             prompt.BackColor = Color.FromArgb(192, 255, 255)
                             accel_time = 0
                             decel_time = 0
-                            dwellTime = 0
+                            cruiseTime = 0
                             accel_distance = 0
                             acceleration = 0
                             deceleration = 0
@@ -525,7 +525,7 @@ Partial Public Class FrmSCurve
                             timeCal = 0
                             enteredDwellTime = 0
                         Else
-                            accel_time = (timeCal - dwellTime) / 2
+                            accel_time = (timeCal - cruiseTime) / 2
                             decel_time = accel_time
                             acceleration = velocity / accel_time
                             deceleration = -velocity / decel_time
@@ -537,7 +537,7 @@ Partial Public Class FrmSCurve
         End Select
 
         ' Results go to column 2, and column 1 keeps what the user typed. The dwell field always
-        ' gets the entered dwell. The computed dwell shows up only as row 9 of the segment table.
+        ' gets the entered dwell. The computed cruise shows up only as row 9 of the segment table.
         If cbVelocityTriangularProfile.SelectedIndex = 0 Then
             If dgvVelocityProfile1.Rows.Count > 6 Then
                 m_loadParam.loadVelocity = velocity
@@ -570,7 +570,7 @@ Partial Public Class FrmSCurve
                 dgvVelocityProfile1.Rows(2).Cells(2).Value = distance
 
                 ' The triangular branch has no accel or decel time rows, so both are taken as half
-                ' the travel time, matching a dwell of 0.
+                ' the travel time, matching a cruise of 0.
                 m_loadParam.loadAccTime = timeCal / 2
                 m_loadParam.loadDecTime = timeCal / 2
 

@@ -207,7 +207,7 @@ Partial Public Class MotorSizer_Dialog
         notcommand = False
 
         Dim AccelerationTime As Double
-        Dim DecelerationTime As Double
+        Dim Mass As Double
         Dim ErrorCode As Integer = 0
 
         ListBox_Recommend.Items.Clear()
@@ -218,23 +218,22 @@ Partial Public Class MotorSizer_Dialog
 
         Dim Distance As Double
         Dim Acce_Time As Double
-        Dim Dece_Time As Double
-        Dim Velo_Time As Double
+        Dim Deceleration As Double
+        Dim Dwell As Double
         Dim Accele As Double
         Dim Veloc As Double
         Dim Time As Double
-        ' Dwell_Time is the constant-velocity segment inside the move, so Time =
-        ' 2*AccelerationTime + Dwell_Time and Distance = 0.5*Veloc*(Dwell_Time + Time).
-        ' Dwell_Input is a separate value.
-        Dim Dwell_Time As Double
-        Dim Dwell_Input As Double
-        Dim MasTemp As Double
-        Dim Fric As Double
-        Dim Opp As Double
+        ' Cruise_Time is the constant-velocity segment inside the move, so Time =
+        ' 2*AccelerationTime + Cruise_Time and Distance = 0.5*Veloc*(Cruise_Time + Time).
+        Dim Cruise_Time As Double
+        Dim Friction As Double
+        Dim Ambient As Double
+        Dim MountingAngle As Double
+        Dim Opposing As Double
 
         Get_TextBox_Data(Veloc, Time, Distance,
-                         Accele, Dece_Time, Velo_Time, DecelerationTime,
-                         Dwell_Input, MasTemp, Fric, Opp)
+                         Accele, Deceleration, Dwell, Mass,
+                         Friction, Ambient, MountingAngle, Opposing)
 
         Check_TextBox(ErrorCode)
 
@@ -262,7 +261,7 @@ Partial Public Class MotorSizer_Dialog
                 Time = 2 * Veloc / Accele
                 AccelerationTime = Time / 2
                 Acce_Time = AccelerationTime
-                Dwell_Time = 0
+                Cruise_Time = 0
                 Distance = 0.5 * Veloc * Time
 
             Else
@@ -294,7 +293,7 @@ Partial Public Class MotorSizer_Dialog
                 Veloc = Accele * Time / 2
                 AccelerationTime = Time / 2
                 Acce_Time = AccelerationTime
-                Dwell_Time = 0
+                Cruise_Time = 0
                 Distance = 0.5 * Veloc * Time
 
             Else
@@ -327,7 +326,7 @@ Partial Public Class MotorSizer_Dialog
                 Time = 2 * Veloc / Accele
                 AccelerationTime = Time / 2
                 Acce_Time = AccelerationTime
-                Dwell_Time = 0
+                Cruise_Time = 0
             Else
                 If LanguageToolStripBtn.Text = "Chinese Version" Then
                     prompt.Text = "Please Enter Either Velocity or Travel Time or Acceleration"
@@ -345,18 +344,17 @@ Partial Public Class MotorSizer_Dialog
                 If trapezoid = 1 Then
                     ' Without acceleration the time is split into equal thirds. With T = 3 and V =
                     ' 1: cruise 1, ramps of 1, A = 1, D = 2.
-                    Dwell_Time = Time / 3
+                    Cruise_Time = Time / 3
                 ElseIf trapezoid = 0 Then
-                    Dwell_Time = 0
+                    Cruise_Time = 0
                 End If
-                AccelerationTime = (Time - Dwell_Time) / 2
+                AccelerationTime = (Time - Cruise_Time) / 2
                 Acce_Time = AccelerationTime
 
                 Accele = Veloc / AccelerationTime
-                ' Dece_Time receives a deceleration, the negated acceleration, not a time. The
-                ' same holds wherever it is set below.
-                Dece_Time = -Veloc / Acce_Time
-                Distance = 0.5 * Veloc * (Dwell_Time + Time)
+                ' Deceleration is the negated acceleration, wherever it is set below too.
+                Deceleration = -Veloc / Acce_Time
+                Distance = 0.5 * Veloc * (Cruise_Time + Time)
 
 
             Else
@@ -367,8 +365,8 @@ Partial Public Class MotorSizer_Dialog
                     ' V cannot be reached within T.
                     AccelerationTime = Veloc / Accele
                     Acce_Time = AccelerationTime
-                    Dwell_Time = Time - (AccelerationTime + Acce_Time)
-                    If Dwell_Time < 0 Then
+                    Cruise_Time = Time - (AccelerationTime + Acce_Time)
+                    If Cruise_Time < 0 Then
                         If LanguageToolStripBtn.Text = "Chinese Version" Then
                             prompt.Text = "The entered velocity can't be achieved with entered acceleration."
                         Else
@@ -380,12 +378,12 @@ Partial Public Class MotorSizer_Dialog
                         Return 2
                     End If
 
-                    Dece_Time = -Accele
-                    Distance = 0.5 * Veloc * (Dwell_Time + Time)
+                    Deceleration = -Accele
+                    Distance = 0.5 * Veloc * (Cruise_Time + Time)
                 Else
 
 
-                    Dwell_Time = 0
+                    Cruise_Time = 0
                     Distance = 0.5 * Veloc * Time
 
                     Dim CalTime As Double = 2 * Veloc / Accele
@@ -414,10 +412,10 @@ Partial Public Class MotorSizer_Dialog
                     End If
 
 
-                    AccelerationTime = (Time - Dwell_Time) / 2
+                    AccelerationTime = (Time - Cruise_Time) / 2
                     Acce_Time = AccelerationTime
                     Accele = Veloc / AccelerationTime
-                    Dece_Time = -Veloc / Acce_Time
+                    Deceleration = -Veloc / Acce_Time
 
                 End If
             End If
@@ -432,17 +430,17 @@ Partial Public Class MotorSizer_Dialog
                     ' 1, A = 1. These are Doubles, so a zero Veloc yields an infinite or NaN Time
                     ' rather than an exception.
                     Time = 1.5 * Distance / Veloc
-                    Dwell_Time = Time / 3
+                    Cruise_Time = Time / 3
 
                 Else
                     Time = 2 * Distance / Veloc
-                    Dwell_Time = 0
+                    Cruise_Time = 0
                 End If
 
-                AccelerationTime = (Time - Dwell_Time) / 2
+                AccelerationTime = (Time - Cruise_Time) / 2
                 Acce_Time = AccelerationTime
                 Accele = Veloc / AccelerationTime
-                Dece_Time = -Veloc / Acce_Time
+                Deceleration = -Veloc / Acce_Time
 
             ElseIf Accele <> 0 Then
 
@@ -453,8 +451,8 @@ Partial Public Class MotorSizer_Dialog
                     ' 2, V = 1 and A = 1: T = 3 and cruise 1. A negative cruise means the distance
                     ' is too short to reach V at this acceleration.
                     Time = Distance / Veloc + AccelerationTime
-                    Dwell_Time = Time - 2 * AccelerationTime
-                    If Dwell_Time < 0 Then
+                    Cruise_Time = Time - 2 * AccelerationTime
+                    If Cruise_Time < 0 Then
                         If LanguageToolStripBtn.Text = "Chinese Version" Then
                             prompt.Text = "The entered velocity can't be achieved with entered acceleration."
                         Else
@@ -469,7 +467,7 @@ Partial Public Class MotorSizer_Dialog
                 Else
 
 
-                    Dwell_Time = 0
+                    Cruise_Time = 0
                     ' A triangular move is fixed by D and V alone, with T = 2*D/V, so the given
                     ' acceleration must match 2*V/A to within 0.00005.
                     Time = 2 * Distance / Veloc
@@ -498,10 +496,10 @@ Partial Public Class MotorSizer_Dialog
                         Return 2
                     End If
 
-                    AccelerationTime = (Time - Dwell_Time) / 2
+                    AccelerationTime = (Time - Cruise_Time) / 2
                     Acce_Time = AccelerationTime
                     Accele = Veloc / Acce_Time
-                    Dece_Time = -Veloc / Acce_Time
+                    Deceleration = -Veloc / Acce_Time
                 End If
             End If
 
@@ -513,22 +511,22 @@ Partial Public Class MotorSizer_Dialog
                 If trapezoid = 1 Then
                     Dim Ratio As Double
                     If MotionType = 2 AndAlso Double.TryParse(TextBox8.Text, Ratio) AndAlso Ratio <> 0 Then
-                        Dwell_Time = Time * (1 - 2 / Ratio)
+                        Cruise_Time = Time * (1 - 2 / Ratio)
                     Else
-                        Dwell_Time = Time / 3
+                        Cruise_Time = Time / 3
                     End If
                 Else
-                    Dwell_Time = 0
+                    Cruise_Time = 0
                 End If
 
-                AccelerationTime = (Time - Dwell_Time) / 2
+                AccelerationTime = (Time - Cruise_Time) / 2
                 Acce_Time = AccelerationTime
 
-                ' The area gives V = 2*D/(Dwell_Time + T). With D = 2, T = 3 and cruise 1: V = 1,
+                ' The area gives V = 2*D/(Cruise_Time + T). With D = 2, T = 3 and cruise 1: V = 1,
                 ' ramps of 1, A = 1.
-                Veloc = 2 * Distance / (Dwell_Time + Time)
+                Veloc = 2 * Distance / (Cruise_Time + Time)
                 Accele = Veloc / AccelerationTime
-                Dece_Time = -Veloc / Acce_Time
+                Deceleration = -Veloc / Acce_Time
 
             Else
 
@@ -568,11 +566,11 @@ Partial Public Class MotorSizer_Dialog
                         Veloc = CalVeloc2
                         AccelerationTime = CalTime2
                     Else
-                        Dwell_Time = Time - 2 * CalTime1
+                        Cruise_Time = Time - 2 * CalTime1
                         Veloc = CalVeloc1
                         AccelerationTime = CalTime1
-                        If Dwell_Time < 0 Then
-                            Dwell_Time = Time - 2 * CalTime2
+                        If Cruise_Time < 0 Then
+                            Cruise_Time = Time - 2 * CalTime2
                             Veloc = CalVeloc2
                             AccelerationTime = CalTime2
                         End If
@@ -649,17 +647,17 @@ Partial Public Class MotorSizer_Dialog
                     ' With D, V and T all given, the cruise time is whatever makes the area match:
                     ' 2*D/V - T. With D = 2, V = 1 and T = 3 that is 1, giving ramps of 1 and A =
                     ' 1.
-                    Dwell_Time = 2 * Distance / Veloc - Time
+                    Cruise_Time = 2 * Distance / Veloc - Time
                 Else
-                    Dwell_Time = 0
+                    Cruise_Time = 0
                 End If
 
-                If Dwell_Time >= 0 Then
+                If Cruise_Time >= 0 Then
 
-                    AccelerationTime = (Time - Dwell_Time) / 2
+                    AccelerationTime = (Time - Cruise_Time) / 2
                     Acce_Time = AccelerationTime
 
-                    Dim CalDistance As Double = 0.5 * Veloc * (Dwell_Time + Time)
+                    Dim CalDistance As Double = 0.5 * Veloc * (Cruise_Time + Time)
                     Accele = Veloc / AccelerationTime
 
                     ' A cruise longer than T leaves a negative ramp time, and that case is
@@ -705,12 +703,12 @@ Partial Public Class MotorSizer_Dialog
                 If trapezoid = 1 Then
                     AccelerationTime = Veloc / Accele
                     Acce_Time = AccelerationTime
-                    ' CalDistance here is a time, D/V + V/A, and it is compared against the
-                    ' entered T. With D = 2, V = 1 and A = 1, only T = 3 passes.
-                    Dim CalDistance As Double = Distance / Veloc + AccelerationTime
-                    Dwell_Time = Time - 2 * AccelerationTime
+                    ' CalTime, D/V + V/A, is compared against the entered T. With D = 2, V = 1
+                    ' and A = 1, only T = 3 passes.
+                    Dim CalTime As Double = Distance / Veloc + AccelerationTime
+                    Cruise_Time = Time - 2 * AccelerationTime
 
-                    If ((Math.Abs(CalDistance - Time) > 0.00005) Or (Dwell_Time < 0)) Then
+                    If ((Math.Abs(CalTime - Time) > 0.00005) Or (Cruise_Time < 0)) Then
                         If LanguageToolStripBtn.Text = "Chinese Version" Then
                             prompt.Text = "The entered distance is not consistent with entered velocity and entered time." & Chr(13) & Chr(10) _
                                                     & "Pleae Enter Either two of the following" & Chr(13) & Chr(10) _
@@ -730,11 +728,11 @@ Partial Public Class MotorSizer_Dialog
 
                     End If
 
-                    Dece_Time = -Accele
-                    Distance = 0.5 * Veloc * (Dwell_Time + Time)
+                    Deceleration = -Accele
+                    Distance = 0.5 * Veloc * (Cruise_Time + Time)
 
                 Else
-                    Dwell_Time = 0
+                    Cruise_Time = 0
                     Dim CalDistance As Double = 0.5 * Veloc * Time
                     Dim CalTime As Double = 2 * Veloc / Accele
 
@@ -761,10 +759,10 @@ Partial Public Class MotorSizer_Dialog
                         Return 2
                     End If
 
-                    AccelerationTime = (Time - Dwell_Time) / 2
+                    AccelerationTime = (Time - Cruise_Time) / 2
                     Acce_Time = AccelerationTime
                     Accele = Veloc / AccelerationTime
-                    Dece_Time = -Veloc / Acce_Time
+                    Deceleration = -Veloc / Acce_Time
 
                 End If
 

@@ -14,7 +14,7 @@ Partial Public Class MotorSizer_Dialog
         Dim FAmbient_var As Double
         Dim Acc_Default_Flag As Boolean
         Dim dec_var As Double                   'um/sec^2
-        Dim distance_flag As Boolean
+        Dim direction_flag As Boolean
         Dim distance_var As Double              'um
         Dim Dwell_Time_var As Double            'sec
         Dim FDec_var As Double
@@ -23,12 +23,12 @@ Partial Public Class MotorSizer_Dialog
         Dim MaxVel_var As Double
         Dim lineNum_var As Integer              'line number of the step with the highest velocity
         Dim ConstVel_Time_var As Double         'sec
-        Dim time_percent_var As Double
-        Dim MotionType_Input As Integer
+        Dim motorType_var As Double
+        Dim motorTypeIdx As Integer
         Dim Grav_Angle_var As Double
         Dim FExtra_var As Double
         Dim AccRatio_Flag As Boolean
-        Dim Acc_Input_var_option As Double
+        Dim accRatio_var As Double
         Dim TravelDist_sum As Double
         Dim DwellTime_sum As Double
         Dim ContForce_temp_sum As Double
@@ -96,8 +96,8 @@ Partial Public Class MotorSizer_Dialog
 
         '--------------------------------------------------GET INPUT DATA-------------------------------------------------------------'
         For i As Integer = 0 To saveInfoLength
-            Get_TextBox_Data(velocity_var, time_var, distance_var, acc_var, dec_var, Dwell_Time_var, Mass_var, FFriction_var, FAmbient_var, MotionType_Input, _
-                             Trapezoid_Flag, Triangle_Flag, Grav_Angle_var, Acc_Input_var_option, time_percent_var, distance_flag, Acc_Default_Flag, AccRatio_Flag, FExtra_var, param(i))
+            Get_TextBox_Data(velocity_var, time_var, distance_var, acc_var, dec_var, Dwell_Time_var, Mass_var, FFriction_var, FAmbient_var, motorTypeIdx, _
+                             Trapezoid_Flag, Triangle_Flag, Grav_Angle_var, accRatio_var, motorType_var, direction_flag, Acc_Default_Flag, AccRatio_Flag, FExtra_var, param(i))
 
             '------------------------------------CHECK IF THE CORRECT INPUT DATA IS ENTERED ON THE CORRECT MOTION TYPE-----------------------------------------------'
             Check_TextBox(MotionType, param(i))
@@ -403,7 +403,7 @@ Partial Public Class MotorSizer_Dialog
                             ' 0.1 s per ramp and 0.2 s constant, while ratio 3 matches the
                             ' default thirds. Only ratios of 2 or more keep the constant time
                             ' non-negative.
-                            ConstVel_Time_var = time_var * (1 - (2 / Acc_Input_var_option))
+                            ConstVel_Time_var = time_var * (1 - (2 / accRatio_var))
                         ElseIf Acc_Default_Flag Then
                             ConstVel_Time_var = time_var / 3
                         End If

@@ -32,29 +32,29 @@ Partial Public Class MotorSizer_Dialog
         Dim Dwell_Time As Double
         Dim Friction As Double
         Dim Opposing As Double
-        Dim Part As Integer
+        Dim MotorTypeIdx As Integer
         Dim Inclination As Double
-        Dim VertLift As Boolean
-        Dim reverse_bool As Boolean
-        Dim acceldecel As Boolean
-        Dim Accdec_given As Boolean
-        Dim prelints_given As Boolean
+        Dim Direction As Boolean
+        Dim Custom As Boolean
+        Dim Trapezoid As Boolean
+        Dim Triangle As Boolean
+        Dim Ptp As Boolean
         Dim AccelRatio As Double
         Dim MotorType As Double
 
         'Calculated internally by program
         Dim peakforce As Double
         Dim rmsforce As Double
-        Dim netdistance As Double
-        Dim resistivity As Double = 0
-        Dim X1 As Double
-        Dim X2 As Double
+        Dim Force_Decel As Double
+        Dim Incline_Force As Double = 0
+        Dim Force_Acc As Double
+        Dim Force_Dec As Double
         Dim totaltime As Double
-        Dim avgFrictiondec As Double
-        Dim avgFrictionacc As Double
+        Dim Force_Cruise As Double
+        Dim Force_Dwell As Double
         Dim Given_Sections As Integer
 
-        Get_TextBox_Data(Velocity, Time_Travel_Total, totalDistance, Acceleration, Deceleration, Dwell_Time, Mass, Friction, Ambient, Part, acceldecel, Accdec_given, Inclination, AccelRatio, MotorType, VertLift, reverse_bool, prelints_given, Opposing, param)
+        Get_TextBox_Data(Velocity, Time_Travel_Total, totalDistance, Acceleration, Deceleration, Dwell_Time, Mass, Friction, Ambient, MotorTypeIdx, Trapezoid, Triangle, Inclination, AccelRatio, MotorType, Direction, Custom, Ptp, Opposing, param)
 
         ' Inclination is formatted before any validation, so it is reported even when the other
         ' inputs are rejected.
@@ -62,7 +62,7 @@ Partial Public Class MotorSizer_Dialog
 
         ' Given_Sections 1 selects a trapezoid with a cruise segment. Given_Sections 0 selects a
         ' triangle with Cruise_Time forced to 0.
-        If acceldecel = True Then
+        If Trapezoid = True Then
 
             Given_Sections = 1
         Else
@@ -745,36 +745,36 @@ Partial Public Class MotorSizer_Dialog
 
         ' Inclination is taken in degrees and wrapped with Mod, which keeps the sign of the input.
         ' For example, 10 kg at 30° gives 10·9.81·0.5 = 49.05.
-        resistivity = Mass * 9.81 * (Sin((Inclination Mod 360) / 360 * 2 * PI))
+        Incline_Force = Mass * 9.81 * (Sin((Inclination Mod 360) / 360 * 2 * PI))
 
         ' Velocity doubles as the success flag. Every rejection path sets it to 0, which routes to
         ' the zero-force branch.
         If (Velocity <> 0) And (Given_Sections = 1) Then
-            ' X1 is the accel force, where the inertial term adds to the load. X2 is the decel
-            ' force, where it subtracts. Peak is the larger magnitude of the two.
-            X1 = (Mass * Acceleration + Friction + resistivity + Opposing)
-            X2 = (-Mass * Acceleration + Friction + resistivity + Opposing)
+            ' Force_Acc is the accel force, where the inertial term adds to the load. Force_Dec is
+            ' the decel force, where it subtracts. Peak is the larger magnitude of the two.
+            Force_Acc = (Mass * Acceleration + Friction + Incline_Force + Opposing)
+            Force_Dec = (-Mass * Acceleration + Friction + Incline_Force + Opposing)
 
-            netdistance = X2
-            peakforce = (Max(Abs(X1), Abs(netdistance)))
+            Force_Decel = Force_Dec
+            peakforce = (Max(Abs(Force_Acc), Abs(Force_Decel)))
 
-            avgFrictiondec = Friction + resistivity + Opposing
+            Force_Cruise = Friction + Incline_Force + Opposing
             ' The dwell term leaves out Friction and keeps only the incline and opposing load held
             ' at rest.
-            avgFrictionacc = resistivity + Opposing
-            ' RMS is a time-weighted root mean square over the whole cycle. The terms are X1 for
-            ' the accel ramp, friction plus incline plus opposing force for cruise, X2 for the
-            ' decel ramp, and incline plus opposing force (no Friction) for dwell. For example,
+            Force_Dwell = Incline_Force + Opposing
+            ' RMS is a time-weighted root mean square over the whole cycle. The terms are Force_Acc
+            ' for the accel ramp, friction plus incline plus opposing force for cruise, Force_Dec for
+            ' the decel ramp, and incline plus opposing force (no Friction) for dwell. For example,
             ' Mass 10, Acceleration 2, Friction 5, Inclination 0, ramps 0.5, cruise 1 and dwell 0
-            ' give X1=25, X2=−15, peak 25 and RMS sqrt((312.5+25+112.5)/2)=15.
-            rmsforce = (Sqrt((((X1 * X1) * (timeforward)) + (avgFrictiondec * avgFrictiondec * (Cruise_Time)) + ((netdistance * netdistance) * ((timeforward))) + ((avgFrictionacc * avgFrictionacc) * (Dwell_Time))) / (totaltime)))
+            ' give Force_Acc=25, Force_Dec=−15, peak 25 and RMS sqrt((312.5+25+112.5)/2)=15.
+            rmsforce = (Sqrt((((Force_Acc * Force_Acc) * (timeforward)) + (Force_Cruise * Force_Cruise * (Cruise_Time)) + ((Force_Decel * Force_Decel) * ((timeforward))) + ((Force_Dwell * Force_Dwell) * (Dwell_Time))) / (totaltime)))
         ElseIf (Velocity <> 0) And (Given_Sections = 0) Then
-            X1 = Mass * Acceleration + Friction + resistivity + Opposing
-            X2 = -Mass * Acceleration + Friction + resistivity + Opposing
-            netdistance = X2
-            avgFrictionacc = resistivity + Opposing
-            peakforce = (Max(Abs(X1), Abs(netdistance)))
-            rmsforce = (Sqrt((((X1 * X1) * (timeforward)) + ((netdistance * netdistance) * ((timeforward))) + ((avgFrictionacc * avgFrictionacc) * (Dwell_Time))) / (totaltime)))
+            Force_Acc = Mass * Acceleration + Friction + Incline_Force + Opposing
+            Force_Dec = -Mass * Acceleration + Friction + Incline_Force + Opposing
+            Force_Decel = Force_Dec
+            Force_Dwell = Incline_Force + Opposing
+            peakforce = (Max(Abs(Force_Acc), Abs(Force_Decel)))
+            rmsforce = (Sqrt((((Force_Acc * Force_Acc) * (timeforward)) + ((Force_Decel * Force_Decel) * ((timeforward))) + ((Force_Dwell * Force_Dwell) * (Dwell_Time))) / (totaltime)))
 
         Else
             ' Mass, Friction and totaltime are zeroed so that a rejected input shows zeros in the
