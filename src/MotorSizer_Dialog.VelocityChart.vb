@@ -181,20 +181,10 @@ Partial Public Class MotorSizer_Dialog
         Dim temp As Double
         Dim label_x As Double
         Dim i As Integer
-        Dim deltaX As Double
         Dim S As Point()
-        Dim scale As Double
         Dim TotalTravelTime As Double
-        Dim accel As Double
 
         TotalTravelTime = TravelTime + DwellTime
-
-        ' Velocity is reached in AccTime with two equal halves. With Velocity 10 and AccTime 2,
-        ' accel is 10 and accel * (AccTime / 2)^2 / 2 = 5, half of Velocity, at mid-ramp. When
-        ' AccTime is 0, accel stays 0.
-        If AccTime <> 0 Then
-            accel = 4 * Velocity / (AccTime * AccTime)
-        End If
 
         ' Same zero-length guard and flat-line fallback as the trapezoidal version.
         If TotalTravelTime > 1.0E-8 Then
@@ -203,8 +193,8 @@ Partial Public Class MotorSizer_Dialog
 
             new_x = start_boundary.X + (end_boundary.X - start_boundary.X) * AccTime / TotalTravelTime
             new_y = 4 * end_boundary.Y
-            scale = AccTime
-            deltaX = scale / 20
+            ' Velocity is reached in AccTime with two equal parabolic halves, drawn in pixels:
+            ' the curve is halfway up at the middle of the ramp.
             ReDim S(20)
             i = 0
             Do While i <= 9
