@@ -51,10 +51,10 @@ Partial Public Class MotorSizer_Dialog
         End If
     End Sub
     Private Sub btnRepeAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRepeAdd.Click
-        ' Empty, negative or non-numeric text makes Convert.ToUInt32 throw. A value above
-        ' Int32.MaxValue passes that step but then overflows in CInt. A count of 0 skips the loop,
-        ' and the current slot is still stored below.
-        Dim itemCount As Integer = CInt(Convert.ToUInt32(RepeCount_TextBox.Text)) '获取用户输入的要输入的次数, 根据该次数输入到表格中
+        ' Empty, negative or non-numeric text adds nothing. A count of 0 skips the loop, and the
+        ' current slot is still stored below.
+        Dim itemCount As Integer
+        If Not Integer.TryParse(RepeCount_TextBox.Text, itemCount) OrElse itemCount < 0 Then Exit Sub '获取用户输入的要输入的次数, 根据该次数输入到表格中
         Dim temp As String
         Dim i As Integer
         Dim latestProf As String

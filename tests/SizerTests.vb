@@ -226,6 +226,10 @@ Public Class SizerTests
             Assert.Equal("3 / 3", sizer.profileno_Label.Text)
             Assert.Equal("5", sizer.Mass_TextBox.Text)
             Assert.Equal("Saved", sizer.save_Label.Text)
+            ' An emptied count adds nothing.
+            sizer.RepeCount_TextBox.Text = ""
+            sizer.btnRepeAdd.PerformClick()
+            Assert.Equal("3 / 3", sizer.profileno_Label.Text)
             ' Changed and not saved: New asks; No keeps the profile, Yes puts the saved values back
             ' and opens a new one.
             sizer.Mass_TextBox.Text = "7"
