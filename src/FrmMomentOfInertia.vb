@@ -274,8 +274,9 @@ Public Class FrmMomentOfInertia
 
         ElseIf Me.TabControl1.SelectedIndex = 1 Then
 
-            ' The Square and Perpendicular rows are built from the structs filled by the
-            ' TextChanged handlers, not from the boxes as they are now.
+            ' The Square and Perpendicular rows are built from the structs that the TextChanged
+            ' handlers fill; each is run again first, so the material now chosen is used.
+            txtxLength_TextChanged(Nothing, Nothing)
             DataGridView1.Rows.Add(DataGridView1.NewRowIndex, "Square", _
                                      "m1=", m_square.Mass.ToString(), "J1=", m_square.j.ToString, _
                                      "e=", m_square.e.ToString(), " Density(kg/m^3)=", m_square.Density.ToString(), _
@@ -283,6 +284,7 @@ Public Class FrmMomentOfInertia
 
         ElseIf Me.TabControl1.SelectedIndex = 2 Then
 
+            txtExDiameter_TextChanged(Nothing, Nothing)
             DataGridView1.Rows.Add(DataGridView1.NewRowIndex, "Perpendicular", _
                                       "m1=", m_Perpendicular.Mass.ToString(), "J1=", m_Perpendicular.j.ToString, _
                                       "e=", m_Perpendicular.e.ToString(), " Density(kg/m^3)=", m_Perpendicular.Density.ToString, _
@@ -377,8 +379,7 @@ Public Class FrmMomentOfInertia
             m_Perpendicular.InDiameter = txtInDiameter.Text.Trim() * 0.001
             m_Perpendicular.Length = txtLength.Text.Trim() * 0.001
 
-            ' Density is read only when one of these boxes changes. Toggling the material
-            ' afterwards leaves the stored mass as it was.
+            ' Density is read when one of these boxes changes and again when the row is added.
             If rdbSteel.Checked = True Then
                 m_Perpendicular.Density = 7800.0
             Else

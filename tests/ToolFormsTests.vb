@@ -156,6 +156,10 @@ Public Class ToolFormsTests
         EnterPart(form, 1, "100", "50", "20")
         Assert.Equal(0.27, CDbl(form.lblm1.Text), 6)
         Assert.Equal(0.000225, CDbl(form.lblJ1.Text), 8)
+        ' Steel chosen after the sizes: Add takes the steel block, 0.78 kg.
+        form.rdbSteel.Checked = True
+        form.btnAdd.PerformClick()
+        Assert.Equal(0.78, CDbl(form.lblMassSum.Text), 6)
         form.Close()
     End Sub
 
