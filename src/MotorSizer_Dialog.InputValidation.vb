@@ -184,7 +184,7 @@ Partial Public Class MotorSizer_Dialog
 
         For Each T As TreeNode In Branch
             If T.Nodes.Count > 0 And T.Level <> Level Then
-            ElseIf T.Level = T.Nodes.Count > 0 Then
+            ElseIf T.Level = Level And T.Nodes.Count > 0 Then
 
                 ' Builds the path by prepending each ancestor's text; the root's own text is never
                 ' included.
