@@ -64,6 +64,7 @@ Partial Public Class MotorSizer_Dialog
         If (calcParameters() = 0) Then
             calcSingle()
             ComboBox1_SelectedIndexChanged(Nothing, Nothing)
+            clrTBColor()
         Else
             If (_textbox()) Then
                 Ambient_TextBox.BackColor = Color.Yellow
@@ -510,8 +511,8 @@ Partial Public Class MotorSizer_Dialog
                 selectedMotorAll(12) = selectedMotorAll1(18)
                 selectedMotorAll(13) = selectedMotorAll1(13)
                 selectedMotorAll(14) = selectedMotorAll1(15)
-                selectedMotorAll(15) = CDbl(ContinuousPowerAll.Text)
-                selectedMotorAll(16) = ThermalCondAll_TextBox.Text
+                selectedMotorAll(15) = ThermalCondAll_TextBox.Text
+                selectedMotorAll(16) = (costCalc / 100).ToString("0.00")
                 selectedMotorAll(17) = ThermalResistAll_TextBox.Text
                 selectedMotor_bool = True
             Else

@@ -404,7 +404,7 @@ Partial Public Class MotorSizer_Dialog
                             ' default thirds. Only ratios of 2 or more keep the constant time
                             ' non-negative.
                             ConstVel_Time_var = time_var * (1 - (2 / accRatio_var))
-                        ElseIf Acc_Default_Flag Then
+                        Else
                             ConstVel_Time_var = time_var / 3
                         End If
                     Else
@@ -821,8 +821,9 @@ Partial Public Class MotorSizer_Dialog
 
         PeakForce_var = PeakForce_Arr.Max
         ' Overall RMS is the F^2*t sums of every step divided by the summed cycle time. Steps
-        ' with zero velocity add nothing to the sum and have zero cycle time.
-        ContForce_var = Sqrt(ContForce_temp_sum / TotalTime_sum)
+        ' with zero velocity add nothing to the sum and have zero cycle time, so with no moving
+        ' step the RMS is 0.
+        ContForce_var = If(TotalTime_sum = 0, 0, Sqrt(ContForce_temp_sum / TotalTime_sum))
 
         '----------------------------------------------DISPLAY RESULTS IN OUTPUT FIELDS----------------------------------------------------------'
         'For Peak Force for all steps

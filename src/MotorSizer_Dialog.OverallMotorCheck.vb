@@ -15,8 +15,7 @@ Partial Public Class MotorSizer_Dialog
     ''' <summary>
     ''' Checks the motor against the entered loads and fills the current, coil temperature, bus
     ''' voltage and margin boxes, then sets the result label. A forced motor name skips the list
-    ''' selection and the empty-input prompt. Any parse failure lands in the empty Catch, leaving
-    ''' the boxes and label partly updated.
+    ''' selection and the empty-input prompt. A parse failure is shown in a message box.
     ''' </summary>
     Private Sub Cal_Motor_Appl(ByVal All As Boolean, ByVal safetyfactor As Double, ByVal electralCyc As Integer, Optional ByVal selectedMotor_forced As String = Nothing)
 
@@ -242,6 +241,7 @@ Partial Public Class MotorSizer_Dialog
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -305,14 +305,15 @@ Partial Public Class MotorSizer_Dialog
 
                     'Reads in data values for each drive
                     For i As Integer = 0 To 2
-                        ' A missing spec file throws, and the Catch abandons the remaining files.
-                        stservo = My.Computer.FileSystem.ReadAllText(drives(i)) ' Reads drive database .txt files
+                        ' A missing spec file is skipped, and the remaining files are still read.
+                        If Not My.Computer.FileSystem.FileExists(drives(i)) Then Continue For
+                        stservo = My.Computer.FileSystem.ReadAllText(drives(i)).TrimEnd(ControlChars.Cr, ControlChars.Lf) ' Reads drive database .txt files
                         Dim Servos() As String = Split(stservo, vbCrLf) ' Splits files into individual drives
                         For j As Integer = 0 To Servos.Length - 1 ' Loops for all drives in the .txt file
                             ' Line format is name, continuous current, peak current, DC bus and
                             ' type separated by single spaces. Four {}-delimited fields follow:
-                            ' supply, manual, QSG and image. A line lacking any of them, such as a
-                            ' trailing empty line, throws and ends the search.
+                            ' supply, manual, QSG and image. Trailing line breaks are trimmed above;
+                            ' any other line lacking a field throws and ends the search.
                             drive.Name = Servos(j).Split(" ")(0) 'Parses drive name
                             drive.ContCurrent = Servos(j).Split(" ")(1) ' Parses drive continous current
                             drive.PeakCurrent = Servos(j).Split(" ")(2) ' Parses drive peak current

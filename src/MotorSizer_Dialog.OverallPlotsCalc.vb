@@ -393,7 +393,7 @@ Partial Public Class MotorSizer_Dialog
                             ' ConstTime negative. This branch is used only when TextBox8 is not
                             ' empty.
                             ConstTime = TravelTime * (1 - 2 / AccelRatio)
-                        ElseIf ThirdRule Then
+                        Else
                             ConstTime = TravelTime / 3
                         End If
                     Else

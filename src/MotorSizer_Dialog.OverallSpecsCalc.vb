@@ -446,9 +446,7 @@ Partial Public Class MotorSizer_Dialog
                             ' constant segment; a ratio of 3 gives equal thirds.
                             constTime_var = time_var * (1 - 2 / ratio_var)
                         Else
-                            If (custom_bool = True) Then
-                                constTime_var = time_var / 3
-                            End If
+                            constTime_var = time_var / 3
                         End If
                     Else
                         constTime_var = 0
@@ -818,8 +816,8 @@ Partial Public Class MotorSizer_Dialog
 
         Fpeak_var = System.Linq.Enumerable.Max(Fpeak_arr)
         ' Combined RMS over all profiles' cycle time. If every profile ended with zero velocity,
-        ' both sums are 0 and the result is NaN.
-        Frms_var = Math.Sqrt(Fsq_sum / traveltime_sum)
+        ' both sums are 0 and so is the result.
+        Frms_var = If(traveltime_sum = 0, 0, Math.Sqrt(Fsq_sum / traveltime_sum))
 
         ' The maximum acceleration is formatted to two decimals, and the other totals to three.
         MaxAcceleration = (System.Linq.Enumerable.Max(accel_arr)).ToString("0.00")

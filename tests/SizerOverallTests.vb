@@ -75,6 +75,10 @@ Public Class SizerOverallTests
         f.CheckBox17.Checked = True
         Assert.True(f.WindowAll_ComboBox.Enabled)
         Assert.Equal({"AJM1SN040 (Safety: 120%)", "AQM2SN070 (Safety: 376%)"}, f.ListBox_RecommendAll.Items.Cast(Of String)())
+        ' With the ratio box emptied, the point-to-point moves keep their thirds.
+        f.TextBox8.Text = ""
+        messages.AddRange(DismissDialogs(Sub() f.cbConmomCool_all.Checked = True))
+        Assert.Equal("22.711", f.ContForceAll_TextBox.Text)
         Assert.Empty(messages)
         f.Close()
     End Sub
@@ -95,6 +99,14 @@ Public Class SizerOverallTests
         Dim x = 80 + (chart.Width - 170) \ 3
         Assert.Equal(Drawing.Color.Blue.ToArgb(), chart.GetPixel(x, chart.Height - 50).ToArgb())
         Assert.NotEqual(Drawing.Color.Blue.ToArgb(), chart.GetPixel(x, chart.Height - 60).ToArgb())
+        ' A profile refused for want of a travel time moves nothing: the RMS force is 0, not NaN.
+        messages.AddRange(DismissDialogs(Sub()
+                                             Click(f.Label79)
+                                             Profile(f, "5", "0.00001", "0", "0.5")
+                                             Click(f.Label143)
+                                             f.cbConmomCool_all.Checked = True
+                                         End Sub))
+        Assert.Equal("0.000", f.ContForceAll_TextBox.Text)
         Assert.Empty(messages)
         f.Close()
     End Sub
@@ -138,6 +150,9 @@ Public Class SizerOverallTests
         ' Another family forgets it (a voice coil sheet has another layout).
         messages.AddRange(DismissDialogs(Sub() f.cbVoice_all.Checked = True))
         Assert.Equal("", f.IcAll_TextBox.Text)
+        ' A voice coil keeps the thermal conductance and the dissipation in the slots of the others.
+        messages.AddRange(DismissDialogs(Sub() f.ComboBox2.SelectedItem = "AVM40S25"))
+        Assert.Equal({f.ThermalCondAll_TextBox.Text, (CDbl(f.ContinuousPowerAll.Text) / 100).ToString("0.00")}, {f.selectedMotorAll(15), f.selectedMotorAll(16)})
         Assert.Empty(messages)
         f.Close()
     End Sub
@@ -157,6 +172,18 @@ Public Class SizerOverallTests
         Assert.Equal("60", f.Drive_PeakCurrent.Text)
         Assert.Equal("qsg_SOL.pdf", f.Drive_URLQSG_LinkLabel.Text)
         Assert.NotNull(f.Drive_PictureBox.Image)
+        ' A missing spec file and one ending in a line break with no drive that fits are passed over.
+        Dim drives = IO.Path.Combine(Windows.Forms.Application.StartupPath, "Drives")
+        Dim har = IO.File.ReadAllText(IO.Path.Combine(drives, "DRV_HARSpecs.txt"))
+        IO.File.Move(IO.Path.Combine(drives, "DRV_CORSpecs.txt"), IO.Path.Combine(drives, "COR.bak"))
+        Try
+            IO.File.WriteAllText(IO.Path.Combine(drives, "DRV_HARSpecs.txt"), har.Replace(" 30 400 ", " 3 40 ") & vbCrLf)
+            messages.AddRange(DismissDialogs(Sub() f.cbConmomCool_all.Checked = True))
+            Assert.Equal({"SOLWHI-20"}, f.SelectedDrive_ComboBox.Items.Cast(Of String)())
+        Finally
+            IO.File.Move(IO.Path.Combine(drives, "COR.bak"), IO.Path.Combine(drives, "DRV_CORSpecs.txt"))
+            IO.File.WriteAllText(IO.Path.Combine(drives, "DRV_HARSpecs.txt"), har)
+        End Try
         Assert.Empty(messages)
         f.Close()
     End Sub
