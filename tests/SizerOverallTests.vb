@@ -107,6 +107,8 @@ Public Class SizerOverallTests
                                              f.cbConmomCool_all.Checked = True
                                          End Sub))
         Assert.Equal("0.000", f.ContForceAll_TextBox.Text)
+        ' A motor picked then cannot be checked against no force, and the check says so.
+        Assert.Single(DismissDialogs(Sub() f.ComboBox2.SelectedIndex = 0))
         Assert.Empty(messages)
         f.Close()
     End Sub
